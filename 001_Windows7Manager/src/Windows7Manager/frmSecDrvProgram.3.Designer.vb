@@ -1,0 +1,6 @@
+Namespace Windows7Manager
+Partial Class frmSecDrvProgram
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

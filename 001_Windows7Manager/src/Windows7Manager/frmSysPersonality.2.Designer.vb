@@ -1,0 +1,69 @@
+Namespace Windows7Manager
+Partial Class frmSysPersonality
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ckbEnableTaskGroupping As System.Windows.Forms.CheckBox
+    Friend WithEvents lblMaxTaskItemToGroupping As System.Windows.Forms.Label
+    Friend WithEvents nudMaxTaskItemToGroupping As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ckbScreenBaseFilterDropShadow As System.Windows.Forms.CheckBox
+    Friend WithEvents lblFilterPower As System.Windows.Forms.Label
+    Friend WithEvents nudFilterPowerForFilterEffect As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ckbEnableScreenBasedFilterEffect As System.Windows.Forms.CheckBox
+    Friend WithEvents lblBrushScaleForFilterEffect As System.Windows.Forms.Label
+    Friend WithEvents lblFilterPowerForFilterEffect As System.Windows.Forms.Label
+    Friend WithEvents ckbScreenBaseFilterGaussianBlur As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbScreenBaseFilterNegate As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbScreenBaseFilterPixelate As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbScreenBaseFilterGrayscale As System.Windows.Forms.CheckBox
+    Friend WithEvents cboDelayTimeUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents ckbScreenBaseFilterSixties As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbDelayMinimumInstance As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbDelayIconUpdateIfUserIsBusy As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbAeroDwmFlipAnimationScreenBitmap As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbAeroDwmFlipAnimationCircularRing As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbAeroDwmExtendedFrameBoundsEnabled As System.Windows.Forms.CheckBox
+    Friend WithEvents nudAeroDwmPeekDelay As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ckbEnableGroupingForAttachedConsoleApp As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlTaskItemGroupping As System.Windows.Forms.Panel
+    Friend WithEvents chkEnableCpuTempWMIAccess As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnableCpuAndGpuTemperatureCollection As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbAeroDwmPeekEnabled As System.Windows.Forms.CheckBox
+    Friend WithEvents grpReportedProcesses As System.Windows.Forms.GroupBox
+    Friend WithEvents lvwReportedProcesses As System.Windows.Forms.ListView
+    Friend WithEvents chReportedProcessName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chReportedProcessPath As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chReportedProcessDescription As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chReportedProcessCompany As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ckbEnableAudioLowCpu As System.Windows.Forms.CheckBox
+    Friend WithEvents cboTaskItemGrouppingStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents ckbEnableCustomPowerScheme As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbOverridePowerScheme As System.Windows.Forms.CheckBox
+    Friend WithEvents cboPowerScheme As System.Windows.Forms.ComboBox
+    Friend WithEvents ckbEnableIdleTimeout As System.Windows.Forms.CheckBox
+    Friend WithEvents nudIdleTimeout As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ckbEnableAutoBrightness As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbDimDisplayOnBattery As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbDimDisplayOnAc As System.Windows.Forms.CheckBox
+    Friend WithEvents grpDisplayBrightness As System.Windows.Forms.GroupBox
+    Friend WithEvents lblBrightnessMin As System.Windows.Forms.Label
+    Friend WithEvents lblBrightnessMax As System.Windows.Forms.Label
+    Friend WithEvents tbrBrightness As System.Windows.Forms.TrackBar
+    Friend WithEvents ckbAnimateWindows As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbAnimateControls As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbFadeMenus As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbFadeTooltips As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlVisualEffects As System.Windows.Forms.Panel
+    Friend WithEvents ckbSmoothScrollListBoxes As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbSlideComboBoxes As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnableCustomVisualEffects As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbShowShadowsUnderWindows As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbShowShadowsUnderMousePointer As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbShowTranslucentSelection As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbShowWindowContentsWhileDragging As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlFontSmoothing As System.Windows.Forms.Panel
+    Friend WithEvents ckbSmoothScreenFonts As System.Windows.Forms.CheckBox
+    Friend WithEvents grpVisualEffects As System.Windows.Forms.GroupBox
+    Friend WithEvents ckbUseDropShadowsForIconLabels As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbUseVisualStylesOnWindows As System.Windows.Forms.CheckBox
+End Class
+End Namespace

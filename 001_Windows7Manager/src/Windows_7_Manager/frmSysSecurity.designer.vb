@@ -1,0 +1,77 @@
+Namespace Windows_7_Manager
+Partial Class frmSysSecurity
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkDisableWindowsUpdateAccess As System.Windows.Forms.CheckBox
+    Friend WithEvents chkICQAutoUpdate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpdates As System.Windows.Forms.CheckBox
+    Friend WithEvents panLogon As System.Windows.Forms.Panel
+    Friend WithEvents cboDontDisplayLockedUserId As System.Windows.Forms.ComboBox
+    Friend WithEvents chkDontDisplayLockedUserId As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents nudAccountLockoutThreshold As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkAccountLockoutThreshold As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHideUser As System.Windows.Forms.CheckBox
+    Friend WithEvents cbcbHideUser As PresentationControls.CheckBoxComboBox
+    Friend WithEvents chkEnableDisableCAD As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisplayLastLogonInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableShutdownWithoutLogon As System.Windows.Forms.CheckBox
+    Friend WithEvents cboAdministrator As System.Windows.Forms.ComboBox
+    Friend WithEvents chkAdministrator As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScreenSaverIsSecure As System.Windows.Forms.CheckBox
+    Friend WithEvents llSyskey As System.Windows.Forms.LinkLabel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents txtLegalNoticeText As System.Windows.Forms.TextBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents txtLegalNoticeCaption As System.Windows.Forms.TextBox
+    Friend WithEvents chkWinlogonLegalNotice As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDontDisplayLastUserName As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDefaultDomainName As System.Windows.Forms.TextBox
+    Friend WithEvents lblDomainName As System.Windows.Forms.Label
+    Friend WithEvents chkIgnoreShiftOverride As System.Windows.Forms.CheckBox
+    Friend WithEvents chkForceAutoLogon As System.Windows.Forms.CheckBox
+    Friend WithEvents btnViewPWD As System.Windows.Forms.Button
+    Friend WithEvents txtDefaultPassword As System.Windows.Forms.TextBox
+    Friend WithEvents lblPassword As System.Windows.Forms.Label
+    Friend WithEvents txtDefaultUserName As System.Windows.Forms.TextBox
+    Friend WithEvents chkAutoAdminLogon As System.Windows.Forms.CheckBox
+    Friend WithEvents lblUserName As System.Windows.Forms.Label
+    Friend WithEvents nudLogonCount As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkAutoLogonCount As System.Windows.Forms.CheckBox
+    Friend WithEvents panUAC As System.Windows.Forms.Panel
+    Friend WithEvents llCompatibleManager As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkDisableUAC As System.Windows.Forms.CheckBox
+    Friend WithEvents grbUAC As System.Windows.Forms.GroupBox
+    Friend WithEvents chkConsentPromptBehaviorAdmin As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableEnableInstallerDetection As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPromptOnSecureDesktop As System.Windows.Forms.CheckBox
+    Friend WithEvents btnWindowsUACSettings As System.Windows.Forms.Button
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblUACDesc As System.Windows.Forms.Label
+    Friend WithEvents PanSystemComponent As System.Windows.Forms.Panel
+    Friend WithEvents chkDisableSR As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents chkDisableUAR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTurnOffSideShow As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableAntiSpyware As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoMobilityCenter As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableHibernate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoWindowsFeatures As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableBackupUI As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableTaskMgr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableRegistryTools As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoCDBurning As System.Windows.Forms.CheckBox
+    Friend WithEvents llTurnOnOffFeatures As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkTurnOffSidebar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSoundrec As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMediaCenter As System.Windows.Forms.CheckBox
+    Friend WithEvents panSystemSecurity As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents llAutoPlay As System.Windows.Forms.LinkLabel
+    Friend WithEvents gbExplorer As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNoViewContextMenu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoSecurityTab As System.Windows.Forms.CheckBox
+End Class
+End Namespace

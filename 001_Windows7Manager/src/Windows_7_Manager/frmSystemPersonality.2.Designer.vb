@@ -1,0 +1,69 @@
+Namespace Windows_7_Manager
+Partial Class frmSystemPersonality
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkShowDrivesWithNoMedia As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowFileExt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAutoCheckSelect As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableExplorerNavigationSound As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSeparateProcess As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPersistBrowsers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAppendCompletion As System.Windows.Forms.CheckBox
+    Friend WithEvents panExplorer1 As System.Windows.Forms.Panel
+    Friend WithEvents chkTurnOffNavPane As System.Windows.Forms.CheckBox
+    Friend WithEvents grpCommandBar As System.Windows.Forms.GroupBox
+    Friend WithEvents CBCBTasksNoItemsSelected As PresentationControls.CheckBoxComboBox
+    Friend WithEvents chkTasksNoItemsSelected As System.Windows.Forms.CheckBox
+    Friend WithEvents CBCBTasksItemsSelected As PresentationControls.CheckBoxComboBox
+    Friend WithEvents chkTasksItemsSelected As System.Windows.Forms.CheckBox
+    Friend WithEvents CBCBComputerAdd As PresentationControls.CheckBoxComboBox
+    Friend WithEvents chkAddControlPanelToComputer As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableThumbnails As System.Windows.Forms.CheckBox
+    Friend WithEvents grbDisableThumbnails As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNoThumbnailCache As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableThumbnailsOnNetworkFolders As System.Windows.Forms.CheckBox
+    Friend WithEvents CBThumbnailBorder As System.Windows.Forms.ComboBox
+    Friend WithEvents chkThumbnailBorder As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableImageThumbnails As System.Windows.Forms.CheckBox
+    Friend WithEvents grpFolderView As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNoStrCmpLogical As System.Windows.Forms.CheckBox
+    Friend WithEvents lblTemplate As System.Windows.Forms.Label
+    Friend WithEvents CBCBDisableAutoArrange As PresentationControls.CheckBoxComboBox
+    Friend WithEvents llResetAllFolders As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkDisableAutoArrange As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShellNoRoam As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFolderType As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFolderType As System.Windows.Forms.ComboBox
+    Friend WithEvents grpNavigatePane As System.Windows.Forms.GroupBox
+    Friend WithEvents CBCBRemoveNavPaneItems As PresentationControls.CheckBoxComboBox
+    Friend WithEvents chkRemoveNavPaneItems As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNavPaneShowAllFolders As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNavPaneExpandToCurrentFolder As System.Windows.Forms.CheckBox
+    Friend WithEvents panSystem As System.Windows.Forms.Panel
+    Friend WithEvents grbSystem As System.Windows.Forms.GroupBox
+    Friend WithEvents grpMouse As System.Windows.Forms.GroupBox
+    Friend WithEvents chkMouseHoverTime As System.Windows.Forms.CheckBox
+    Friend WithEvents CBMouseSensitivity As System.Windows.Forms.ComboBox
+    Friend WithEvents nudMouseHoverTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblMouseMS As System.Windows.Forms.Label
+    Friend WithEvents chkWheelScrollLines As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMouseSensitivity As System.Windows.Forms.CheckBox
+    Friend WithEvents nudWheelScrollLines As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CBWheelScrollLines As System.Windows.Forms.ComboBox
+    Friend WithEvents chkCaretWidth As System.Windows.Forms.CheckBox
+    Friend WithEvents nudCaretWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents picCaretWidth As System.Windows.Forms.PictureBox
+    Friend WithEvents chkSearchOnly As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowInfoTip As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUserDuckingPreference As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowNonPresentDevices As System.Windows.Forms.CheckBox
+    Friend WithEvents nudPaddedBorderWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkPaddedBorderWidth As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVerboseStatus As System.Windows.Forms.CheckBox
+    Friend WithEvents grpOSInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDefCompany As System.Windows.Forms.TextBox
+    Friend WithEvents lblInstallCompany As System.Windows.Forms.Label
+    Friend WithEvents txtDefName As System.Windows.Forms.TextBox
+End Class
+End Namespace

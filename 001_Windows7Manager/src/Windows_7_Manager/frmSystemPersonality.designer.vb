@@ -1,0 +1,80 @@
+Namespace Windows_7_Manager
+Partial Class frmSystemPersonality
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblWindowSizePix As System.Windows.Forms.Label
+    Friend WithEvents lblThumDelayMS As System.Windows.Forms.Label
+    Friend WithEvents chkLastActiveClick As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarNoResize As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarNoRedock As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRemoveWLMIconFromTaskbar As System.Windows.Forms.CheckBox
+    Friend WithEvents llExplorerTarget As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkNoTrayContextMenu As System.Windows.Forms.CheckBox
+    Friend WithEvents CBTaskbarGlomLevel As System.Windows.Forms.ComboBox
+    Friend WithEvents chkLockTaskbar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarGlomLevel As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoToolbarsOnTaskbar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarNoPinnedList As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarSmallIcons As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTaskbarLockAll As System.Windows.Forms.CheckBox
+    Friend WithEvents nudStart_JumpListItems As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkStart_JumpListItems As System.Windows.Forms.CheckBox
+    Friend WithEvents panStartMenu As System.Windows.Forms.Panel
+    Friend WithEvents chkStart_AutoCascade As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableStart_SortByName As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAddHibernate As System.Windows.Forms.CheckBox
+    Friend WithEvents grpOpenLibrary As System.Windows.Forms.GroupBox
+    Friend WithEvents chkVideoToUser As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMusicToUser As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPictureToUser As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDocumentsToUser As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSMEntries As System.Windows.Forms.GroupBox
+    Friend WithEvents livStartMenu As System.Windows.Forms.ListView
+    Friend WithEvents CHName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CHCurrentValue As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CHHaveSubItem As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CHDefaultShownItem As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkShowSubItem As System.Windows.Forms.CheckBox
+    Friend WithEvents CBSearchExtensions As System.Windows.Forms.ComboBox
+    Friend WithEvents chkSearchExtensions As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoStartMenuPinnedList As System.Windows.Forms.CheckBox
+    Friend WithEvents CBStart_PowerButtonAction As System.Windows.Forms.ComboBox
+    Friend WithEvents chkStart_PowerButtonAction As System.Windows.Forms.CheckBox
+    Friend WithEvents nudStart_MinMFU As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkStart_MinMFU As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAddSearchInternetLinkInStartMenu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStart_LargeMFUIcons As System.Windows.Forms.CheckBox
+    Friend WithEvents grpMenuShowSpeed As System.Windows.Forms.GroupBox
+    Friend WithEvents lblMenuSlow As System.Windows.Forms.Label
+    Friend WithEvents lblMenuFast As System.Windows.Forms.Label
+    Friend WithEvents trkbarMenuShowTime As System.Windows.Forms.TrackBar
+    Friend WithEvents chkNoSMBalloonTip As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableNotifyNewApps As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoChangeStartMenu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoStartMenuMFUprogramsList As System.Windows.Forms.CheckBox
+    Friend WithEvents panDesktop As System.Windows.Forms.Panel
+    Friend WithEvents chkAltTabSettings As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoWindowMinimizingShortcuts As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSystemIcon As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDeletUserDesktopIcon As System.Windows.Forms.Button
+    Friend WithEvents livDesktopSystemIcon As System.Windows.Forms.ListView
+    Friend WithEvents CHClassName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CHClassID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CHDefault As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkWindowArrangementActive As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLink As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoIsShortcut As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaintDesktopVersion As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoChangingWallPaper As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoDesktop As System.Windows.Forms.CheckBox
+    Friend WithEvents panExplorer2 As System.Windows.Forms.Panel
+    Friend WithEvents chkNoInternetOpenWith As System.Windows.Forms.CheckBox
+    Friend WithEvents grpAppearance As System.Windows.Forms.GroupBox
+    Friend WithEvents chkShowCompColor As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatusBarOther As System.Windows.Forms.CheckBox
+    Friend WithEvents CBShowDriveLettersFirst As System.Windows.Forms.ComboBox
+    Friend WithEvents chkShowDriveLettersFirst As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAlwaysShowClassicMenu As System.Windows.Forms.CheckBox
+
+End Class
+End Namespace
