@@ -9,7 +9,11 @@ Partial Class MainForm
     Dim busyLimit As Byte = 80
     Dim totalMemory As Long
     Dim availableMemory As Long
-    Dim rundllPath As String = IO.Directory.GetParent(Environment.SystemDirectory).ToString & "\Windows\System32\rundll32.exe"
+    Dim rundllPath As String = IO.Path.Combine(Environment.SystemDirectory, "rundll32.exe")
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = ApplicationInfo.Info.Title & " " & ApplicationInfo.Info.Version.Major & "." & ApplicationInfo.Info.Version.Minor

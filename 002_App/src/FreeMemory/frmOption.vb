@@ -14,7 +14,7 @@ Public Class frmOption
             OptionStore.LoadSettings()
             StopCleanOnBusyCheckBox.Checked = OptionStore.RunAtLogon
             EmptyClipboardCheckBox.Checked = OptionStore.ShowTrayIcon
-            CleanPercentUpDown.Value = OptionStore.CleanPercent
+            CleanPercentUpDown.Value = OptionStore.CleanupPercent
             AutoCleanCheckBox.Checked = OptionStore.ShowNotifications
             AutoCleanSecondsUpDown.Value = OptionStore.IntervalSeconds
         Catch ex As Exception
@@ -28,7 +28,7 @@ Public Class frmOption
             OptionStore.ShowTrayIcon = EmptyClipboardCheckBox.Checked
             ' CByte and CShort cannot overflow here because the controls cap values at 60 and
             ' 3600.
-            OptionStore.CleanPercent = CByte(CleanPercentUpDown.Value)
+            OptionStore.CleanupPercent = CByte(CleanPercentUpDown.Value)
             OptionStore.ShowNotifications = AutoCleanCheckBox.Checked
             OptionStore.IntervalSeconds = CShort(AutoCleanSecondsUpDown.Value)
             OptionStore.SaveSettings()

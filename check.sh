@@ -1,0 +1,16 @@
+#!/bin/sh
+# Installs what is missing, builds every project, and runs the tests under Mono and Xvfb.
+set -e
+cd "$(dirname "$0")"
+packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-management4.0-cil
+ libmono-system-serviceprocess4.0-cil libmono-system-xml-linq4.0-cil libmono-system-runtime4.0-cil xvfb xauth"
+missing=""
+for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"; done
+if [ -n "$missing" ]; then
+  apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
+fi
+dotnet build Suite.sln -nologo -v:q
+runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)
+# The tests start from a new machine's state: their own home, so their own Mono registry and files.
+home=$(mktemp -d)
+HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono --debug "$runner" tests/bin/Tests.dll -noappdomain -parallel none "$@"
