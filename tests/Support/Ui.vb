@@ -37,6 +37,15 @@ Public Module Ui
         Loop While Date.Now < until
     End Sub
 
+    ''' <summary>Lets the message loop run until the condition holds (or ten seconds pass).</summary>
+    Public Sub PumpUntil(ByVal condition As Func(Of Boolean))
+        Dim until As Date = Date.Now.AddSeconds(10)
+        While Not condition() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
     ''' <summary>
     ''' Runs an action that opens modal windows (message boxes, dialogs) and answers each of them
     ''' with the given function as it appears; gives the texts of the windows that were answered.

@@ -2,54 +2,54 @@ Namespace CacheCleanup
 Module RegistryToggles
     Public Property RegistryFlagOne() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27732))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27732))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27732), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27732), value)
         End Set
     End Property
     Public Property RegistryFlagTwo() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27767))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27767))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27767), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27767), value)
         End Set
     End Property
 
 
     Public Property RegistryFlagThree() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27806))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27806))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27806), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(27613), StringTable.ReadString(27806), value)
         End Set
     End Property
 
     Public Property RegistryFlagFour() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27968))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27968))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27968), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27968), value)
         End Set
     End Property
     Public Property RegistryFlagFive() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27999))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27999))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27999), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, True, StringTable.ReadString(27849), StringTable.ReadString(27999), value)
         End Set
     End Property
 
     Public Property RegistryFlagSix() As Boolean
         Get
-            Return SortingUtilities.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(28032), StringTable.ReadString(28121))
+            Return W7MPCL.MyClsBlnREG_DWORD.RegIsSeted(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(28032), StringTable.ReadString(28121))
         End Get
         Set(ByVal value As Boolean)
-            SortingUtilities.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(28032), StringTable.ReadString(28121), value)
+            W7MPCL.MyClsBlnREG_DWORD.SetRegValue(Microsoft.Win32.Registry.CurrentUser, StringTable.ReadString(28032), StringTable.ReadString(28121), value)
         End Set
     End Property
 

@@ -1,4 +1,4 @@
-Imports SortingUtilities
+Imports W7MPCL
 Imports CacheCleanup
 
 Namespace PrivacyProtector
@@ -34,7 +34,7 @@ Public Class frmHistory
     ''' line. The frmInitializing window is owned by this form and stays open until the load ends.
     ''' </summary>
     Private Sub Reset()
-        Dim frmReset As New SortingUtilities.frmInitializing
+        Dim frmReset As New W7MPCL.frmInitializing
         frmReset.Show(Me)
         Application.DoEvents()
         ' These case strings must match the Name of each TabItem in the designer. Renaming a tab

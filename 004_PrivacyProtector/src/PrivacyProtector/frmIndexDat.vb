@@ -18,7 +18,7 @@ Public Class frmIndexDat
         ScanTimer.Enabled = True
 
         Dim strDescription As String = ""
-        SortingUtilities.ShowHelpTip.SetControlToolTip(HelpToolTip, HelpPicture, Windows.Forms.Application.ProductName, strDescription, 12 * 10)
+        W7MPCL.ShowHelpTip.SetControlToolTip(HelpToolTip, HelpPicture, Windows.Forms.Application.ProductName, strDescription, 12 * 10)
     End Sub
 
     Private Sub ScanTimer_Tick(sender As Object, e As EventArgs) Handles ScanTimer.Tick
@@ -26,7 +26,7 @@ Public Class frmIndexDat
         ' finished loading and is showing.
         ScanTimer.Dispose()
 
-        Dim ObjfrmLoading As New SortingUtilities.frmInitializing
+        Dim ObjfrmLoading As New W7MPCL.frmInitializing
         ObjfrmLoading.Show(Me)
         ' The scan runs on the UI thread, so DoEvents lets the loading window paint before the
         ' work blocks.
@@ -114,8 +114,8 @@ Public Class frmIndexDat
             ' A nonzero result means the file could not be deleted now, so deletion is scheduled
             ' for the next reboot instead. An item leaves the list only when one of the two
             ' succeeds.
-            If SortingUtilities.FileOperate.ShellDirectDelete(itmx.Text, False) <> 0 Then
-                If SortingUtilities.RebootToDeleteFile.RebootDelete(itmx.Text) = True Then
+            If W7MPCL.FileOperate.ShellDirectDelete(itmx.Text, False) <> 0 Then
+                If W7MPCL.RebootToDeleteFile.RebootDelete(itmx.Text) = True Then
                     itmx.Remove()
                 End If
             Else
@@ -143,9 +143,9 @@ Public Class frmIndexDat
         Dim regexPath As String = ""
 
         Try
-            Dim splitPath() As String = System.Text.RegularExpressions.Regex.Split(IndexEntriesView.SelectedItems(0).Text, "?")
+            Dim splitPath() As String = System.Text.RegularExpressions.Regex.Split(IndexEntriesView.SelectedItems(0).Text, "//")
 
-            regexPath = splitPath(0) & "?" & splitPath(1).Split("/"c)(0)
+            regexPath = splitPath(0) & "//" & splitPath(1).Split("/"c)(0)
 
             If regexPath <> "" Then
                 Dim url As Process = Process.Start(regexPath)
@@ -341,7 +341,7 @@ Public Class frmIndexDat
 
     Private Sub IndexDatListView_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles IndexDatListView.ColumnClick
         ' sorts listview
-        SortingUtilities.clsListViewItemSorter.sortListView(IndexDatListView, e)
+        W7MPCL.clsListViewItemSorter.sortListView(IndexDatListView, e)
     End Sub
 #End Region
 

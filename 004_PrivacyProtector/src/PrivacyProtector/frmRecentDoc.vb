@@ -1,4 +1,4 @@
-Imports SortingUtilities
+Imports W7MPCL
 
 Namespace PrivacyProtector
 Public Class frmRecentDoc
@@ -37,7 +37,7 @@ Public Class frmRecentDoc
             Try
                 arrPCRecentDoc(0) = IO.Path.GetFileNameWithoutExtension(FileName)
 
-                Dim shortcutProperties As SortingUtilities.Shortcut.ShortcutArguments = SortingUtilities.Shortcut.GetShortcutArgs(FileName)
+                Dim shortcutProperties As W7MPCL.Shortcut.ShortcutArguments = W7MPCL.Shortcut.GetShortcutArgs(FileName)
                 arrPCRecentDoc(1) = shortcutProperties.Path
 
                 ' This is the shortcut file's access time, not the target's.

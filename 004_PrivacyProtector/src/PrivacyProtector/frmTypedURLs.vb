@@ -132,7 +132,7 @@ Public Class frmTypedURLs
     End Sub
 
     Private Sub LVTypedURLs_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles UrlListView.ColumnClick
-        SortingUtilities.clsListViewItemSorter.sortListView(UrlListView, e)
+        W7MPCL.clsListViewItemSorter.sortListView(UrlListView, e)
     End Sub
 
     Private Sub EnableDisableDeleteButtonSelectAll(ByVal itmLVcount As Integer, ByVal itmCLIcount As Integer)
