@@ -9,6 +9,12 @@ Public Class ShowHelpTip
         tip.SetToolTip(control, Wrap(text, width, control.Font))
     End Sub
 
+    ''' <summary>Gives a balloon that has no caption of its own the program's name as its caption.</summary>
+    Public Shared Sub BalloonTip_BalloonDisplaying(ByVal sender As Object, ByVal e As EventArgs)
+        Dim balloon As DevComponents.DotNetBar.BalloonTip = DirectCast(sender, DevComponents.DotNetBar.BalloonTip)
+        If balloon.CaptionText = "" Then balloon.CaptionText = Application.ProductName
+    End Sub
+
     Friend Shared Function Wrap(ByVal text As String, ByVal width As Integer, ByVal font As Font) As String
         Dim lines As New List(Of String)
         For Each paragraph As String In text.Replace(vbCrLf, vbLf).Split(ChrW(10))

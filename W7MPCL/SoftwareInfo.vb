@@ -11,6 +11,8 @@ Public NotInheritable Class SoftwareInfo
 
     ''' <summary>Registry key (under HKEY_CURRENT_USER) where the licence, trial and password are kept.</summary>
     Friend Const LicenceKey As String = "Software\vendor.example\Licence"
+    ''' <summary>Registry key (under HKEY_CURRENT_USER) of the settings the programs share.</summary>
+    Friend Const SettingsKey As String = "Software\vendor.example\Settings"
 
     Public Shared ReadOnly Property ProductVersion As String
         Get

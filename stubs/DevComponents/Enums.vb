@@ -89,6 +89,7 @@ Namespace DevComponents.DotNetBar
     End Enum
 
     Public Enum eTabStripStyle
+        [Default]
         Office2007Document
     End Enum
 End Namespace

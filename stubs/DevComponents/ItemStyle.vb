@@ -3,19 +3,23 @@
 Namespace DevComponents.DotNetBar
     ''' <summary>A colour given directly or as a part of the colour scheme.</summary>
     Public Class ColorEx
-        Public Property Color As Color = Color.Empty
+        Private explicitColor As Color = Drawing.Color.Empty
+
+        ''' <summary>The colour set directly, else that of its scheme part, else Empty.</summary>
+        Public Property Color As Color
+            Get
+                If explicitColor.IsEmpty AndAlso ColorSchemePart <> eColorSchemePart.None Then Return StyleManager.SchemeColor(ColorSchemePart)
+                Return explicitColor
+            End Get
+            Set(ByVal value As Color)
+                explicitColor = value
+            End Set
+        End Property
+
         Public Property ColorSchemePart As eColorSchemePart = eColorSchemePart.None
 
         Public Function Resolve(ByVal fallback As Color) As Color
-            If Not Color.IsEmpty Then Return Color
-            Select Case ColorSchemePart
-                Case eColorSchemePart.PanelBackground, eColorSchemePart.BarBackground : Return SystemColors.Control
-                Case eColorSchemePart.PanelBackground2 : Return SystemColors.ControlLight
-                Case eColorSchemePart.ItemPressedBackground, eColorSchemePart.ItemPressedBackground2 : Return SystemColors.ControlDark
-                Case eColorSchemePart.PanelBorder : Return SystemColors.ControlDark
-                Case eColorSchemePart.PanelText, eColorSchemePart.ItemText : Return SystemColors.ControlText
-            End Select
-            Return fallback
+            Return If(Color.IsEmpty, fallback, Color)
         End Function
     End Class
 

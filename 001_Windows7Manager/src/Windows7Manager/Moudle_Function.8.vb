@@ -210,10 +210,10 @@ Partial Module Moudle_Function
                   Dim regK1 As RegistryKey = Registry.LocalMachine.CreateSubKey(LIKON_REG)
                   ' Writing the default value restores the lock icon; on x64 both registry views
                   ' get the same resource string.
-                  regK1.SetValue("", Resources.shell32_BLOCK_GUI_LOCK_ICON)
+                  regK1.SetValue("", My.Resources.shell32_BLOCK_GUI_LOCK_ICON)
                   If Detect_x86orx64.Detect_x86x64 = "x64" Then
                      Dim regK2 As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Microsoft\Windows\CurrentVersion\Shell Icons")
-                     regK2.SetValue("", Resources.shell32_BLOCK_GUI_LOCK_ICON)
+                     regK2.SetValue("", My.Resources.shell32_BLOCK_GUI_LOCK_ICON)
                   End If
                End If
             Catch ex As Exception

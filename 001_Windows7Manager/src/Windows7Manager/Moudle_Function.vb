@@ -3,6 +3,8 @@ Imports W7MPCL
 
 Namespace Windows7Manager
 Partial Module Moudle_Function
+    Private ObjRK As RegistryKey
+
     Partial Public Class MyClsPersonalSet
         ''' <summary>
         ''' NodeSlot lives under BagMRU, which ResetAllFolders deletes. After a reset this reads as

@@ -383,12 +383,12 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsButton.Click
+    Private Sub ShowOptionsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileMenuItem.Click
         Dim newFrm As New frmOptions
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub OpenReadme(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadmeButton.Click
+    Private Sub OpenReadme(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolsMenuItem.Click
         Try
             Process.Start(Application.StartupPath & StringPool.ReadString(65837))
         Catch ex As Exception
@@ -396,7 +396,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowRegistrationDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterButton.Click
+    Private Sub ShowRegistrationDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
         If ConsoleHost.HelpProvider.IsRegistered Then
             MessageBox.Show(AppInfoHolder.AppInfo.Info.Title & StringPool.ReadString(65856) & W7MPCL.MyClsDetermineRegister.GetRegName, AppInfoHolder.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
@@ -405,7 +405,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
+    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
         Dim newfrm As New frmAbout
         newfrm.ShowDialog()
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class frmMain
 
 #Region "创建还原点"
 
-    Private Sub CreateRestorePointClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestorePointButton.Click
+    Private Sub CreateRestorePointClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         ' The form is disabled while the restore point is created, so a second request cannot
         ' start.
@@ -427,7 +427,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "打开系统目录下的程序"
-    Private Sub OpenSystemFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SystemFolderButton.Click
+    Private Sub OpenSystemFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Process.Start(Environment.SystemDirectory.ToString & StringPool.ReadString(65905))
@@ -443,19 +443,19 @@ Partial Public Class frmMain
         ConsoleHost.HelpProvider.ShowHelpTopic(Me, StringPool.ReadString(65928))
     End Sub
 
-    Private Sub OpenHelpTopicTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicTwoButton.Click
+    Private Sub OpenHelpTopicTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupButton.Click
         ConsoleHost.HelpProvider.ShowHelpTopic(Me, StringPool.ReadString(65957))
     End Sub
 
-    Private Sub OpenHelpTopicThree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicThreeButton.Click
+    Private Sub OpenHelpTopicThree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreButton.Click
         ConsoleHost.HelpProvider.ShowHelpTopic(Me, StringPool.ReadString(65994))
     End Sub
 
-    Private Sub OpenHelpTopicFour(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicFourButton.Click
+    Private Sub OpenHelpTopicFour(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CleanButton.Click
         ConsoleHost.HelpProvider.ShowHelpTopic(Me, StringPool.ReadString(66031))
     End Sub
 
-    Private Sub OpenHelpTopicFive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicFiveButton.Click
+    Private Sub OpenHelpTopicFive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefragButton.Click
         ConsoleHost.HelpProvider.ShowHelpTopic(Me, StringPool.ReadString(66064))
     End Sub
 #End Region

@@ -16,7 +16,7 @@ Public Class frmTry
         ' Maximum must be set before Value, because ProgressBar rejects a Value above Maximum.
         Me.ProgressBar1.Maximum = d
         ' When expired, Timer3 never starts, so Try It stays disabled as set in the designer.
-        If HelpProvider.TimeUsed = "EXPLOSION" Then
+        If ConsoleHost.HelpProvider.TimeUsed = "EXPLOSION" Then
 
 
             Me.LblRemainDay.Text = "Your trial period have been expired!" & Environment.NewLine & "Please contact sales@vendor.example fo more info."
@@ -24,7 +24,7 @@ Public Class frmTry
             Me.Timer2.Enabled = True
         Else
             ' CByte throws unless TimeUsed is a whole number from 0 to 255.
-            Me.ProgressBar1.Value = CByte(HelpProvider.TimeUsed)
+            Me.ProgressBar1.Value = CByte(ConsoleHost.HelpProvider.TimeUsed)
             Me.LblRemainDay.Text = Me.ProgressBar1.Value & " day(s) used in trial version"
             ' The days-used balloon appears only while fewer than 4 days have been used.
             If Me.ProgressBar1.Value < 4 Then

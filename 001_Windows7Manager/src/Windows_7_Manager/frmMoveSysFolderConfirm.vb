@@ -5,7 +5,7 @@ Public Class frmMoveSysFolderConfirm
 	''' This must be set, with an item selected in LivKnownFolder, before the form loads. Load and
 	''' both actions read SelectedItems(0).
 	''' </summary>
-	Public Shared ObjfrmFileFolderSec As frmFileFolderSecurity
+	Public Shared ObjfrmFileFolderSec As frmFileFolderSec
 	Dim ObjMyClsSysSecurity As New MyCls.MyClsSysSecurity
 	Private Sub frmMoveSysFolderConfirm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 		With ObjfrmFileFolderSec

@@ -18,8 +18,8 @@ Public Class frmOptions
         Call InitColorSchemesType()
         ' Setting Checked raises CheckedChanged, which writes the same value straight back to the
         ' config.
-        chkMinToTray.Checked = MyCls.MyClsRegConfig.MinToTray
-        chkDisableStartupLiveUpdate.Checked = MyCls.MyClsRegConfig.DisableStartupLiveUpdate
+        chkMinToTray.Checked = Moudle_Other.MyClsRegConfig.MinToTray
+        chkDisableStartupLiveUpdate.Checked = Moudle_Other.MyClsRegConfig.DisableStartupLiveUpdate
         blnInitFinished = True
     End Sub
 #End Region
@@ -95,9 +95,9 @@ Public Class frmOptions
                 ' The item came from GetNames on the same enum, so parsing it back cannot fail.
                 ColorSchemesType = [Enum].Parse(GetType(DevComponents.DotNetBar.eStyle), StrColorSchemesType)
                 W7MPCL.DotNetBarColorSchemeType.ColorSchemeType = ColorSchemesType
-                frmOptions.ObjfrmMain.StyleManager1.ManagerStyle = ColorSchemesType
-                ' Bar1 follows the style manager only while its style is StyleManagerControlled.
-                frmOptions.ObjfrmMain.Bar1.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+                Moudle_Other.objStyleManager.ManagerStyle = ColorSchemesType
+                ' The main window's title bar takes its colours from the new scheme.
+                frmOptions.ObjfrmMain.DeepTitleColor()
             End If
         End If
     End Sub
@@ -105,17 +105,17 @@ Public Class frmOptions
     Private Sub btnRestoreColorSchemeType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestoreColorSchemeType.Click
         W7MPCL.DotNetBarColorSchemeType.ColorSchemeType = W7MPCL.DotNetBarColorSchemeType.DefaultColorSchemeType
         ' If this changes the selection, SelectedIndexChanged applies the default again and also
-        ' sets Bar1's style.
+        ' recolours the main window's title bar.
         cboColorSchemesType.Text = W7MPCL.DotNetBarColorSchemeType.DefaultColorSchemeType.ToString
-        frmOptions.ObjfrmMain.StyleManager1.ManagerStyle = W7MPCL.DotNetBarColorSchemeType.DefaultColorSchemeType
+        Moudle_Other.objStyleManager.ManagerStyle = W7MPCL.DotNetBarColorSchemeType.DefaultColorSchemeType
     End Sub
 
     Private Sub chkMinNoTray_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMinToTray.CheckedChanged
-        MyCls.MyClsRegConfig.MinToTray = chkMinToTray.Checked
+        Moudle_Other.MyClsRegConfig.MinToTray = chkMinToTray.Checked
     End Sub
 
     Private Sub chkDisableStartupLiveUpdate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDisableStartupLiveUpdate.CheckedChanged
-        MyCls.MyClsRegConfig.DisableStartupLiveUpdate = chkDisableStartupLiveUpdate.Checked
+        Moudle_Other.MyClsRegConfig.DisableStartupLiveUpdate = chkDisableStartupLiveUpdate.Checked
     End Sub
 #End Region
 

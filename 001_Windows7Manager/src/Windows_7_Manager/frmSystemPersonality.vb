@@ -13,6 +13,8 @@ Partial Public Class frmSystemPersonality
     ''' </summary>
     Dim blnInitFinished As Boolean = False
 
+    Private components As System.ComponentModel.IContainer
+
     ''' <summary>
     ''' The controls declared below stay Nothing until InitializeComponent assigns them, so any
     ''' setup that reads or changes a control must come after this call.
