@@ -10,7 +10,8 @@ if [ -n "$missing" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
 dotnet build Suite.sln -nologo -v:q
-runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)
+# The runner runs from beside the programs, so that they start each other from there as they do from bin/.
+cp -n "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/
 # The tests start from a new machine's state: their own home, so their own Mono registry and files.
 home=$(mktemp -d)
-HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono --debug "$runner" tests/bin/Tests.dll -noappdomain -parallel none "$@"
+HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono --debug tests/bin/xunit.console.exe tests/bin/Tests.dll -noappdomain -parallel none "$@"

@@ -165,9 +165,9 @@ Public Class PrivacyProtectorTests
         PumpUntil(Function() CBool(GetField(history, "_Reset")))
         ' WinINet is the Windows host: here the cache can't be read, so every tab loads empty.
         Assert.Empty(history.HistoryList.Items)
-        Assert.Equal(Global.My.Resources.Resources.R7b2adee493de4bd9b49986aca74e2e15 & "0", main.lblInfo.Text)
+        Assert.Equal(HiddenText("R7b2adee493de4bd9b49986aca74e2e15") & "0", main.lblInfo.Text)
         history.MainTabControl.SelectedTab = history.KeywordsTab
-        Assert.Equal(Global.My.Resources.Resources.R15f9eb7441434d308c2128b81fd0d025 & "0", main.lblInfo.Text)
+        Assert.Equal(HiddenText("R15f9eb7441434d308c2128b81fd0d025") & "0", main.lblInfo.Text)
         Assert.True(history.KeywordsPanel.Visible)
         Assert.False(history.HistoryPanel.Visible)
 
@@ -184,6 +184,11 @@ Public Class PrivacyProtectorTests
         CallPrivate(history, "ColumnClick", history.HistoryList, New ColumnClickEventArgs(1))
         Assert.Equal("2026-11-30 10:00:00", history.HistoryList.Items(0).SubItems(1).Text)
     End Sub
+
+    ''' <summary>A text of the program's own resources (My.Resources).</summary>
+    Private Shared Function HiddenText(ByVal name As String) As String
+        Return New Resources.ResourceManager("Resources", GetType(frmMain).Assembly).GetString(name)
+    End Function
 
     Private Shared Function Bytes(ByVal text As String) As Byte()
         Return text.Select(Function(c) CByte(AscW(c))).ToArray()

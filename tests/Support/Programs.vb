@@ -7,6 +7,32 @@ Public Module Programs
         info.EnvironmentVariables("MONO_IOMAP") = "all"
         Return Process.Start(info)
     End Function
+
+    ''' <summary>How many processes run the program (Mono names them after itself, so their command lines tell).</summary>
+    Public Function Running(ByVal program As String) As Integer
+        Return IdsOf(program).Count()
+    End Function
+
+    Public Sub [Stop](ByVal program As String)
+        For Each id As Integer In IdsOf(program)
+            Try
+                Process.GetProcessById(id).Kill()
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+
+    Private Iterator Function IdsOf(ByVal program As String) As IEnumerable(Of Integer)
+        For Each p As Process In Process.GetProcesses()
+            Dim cmdline As String = ""
+            Try
+                cmdline = IO.File.ReadAllText("/proc/" & p.Id & "/cmdline")
+            Catch ex As Exception
+            End Try
+            Dim args() As String = cmdline.Split(ChrW(0))
+            If IO.Path.GetFileName(args(0)).StartsWith("mono") AndAlso args.Any(Function(a) a.EndsWith(program & ".exe")) Then Yield p.Id
+        Next
+    End Function
 End Module
 
 ''' <summary>The licence state the tests begin from: a fresh trial, as on a new machine.</summary>

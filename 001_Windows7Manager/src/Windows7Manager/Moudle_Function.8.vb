@@ -367,7 +367,7 @@ Module Moudle_Other
    Public Sub RunSeparateProgram(ByVal FormName As Form, ByVal FileName As String)
       FormName.Cursor = Cursors.WaitCursor
       Try
-         Process.Start(Application.StartupPath & "\" & FileName)
+         Process.Start(IO.Path.Combine(Application.StartupPath, FileName))
       Catch ex As Exception
          ' The error is shown and not rethrown, so the cursor is always reset below even when the
          ' start fails.

@@ -437,6 +437,12 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "隐私保护"
+    Private Sub btnXPrivacyProtector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersButton.Click
+        RunSeparateProgram(Me, "PrivacyProtector.exe")
+    End Sub
+#End Region
+
 #Region "帮助"
     Private Sub OpenHelpTopicOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistryButton.Click
         Me.RegistryButton.FocusCuesEnabled = True
