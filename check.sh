@@ -12,6 +12,6 @@ fi
 dotnet build Suite.sln -nologo -v:q
 # The runner runs from beside the programs, so that they start each other from there as they do from bin/.
 cp -n "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/
-# The tests start from a new machine's state: their own home, so their own Mono registry and files.
+# The tests start from a new machine's state: their own home and machine registry, so their own files and settings.
 home=$(mktemp -d)
-HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono --debug tests/bin/xunit.console.exe tests/bin/Tests.dll -noappdomain -parallel none "$@"
+HOME=$home MONO_REGISTRY_PATH=$home/registry MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono --debug tests/bin/xunit.console.exe tests/bin/Tests.dll -noappdomain -parallel none "$@"

@@ -59,7 +59,8 @@ Public Module Ui
                                        If Not known.Contains(f) AndAlso f.Visible AndAlso f.Modal Then
                                            known.Add(f)
                                            seen.Add(f.Text & "|" & String.Join("|", AllTexts(f)))
-                                           answer(f)
+                                           Dim target As Form = f
+                                           f.BeginInvoke(New MethodInvoker(Sub() answer(target)))
                                        End If
                                    Next
                                End Sub

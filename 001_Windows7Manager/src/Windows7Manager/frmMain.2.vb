@@ -437,6 +437,13 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "工具"
+    Private Sub btnXCustomSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsButton.Click
+        Dim newFrm As New frmSystemPersonality
+        newFrm.ShowDialog()
+    End Sub
+#End Region
+
 #Region "隐私保护"
     Private Sub btnXPrivacyProtector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersButton.Click
         RunSeparateProgram(Me, "PrivacyProtector.exe")

@@ -36,6 +36,43 @@ Partial Public Class frmSystemPersonality
         MyBase.Dispose(disposing)
     End Sub
 
+#Region "Save and Restore"
+    Private Sub btnSaveCustomize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveCustomize.Click
+        Cursor = Cursors.WaitCursor
+        SaveSystem()
+        SaveExplorer1()
+        SaveExplorer2()
+        SaveStartMenu()
+        SaveDesktop()
+        SaveTaskbar()
+        SaveNotify()
+        Cursor = Cursors.Default
+        publicVarFun.SaveAsk()
+    End Sub
+
+    Private Sub btnRestoreCustomize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestoreCustomize.Click
+        If MessageBox.Show("Are you sure to restore to system default?", My.Application.Info.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        RestoreSystem()
+        RestoreExplorer1()
+        RestoreExplorer2()
+        RestoreStartMenu()
+        RestoreDesktop()
+        RestoreTaskbar()
+        RestoreNotify()
+        btnSaveCustomize_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub CBCB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBCBComputerAdd.Click, CBCBDisableAutoArrange.Click, CBCBDisableNotificationIcon.Click, CBCBRemoveNavPaneItems.Click, CBCBTasksItemsSelected.Click, CBCBTasksNoItemsSelected.Click
+        Try
+            CType(sender, PresentationControls.CheckBoxComboBox).Focus()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+#End Region
+
     ''' <summary>
     ''' With WithEvents, any handler declared with Handles attaches when the field is assigned and
     ''' detaches when it is reassigned or set to Nothing. Friend makes these controls reachable from
