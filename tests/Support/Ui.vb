@@ -13,7 +13,8 @@ Public Module Ui
         Try
             Return method.Invoke(If(TypeOf target Is Type, Nothing, target), args)
         Catch ex As TargetInvocationException
-            Throw ex.InnerException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Throw
         End Try
     End Function
 

@@ -442,6 +442,21 @@ Partial Public Class frmMain
         Dim newFrm As New frmSystemPersonality
         newFrm.ShowDialog()
     End Sub
+
+    Private Sub btnXSystemSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click
+        Dim newFrm As New frmSysSecurity
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXDrivesAndPrograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DriversButton.Click
+        Dim newFrm As New frmSecDrvProgram
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXFilesAndFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartupButton.Click
+        Dim newFrm As New frmFileFolderSec
+        newFrm.ShowDialog()
+    End Sub
 #End Region
 
 #Region "隐私保护"

@@ -254,7 +254,7 @@ Partial Module MyCls
         ''' <summary>
         ''' Getting And Applying Policy Preventing Windows From Accessing Removable Devices
         ''' </summary>
-        Public Property DenyAccessRemovableStorage(ByVal MainKey As RegistryKey, ByVal ClassID As String, ByVal ValueName As String) As Boolean
+        Default Public Property DenyAccessRemovableStorage(ByVal MainKey As RegistryKey, ByVal ClassID As String, ByVal ValueName As String) As Boolean
             Get
                 ' MainKey selects the hive and ClassID the device class subkey under the removable
                 ' storage policy.

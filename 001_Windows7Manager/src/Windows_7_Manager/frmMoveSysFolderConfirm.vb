@@ -7,6 +7,11 @@ Public Class frmMoveSysFolderConfirm
 	''' </summary>
 	Public Shared ObjfrmFileFolderSec As frmFileFolderSec
 	Dim ObjMyClsSysSecurity As New MyCls.MyClsSysSecurity
+
+	Public Sub New()
+		InitializeComponent()
+	End Sub
+
 	Private Sub frmMoveSysFolderConfirm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 		With ObjfrmFileFolderSec
 			picSpecialFolder.Image = OpenFolderIcon
