@@ -68,15 +68,15 @@ Namespace DevComponents.DotNetBar
             MyBase.OnMouseUp(e)
         End Sub
 
-        ''' <summary>Opens the sub-items instead of clicking when the arrow (or, with AutoExpandOnClick, the button) is clicked.</summary>
+        ''' <summary>
+        ''' The arrow opens the sub-items without clicking; with AutoExpandOnClick the button opens
+        ''' them and clicks.
+        ''' </summary>
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
-            Dim expand As Boolean = SubItems.Count > 0 AndAlso (AutoExpandOnClick OrElse clickedOnArrow)
+            Dim onArrow As Boolean = clickedOnArrow
             clickedOnArrow = False
-            If expand Then
-                menu.Show(Me, New Point(0, Height))
-            Else
-                MyBase.OnClick(e)
-            End If
+            If SubItems.Count > 0 AndAlso (AutoExpandOnClick OrElse onArrow) Then menu.Show(Me, New Point(0, Height))
+            If Not (SubItems.Count > 0 AndAlso onArrow) Then MyBase.OnClick(e)
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

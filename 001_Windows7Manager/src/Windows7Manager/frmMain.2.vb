@@ -457,6 +457,26 @@ Partial Public Class frmMain
         Dim newFrm As New frmFileFolderSec
         newFrm.ShowDialog()
     End Sub
+
+    Private Sub btnXOtherSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProcessesButton.Click
+        Dim newFrm As New frmControlPanel
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXSystemRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentyFifthButton.Click
+        Dim newFrm As New frmShadowStorage
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXSystemNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthButton.Click
+        Dim newFrm As New frmNetWork
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXWifiManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
+        Dim newFrm As New frmWiFiManager
+        newFrm.ShowDialog()
+    End Sub
 #End Region
 
 #Region "隐私保护"

@@ -22,7 +22,7 @@ Public Class frmNetWork
 #Region "Network Acelerate"
     Private Sub InitNetworkAcceleration()
         'init network type
-        Dim strNetwordType As String = MyCls.MyClsRegConfig.NetworkType
+        Dim strNetwordType As String = Moudle_Other.MyClsRegConfig.NetworkType
         ' The stored type is matched case-insensitively against each radio's Tag. If nothing
         ' matches, no radio is checked.
         For Each temGrp As Control In grbNetworkType.Controls
@@ -158,7 +158,7 @@ Public Class frmNetWork
             .DisableTaskOffload = chkDisableTaskOffload.Checked
             .DisableAutoTuning = chkDisableAutoTuning.Checked
         End With
-        MyCls.MyClsRegConfig.NetworkType = GetRBChecked
+        Moudle_Other.MyClsRegConfig.NetworkType = GetRBChecked
     End Sub
 
     Private Sub RestoreNetworkAcceleration()
