@@ -19,9 +19,9 @@ Public Class frmBCD
     End Sub
 
     Private Sub ReFreshList()
-        Call ConsoleHost.BootTools.BootManagerService.GetBCDVlue(BootList)
+        Call BCD.objBoot.ReadContentFromBcdEdit(BootList)
         ' The value must lie within the control's Minimum and Maximum, or NumericUpDown throws.
-        TimeoutUpDown.Value = CType(ConsoleHost.BootTools.BootManagerService.current_Second, Decimal)
+        TimeoutUpDown.Value = CType(BCD.objBoot.Timeout, Decimal)
         ' Requires at least one entry after loading; an empty list throws here.
         BootList.Items.Item(0).Selected = True
         BootList.Focus()
@@ -53,7 +53,7 @@ Public Class frmBCD
             SaveDialog.OverwritePrompt = True
             If SaveDialog.ShowDialog = DialogResult.OK Then
                 Dim Disk As String = SaveDialog.FileName
-                If ConsoleHost.BootTools.BootManagerService.Backup(Disk) Then
+                If BCD.objBoot.BackupBoot(Disk) Then
                     Dim Reply As DialogResult
                     Reply = MessageBox.Show("备份操作完成，您想立即打开资源管理器查看备份文件吗?", ConsoleHost.AppInfoHolder.AppInfo.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                     If Reply = DialogResult.Yes Then
@@ -79,7 +79,7 @@ Public Class frmBCD
             OpenDialog.FileName = ""
             If OpenDialog.ShowDialog = DialogResult.OK Then
                 Dim DiskPath As String = OpenDialog.FileName
-                If ConsoleHost.BootTools.BootManagerService.Restore(DiskPath) Then
+                If BCD.objBoot.RestoreBoot(DiskPath) Then
                     BootList.Items.Clear()
                     ' Reloads the list from the restored configuration.
                     frmBCD_Load(Nothing, Nothing)
@@ -182,23 +182,23 @@ Public Class frmBCD
                 End If
                 ' Each entry's current text is written back, so renames made in the list take
                 ' effect here.
-                Call ConsoleHost.BootTools.BootManagerService.change(Item.SubItems(3).Text, Item.Text)
+                Call BCD.objBoot.SetDescription(Item.SubItems(3).Text, Item.Text)
                 Application.DoEvents()
             Next
-            Call ConsoleHost.BootTools.BootManagerService.Display(FLAG)
+            Call BCD.objBoot.SetDisplayOrder(FLAG)
             ' Deletions are deferred until save; the IDs were collected by the delete button.
             For Each DeleteFlag As String In FLagtakeItem
-                ConsoleHost.BootTools.BootManagerService.Delete(DeleteFlag)
+                BCD.objBoot.Delete(DeleteFlag)
             Next
             If PartitionCheck.Checked = True Then
-                ConsoleHost.BootTools.BootManagerService.Default(CurrentDefaultID, PartitionCombo.Text)
+                BCD.objBoot.SetPartition(CurrentDefaultID, PartitionCombo.Text)
             End If
-            ConsoleHost.BootTools.BootManagerService.Timeout(CInt(TimeoutUpDown.Value))
+            BCD.objBoot.SetTimeout(CInt(TimeoutUpDown.Value))
 
             For Each Tobj As ListViewItem In BootList.Items
                 ' Only the item tagged "isDefault" by the ItemCheck handler is made the default.
                 If Tobj.Tag.ToString = "isDefault" Then
-                    ConsoleHost.BootTools.BootManagerService.SetDeFault(Tobj.SubItems(3).Text)
+                    BCD.objBoot.SetDefault(Tobj.SubItems(3).Text)
                 End If
             Next
             System.Threading.Thread.Sleep(2000)
@@ -288,7 +288,7 @@ Public Class frmBCD
 
     Private Sub cboPartition_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartitionCombo.SelectedIndexChanged
         Try
-            Dim Report As String = ConsoleHost.BootTools.BootManagerService.SubstituteLetter(PartitionCombo.Text)
+            Dim Report As String = BCD.objBoot.GetVolumeLabel(PartitionCombo.Text)
             ' An empty report leaves the previous volume description in place.
             If Not Report = "" Then
                 VolumeLabel.Text = "描述：" & Report & "."

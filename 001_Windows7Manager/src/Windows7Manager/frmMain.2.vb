@@ -477,6 +477,16 @@ Partial Public Class frmMain
         Dim newFrm As New frmWiFiManager
         newFrm.ShowDialog()
     End Sub
+
+    Private Sub btnXSystemSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentyThirdButton.Click
+        Dim newFrm As New frmSysSpeed
+        newFrm.ShowDialog()
+    End Sub
+
+    Private Sub btnXBCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentySecondButton.Click
+        Dim newFrm As New frmBCD
+        newFrm.ShowDialog()
+    End Sub
 #End Region
 
 #Region "隐私保护"

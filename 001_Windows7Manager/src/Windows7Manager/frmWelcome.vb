@@ -17,7 +17,7 @@ Public Class frmWelcome
 
     Private Sub frmWelcome_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        If IsExpired Then
+        If IsRegistered Then
             Me.lblUnRegistered.Visible = False
             Me.llBuyNow.Visible = False
             Exit Sub
@@ -35,7 +35,7 @@ Public Class frmWelcome
 
         Me.Cursor = Cursors.WaitCursor
 
-        If CreateSystemRestorePoint() Then
+        If SystemRestore.CreateSystemPoint(My.Application.Info.Title & " " & SoftwareInfo.ProductVersion) Then
             MessageBox.Show(My.Application.Info.Title & " " & SoftwareInfo.ProductVersion & ": System Restore point created successfully.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' On failure, System Properties is offered so the user can turn system restore on and

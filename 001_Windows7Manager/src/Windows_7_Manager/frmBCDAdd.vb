@@ -44,7 +44,7 @@ Public Class frmBCDAdd
             BCD.objBoot.CreateXPEntry(txtCaption.Text, cboPartition.SelectedValue)
         End If
         ' ObjfrmBCD is shared and must be set by the opener before Save is clicked.
-        ObjfrmBCD.btnRefresh_Click(Nothing, Nothing)
+        ObjfrmBCD.btnXRefresh_Click(Nothing, Nothing)
         Me.Close()
     End Sub
 
