@@ -48,6 +48,7 @@ End Class
 ''' </summary>
 Public Class KnownFolder
     Private Const UserShellFolders As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\User Shell Folders"
+    Private Const FolderDescriptions As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions"
     Private ReadOnly id As Guid
 
     Friend Sub New(ByVal id As Guid)
@@ -61,8 +62,10 @@ Public Class KnownFolder
         End Get
     End Property
 
+    ''' <summary>What Windows keeps of the folder: its localized name, "" where it keeps none that can be read.</summary>
     Public Function GetDefinition() As KnownFolderDefinition
-        Return New KnownFolderDefinition()
+        Dim name As String = GetResourceStringFromFile.GetResourceFromIndirectString(MyClsREG_SZ.GetRegValue(Registry.LocalMachine, FolderDescriptions & "\" & ValueName, "LocalizedName", ""))
+        Return New KnownFolderDefinition With {.FriendlyLocalizedName = If(name.StartsWith("@"), "", name)}
     End Function
 
     ''' <summary>Moves the folder to the path (kept as written, with its variables, when DontUnexpand).</summary>

@@ -16,26 +16,6 @@ Partial Module MyCls
             End Set
         End Property
 
-        ''' <summary>Disable NTFS encryption.</summary>
-        Public Property NtfsDisableEncryption() As Boolean
-            Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisableEncryption")
-            End Get
-            Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisableEncryption", value)
-            End Set
-        End Property
-
-        ''' <summary>Disable NTFS compression.</summary>
-        Public Property NtfsDisableCompression() As Boolean
-            Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisableCompression")
-            End Get
-            Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisableCompression", value)
-            End Set
-        End Property
-
         ''' <summary>Disable the Windows-key shortcuts.</summary>
         Public Property NoWinKeys() As Boolean
             Get
@@ -43,26 +23,6 @@ Partial Module MyCls
             End Get
             Set(ByVal value As Boolean)
                 MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoWinKeys", value)
-            End Set
-        End Property
-
-        ''' <summary>Remove Folder Options.</summary>
-        Public Property NoFolderOptions() As Boolean
-            Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoFolderOptions")
-            End Get
-            Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoFolderOptions", value)
-            End Set
-        End Property
-
-        ''' <summary>Remove Explorer's context menus.</summary>
-        Public Property NoViewContextMenu() As Boolean
-            Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewContextMenu")
-            End Get
-            Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewContextMenu", value)
             End Set
         End Property
 
@@ -83,16 +43,6 @@ Partial Module MyCls
             End Get
             Set(ByVal value As Boolean)
                 MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoThemesTab", value)
-            End Set
-        End Property
-
-        ''' <summary>Prevent changing the wallpaper.</summary>
-        Public Property NoChangingWallPaper() As Boolean
-            Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\ActiveDesktop", "NoChangingWallPaper")
-            End Get
-            Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\ActiveDesktop", "NoChangingWallPaper", value)
             End Set
         End Property
 

@@ -49,9 +49,9 @@ Partial Public Class frmSysSecurity
             ''  Disable Windows System Restore's Configure function
             chkDisableConfig.Checked = .DisableConfig
             '' chkNtfsDisableEncryption
-            chkNtfsDisableEncryption.Checked = .NtfsDisableEncryption
+            chkNtfsDisableEncryption.Checked = ObjFunctionSysSecurity.NtfsDisableEncryption
             '' chkNtfsDisableCompression
-            chkNtfsDisableCompression.Checked = .NtfsDisableCompression
+            chkNtfsDisableCompression.Checked = ObjFunctionSysSecurity.NtfsDisableCompression
             ''  No Windows Key
             chkNoWinKeys.Checked = .NoWinKeys
             ''  No low-risk file types are saved to Attachment Manager
@@ -70,17 +70,17 @@ Partial Public Class frmSysSecurity
             Catch ex As Exception
             End Try
             ''  My computer no folder options
-            chkNoFolderOptions.Checked = .NoFolderOptions
+            chkNoFolderOptions.Checked = ObjFunctionPersonalSet.NoFolderOptions
             '' No show all hidden file
             chkNoShowAllHiddenFile.Checked = .NoShowAllHiddenFile
             '' No view context menu
-            chkNoViewContextMenu.Checked = .NoViewContextMenu
+            chkNoViewContextMenu.Checked = ObjFunctionPersonalSet.NoViewContextMenu
             ''  No security tab
             chkNoSecurityTab.Checked = .NoSecurityTab
             ''  No Themes Tab
             chkNoThemesTab.Checked = .NoThemesTab
             ''  No changing wall paper
-            chkNoChangingWallPaper.Checked = .NoChangingWallPaper
+            chkNoChangingWallPaper.Checked = ObjMyClsPersonalSet.NoChangingWallPaper
             '' No Display Appearance Style page 
             chkNoDispAppearancePage.Checked = .NoDispAppearancePage
             ''  No changing sound scheme 
@@ -112,9 +112,9 @@ Partial Public Class frmSysSecurity
             ''  Disable Windows System Restore's Configure function
             .DisableConfig = chkDisableConfig.Checked
             '' chkNtfsDisableEncryption
-            .NtfsDisableEncryption = chkNtfsDisableEncryption.Checked
+            ObjFunctionSysSecurity.NtfsDisableEncryption = chkNtfsDisableEncryption.Checked
             '' chkNtfsDisableCompression
-            .NtfsDisableCompression = chkNtfsDisableCompression.Checked
+            ObjFunctionSysSecurity.NtfsDisableCompression = chkNtfsDisableCompression.Checked
             ''  No Windows Key
             .NoWinKeys = chkNoWinKeys.Checked
             ''  No low-risk file types are saved to Attachment Manager
@@ -125,17 +125,17 @@ Partial Public Class frmSysSecurity
             End If
 
             ''  My computer no folder options
-            .NoFolderOptions = chkNoFolderOptions.Checked
+            ObjFunctionPersonalSet.NoFolderOptions = chkNoFolderOptions.Checked
             '' No show all hidden file
             .NoShowAllHiddenFile = chkNoShowAllHiddenFile.Checked
             '' No view context menu
-            .NoViewContextMenu = chkNoViewContextMenu.Checked
+            ObjFunctionPersonalSet.NoViewContextMenu = chkNoViewContextMenu.Checked
             ''  No security tab
             .NoSecurityTab = chkNoSecurityTab.Checked
             ''  No Themes Tab
             .NoThemesTab = chkNoThemesTab.Checked
             ''  No changing wall paper
-            .NoChangingWallPaper = chkNoChangingWallPaper.Checked
+            ObjMyClsPersonalSet.NoChangingWallPaper = chkNoChangingWallPaper.Checked
             '' No Display Appearance Style page 
             .NoDispAppearancePage = chkNoDispAppearancePage.Checked
             ''  No changing sound scheme 

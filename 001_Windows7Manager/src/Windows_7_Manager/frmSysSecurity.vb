@@ -9,6 +9,9 @@ Partial Public Class frmSysSecurity
     ''' form's whole lifetime.
     ''' </summary>
     Dim ObjMyClsSysSecurity As New MyCls.MyClsSysSecurity
+    Dim ObjMyClsPersonalSet As New MyCls.MyClsPersonalSet
+    Dim ObjFunctionPersonalSet As New Moudle_Function.MyClsPersonalSet
+    Dim ObjFunctionSysSecurity As New Moudle_Function.MyClsSysSecurity
     ''' <summary>
     ''' This field is shared by every method of the form and holds nothing until a method assigns
     ''' it. Dispose above touches only components, so whichever code opens a key into this field
