@@ -108,6 +108,15 @@ Public Class StartTests
         Assert.Equal(SoftwareInfo.ProductVersion, main.TitleLabel.Text)
         Assert.EndsWith(If(Environment.Is64BitOperatingSystem, "#64969", "#64984"), main.StatusLabelItem.Text)
         Assert.True(main.InfoLabel.Visible, "the unregistered label shows in the trial")
+
+        ' The update helper starts on a worker; the refresh button comes back on the form's own thread.
+        PumpUntil(Function() main.RefreshButton.Enabled AndAlso Not main.LoadWorker.IsBusy)
+        main.RefreshButton.Enabled = False
+        Dim enabledOn As Integer = 0
+        AddHandler main.RefreshButton.EnabledChanged, Sub() enabledOn = Threading.Thread.CurrentThread.ManagedThreadId
+        main.ScanWorker.RunWorkerAsync()
+        PumpUntil(Function() main.RefreshButton.Enabled)
+        Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, enabledOn)
         main.Dispose()
 
         Dim again As frmMain = MainWindow.Open(asked)

@@ -229,7 +229,7 @@ Partial Public Class frmMain
 #Region "验证注册码"
 
     ''' <summary>
-    ''' The helper is started without waiting for it. LoadWorker is then chained from here.
+    ''' The helper is started without waiting for it. LoadWorker is then chained, on the form's thread, when this work completes.
     ''' </summary>
     Private Sub RunHelperProcess(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ScanWorker.DoWork
         Try
@@ -240,6 +240,9 @@ Partial Public Class frmMain
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub HelperProcessStarted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ScanWorker.RunWorkerCompleted
         Me.RefreshButton.Enabled = True
         Application.DoEvents()
         LoadWorker.RunWorkerAsync()
