@@ -85,6 +85,15 @@ Public Module Ui
                End Sub
     End Function
 
+    ''' <summary>Answers a modal window with the first of the given buttons that it has; closes it when it has none.</summary>
+    Public Function PressAny(ByVal ParamArray buttons() As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim texts As List(Of String) = AllControls(f).Select(Function(c) c.Text.Replace("&", "")).ToList()
+                   Dim button As String = buttons.FirstOrDefault(Function(b) texts.Contains(b))
+                   If button Is Nothing Then f.Close() Else Press(button)(f)
+               End Sub
+    End Function
+
     Public Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c

@@ -19,6 +19,12 @@ Public Module MainWindow
                               splash.Show()
                               PumpUntil(Function() Application.OpenForms.OfType(Of frmMain)().Any(Function(f) f.Visible))
                           End Sub, Press("No"))
-        Return Application.OpenForms.OfType(Of frmMain)().Last()
+        Return Loaded(Application.OpenForms.OfType(Of frmMain)().Last())
+    End Function
+
+    ''' <summary>Load ends by starting the update helper and the licence check on workers: waits for both.</summary>
+    Public Function Loaded(ByVal main As frmMain) As frmMain
+        PumpUntil(Function() main.RefreshButton.Enabled AndAlso Not main.LoadWorker.IsBusy)
+        Return main
     End Function
 End Module

@@ -21,14 +21,6 @@ Public Class SecurityTests
         Next
     End Sub
 
-    Private Shared Function Answer(ByVal ParamArray buttons() As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim texts As List(Of String) = AllControls(f).Select(Function(c) c.Text.Replace("&", "")).ToList()
-                   Dim button As String = buttons.FirstOrDefault(Function(b) texts.Contains(b))
-                   If button Is Nothing Then f.Close() Else Press(button)(f)
-               End Sub
-    End Function
-
     <Fact>
     Public Sub SystemSecurity_TabsFillFromTheRegistry_SaveWritesThem_RestorePutsTheDefaultsBack()
         ' Its logon tab reads the lockout threshold from "net accounts", a Windows program that is
@@ -49,16 +41,16 @@ Public Class SecurityTests
         Assert.True(security.txtDefaultPassword.Enabled)
         security.txtDefaultUserName.Text = "bob"
         security.txtDefaultPassword.Text = "secret"
-        Answering(Sub() CallPrivate(security, "BtnSaveSysSecurity_Click", Nothing, EventArgs.Empty), Answer("No"))
+        Answering(Sub() CallPrivate(security, "BtnSaveSysSecurity_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Assert.True(New MyCls.MyClsSysSecurity().NoWinKeys)
         Assert.Equal("caps", New MyCls.MyClsSysSecurity().DisableSysKeys)
         Assert.Equal("1", Registry.LocalMachine.OpenSubKey(Winlogon).GetValue("AutoAdminLogon"))
         Assert.Equal("bob", Registry.LocalMachine.OpenSubKey(Winlogon).GetValue("DefaultUserName"))
-        Assert.Contains("The logon password: secret", Assert.Single(Answering(Sub() CallPrivate(security, "btnViewPWD_Click", Nothing, EventArgs.Empty), Answer("OK"))))
+        Assert.Contains("The logon password: secret", Assert.Single(Answering(Sub() CallPrivate(security, "btnViewPWD_Click", Nothing, EventArgs.Empty), PressAny("OK"))))
 
         ' Restore's save also re-enables the Administrator account through "net user", another
         ' Windows program; the steps before it are saved.
-        Assert.Throws(Of IO.FileNotFoundException)(Sub() Answering(Sub() CallPrivate(security, "BtnRestoreSysSecurity_Click", Nothing, EventArgs.Empty), Answer("Yes", "OK")))
+        Assert.Throws(Of IO.FileNotFoundException)(Sub() Answering(Sub() CallPrivate(security, "BtnRestoreSysSecurity_Click", Nothing, EventArgs.Empty), PressAny("Yes", "OK")))
         Assert.False(security.chkDisableTaskMgr.Checked)
         Assert.False(New MyCls.MyClsSysSecurity().DisableTaskMgr)
         security.Dispose()
@@ -98,20 +90,20 @@ Public Class SecurityTests
         screen.TSMICurrentUser.PerformClick()
         screen.CMSUser.Close()
         Assert.Equal("Yes", driveC.SubItems(2).Text)
-        Answering(Sub() CallPrivate(screen, "btnApply_Click", Nothing, EventArgs.Empty), Answer("No"))
+        Answering(Sub() CallPrivate(screen, "btnApply_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Assert.Equal(4, Registry.CurrentUser.OpenSubKey(ExplorerPolicies).GetValue("NoDrives"))
 
         screen.chkCDDVD.Checked = True
         DirectCast(screen.cbcbCDDVD.CheckBoxItems("Current User - Deny Reading"), CheckBox).Checked = True
-        Answering(Sub() CallPrivate(screen, "btnSaveRemovableStorage_Click", Nothing, EventArgs.Empty), Answer("OK"))
+        Answering(Sub() CallPrivate(screen, "btnSaveRemovableStorage_Click", Nothing, EventArgs.Empty), PressAny("OK"))
         Dim cdDvd As String = "Software\Policies\Microsoft\Windows\RemovableStorageDevices\{53f56308-b6bf-11d0-94f2-00a0c91efb8b}"
         Assert.True(MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, cdDvd, "Deny_Read"))
-        Answering(Sub() CallPrivate(screen, "btnRestoreRemovableStorage_Click", Nothing, EventArgs.Empty), Answer("Yes", "OK"))
+        Answering(Sub() CallPrivate(screen, "btnRestoreRemovableStorage_Click", Nothing, EventArgs.Empty), PressAny("Yes", "OK"))
         Assert.False(MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, cdDvd, "Deny_Read"))
 
         screen.livRestrictExe.Items.Add(New ListViewItem({"game.exe", "game.exe"}))
         screen.livRestrictExe.Items.Add(New ListViewItem({"chat.exe", "chat.exe"}))
-        Answering(Sub() CallPrivate(screen, "btnSaveRestrictExe_Click", Nothing, EventArgs.Empty), Answer("OK"))
+        Answering(Sub() CallPrivate(screen, "btnSaveRestrictExe_Click", Nothing, EventArgs.Empty), PressAny("OK"))
         Dim again As New frmSecDrvProgram
         again.Show()
         Assert.Equal({"chat.exe", "game.exe"}, again.livRestrictExe.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
@@ -121,7 +113,7 @@ Public Class SecurityTests
         Assert.Single(again.livRestrictExe.Items)
 
         Call New MyCls.MyClsSysSecurity().AddCanRunLivItem(again.livRunExe, "/apps/editor.exe")
-        Answering(Sub() CallPrivate(again, "btnSaveRunExe_Click", Nothing, EventArgs.Empty), Answer("No"))
+        Answering(Sub() CallPrivate(again, "btnSaveRunExe_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Dim allowed As RegistryKey = Registry.CurrentUser.OpenSubKey(ExplorerPolicies & "\RestrictRun")
         Assert.Equal({"Windows7Manager.exe", "editor.exe"}, allowed.GetValueNames().OrderBy(Function(n) n).Select(Function(n) CStr(allowed.GetValue(n))))
         again.Dispose()
@@ -133,7 +125,7 @@ Public Class SecurityTests
         Registry.LocalMachine.CreateSubKey(Ifeo & "\harmless.exe").SetValue("Debugger", "ntsd -d")
         Dim screen As New frmSecDrvProgram
         screen.Show()
-        Answering(Sub() CallPrivate(screen, "btnRefreshImageFile_Click", Nothing, EventArgs.Empty), Answer("OK"))
+        Answering(Sub() CallPrivate(screen, "btnRefreshImageFile_Click", Nothing, EventArgs.Empty), PressAny("OK"))
         Assert.Equal({"evil.exe"}, screen.livImageFile.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         Assert.True(screen.livImageFile.Items(0).Checked)
 
@@ -146,7 +138,7 @@ Public Class SecurityTests
                   End Sub)
         Assert.Equal({"blocked.exe", "evil.exe"}, screen.livImageFile.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
 
-        Answering(Sub() CallPrivate(screen, "btnDelete_Click", Nothing, EventArgs.Empty), Answer("Yes"))
+        Answering(Sub() CallPrivate(screen, "btnDelete_Click", Nothing, EventArgs.Empty), PressAny("Yes"))
         Assert.Empty(screen.livImageFile.Items)
         Assert.Null(Registry.LocalMachine.OpenSubKey(Ifeo & "\evil.exe"))
         Assert.NotNull(Registry.LocalMachine.OpenSubKey(Ifeo & "\harmless.exe"))
@@ -178,7 +170,7 @@ Public Class SecurityTests
         Dim shown As List(Of String) = Answering(Sub() CallPrivate(screen, "btnChange_Click", Nothing, EventArgs.Empty),
                                                  Sub(f)
                                                      If TypeOf f IsNot frmMoveSysFolderConfirm Then
-                                                         Answer("Yes", "OK")(f)
+                                                         PressAny("Yes", "OK")(f)
                                                          Return
                                                      End If
                                                      Dim confirm As frmMoveSysFolderConfirm = DirectCast(f, frmMoveSysFolderConfirm)

@@ -57,7 +57,7 @@ Public Class StartTests
         Assert.True(trial.IsDisposed)
         Assert.Single(asked)
         Assert.Empty(Application.OpenForms.OfType(Of frmSplash)())
-        Assert.True(Application.OpenForms.OfType(Of frmMain)().Single().Visible)
+        Assert.True(Loaded(Application.OpenForms.OfType(Of frmMain)().Single()).Visible)
     End Sub
 
     <Fact>
@@ -110,12 +110,11 @@ Public Class StartTests
         Assert.True(main.InfoLabel.Visible, "the unregistered label shows in the trial")
 
         ' The update helper starts on a worker; the refresh button comes back on the form's own thread.
-        PumpUntil(Function() main.RefreshButton.Enabled AndAlso Not main.LoadWorker.IsBusy)
         main.RefreshButton.Enabled = False
         Dim enabledOn As Integer = 0
         AddHandler main.RefreshButton.EnabledChanged, Sub() enabledOn = Threading.Thread.CurrentThread.ManagedThreadId
         main.ScanWorker.RunWorkerAsync()
-        PumpUntil(Function() main.RefreshButton.Enabled)
+        Loaded(main)
         Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, enabledOn)
         main.Dispose()
 

@@ -24,14 +24,6 @@ Public Class SystemToolsTests
         Next
     End Sub
 
-    Private Shared Function Press(ByVal ParamArray buttons() As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim texts As List(Of String) = AllControls(f).Select(Function(c) c.Text.Replace("&", "")).ToList()
-                   Dim button As String = buttons.FirstOrDefault(Function(b) texts.Contains(b))
-                   If button Is Nothing Then f.Close() Else Ui.Press(button)(f)
-               End Sub
-    End Function
-
     Private Shared Function Row(ByVal list As ListView, ByVal key As String) As ListViewItem
         Return list.Items.Cast(Of ListViewItem)().SingleOrDefault(Function(i) String.Equals(i.SubItems(1).Text, key, StringComparison.OrdinalIgnoreCase))
     End Function
@@ -45,28 +37,28 @@ Public Class SystemToolsTests
         Dim panel As New frmControlPanel
         panel.Show()
         For Each add As ToolStripMenuItem In {panel.TSMIAdvancedUserAccounts, panel.TSMILocalGroupPolicyEditor, panel.TMSIRegEditor}
-            Assert.Contains("Added successfully!", Assert.Single(Answering(Sub() add.PerformClick(), Press("OK"))))
+            Assert.Contains("Added successfully!", Assert.Single(Answering(Sub() add.PerformClick(), PressAny("OK"))))
         Next
         Assert.Equal({"Advanced User Accounts", "Local Group Policy Editor", "Registry Editor"}, panel.livControlPanel.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
 
         Row(panel.livControlPanel, RegEditor).Selected = True
         Assert.Equal("Hide", panel.btnHide.Text)
-        Answering(Sub() panel.btnHide.PerformClick(), Press("OK"))
+        Answering(Sub() panel.btnHide.PerformClick(), PressAny("OK"))
         Dim hidden As ListViewItem = Row(panel.livControlPanel, "-" & RegEditor)
         Assert.Equal(Color.Red, hidden.BackColor)
         Assert.NotNull(Registry.LocalMachine.OpenSubKey(NameSpaceKey & "\-" & RegEditor))
         hidden.Selected = True
         Assert.Equal("Unhide", panel.btnHide.Text)
-        Answering(Sub() panel.btnHide.PerformClick(), Press("OK"))
+        Answering(Sub() panel.btnHide.PerformClick(), PressAny("OK"))
         Assert.NotNull(Row(panel.livControlPanel, RegEditor))
 
         Row(panel.livControlPanel, RegEditor).Selected = True
-        Answering(Sub() panel.btnDelete.PerformClick(), Press("Yes"))
+        Answering(Sub() panel.btnDelete.PerformClick(), PressAny("Yes"))
         Assert.Null(Row(panel.livControlPanel, RegEditor))
         Assert.Null(Registry.LocalMachine.OpenSubKey(NameSpaceKey & "\" & RegEditor))
 
         panel.chkNoControlPanel.Checked = True
-        Answering(Sub() CallPrivate(panel, "chkNoControlPanel_CheckedChanged", Nothing, EventArgs.Empty), Press("OK"))
+        Answering(Sub() CallPrivate(panel, "chkNoControlPanel_CheckedChanged", Nothing, EventArgs.Empty), PressAny("OK"))
         Assert.False(panel.livControlPanel.Enabled)
         Assert.True(New ControlPanel.ControlPanelManager().NoControlPanel)
     End Sub
@@ -84,7 +76,7 @@ Public Class SystemToolsTests
         restore.chkRPGlobalInterval.Checked = True
         Assert.True(restore.nudRPGlobalInterval.Enabled AndAlso restore.btnSRPropertyOK.Enabled)
         restore.nudRPGlobalInterval.Value = 7
-        Answering(Sub() restore.btnSRPropertyOK.PerformClick(), Press("OK", "确定"))
+        Answering(Sub() restore.btnSRPropertyOK.PerformClick(), PressAny("OK", "确定"))
         Dim policy As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Policies\Microsoft\Windows NT\SystemRestore")
         Assert.Equal(7 * 86400, policy.GetValue("SRPoliciesPeriod"))
 
@@ -96,7 +88,7 @@ Public Class SystemToolsTests
         restore.TrackBar1.Value = 0
         CallPrivate(restore, "TrackBar1_Scroll", Nothing, EventArgs.Empty)
         Assert.Contains("无限制", restore.lblFreePercentTip.Text)
-        Assert.Single(Answering(Sub() CallPrivate(restore, "btnDelete_Click", Nothing, EventArgs.Empty), Press("OK", "确定")))
+        Assert.Single(Answering(Sub() CallPrivate(restore, "btnDelete_Click", Nothing, EventArgs.Empty), PressAny("OK", "确定")))
     End Sub
 
     <Fact>
@@ -114,7 +106,7 @@ Public Class SystemToolsTests
         network.radLimitNetworkThrottlingIndex.Checked = True
         Assert.True(network.nudNetworkThrottlingIndex.Enabled)
 
-        Answering(Sub() CallPrivate(network, "btnSaveNetwork_Click", Nothing, EventArgs.Empty), Press("No"))
+        Answering(Sub() CallPrivate(network, "btnSaveNetwork_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Assert.Equal(64, Registry.LocalMachine.OpenSubKey(TcpipParameters).GetValue("DefaultTTL"))
         Assert.Equal(576, Registry.LocalMachine.OpenSubKey(TcpipParameters & "\Interfaces").GetValue("MTU"))
         Assert.Equal(CStr(network.radISDN.Tag), Moudle_Other.MyClsRegConfig.NetworkType)
@@ -124,7 +116,7 @@ Public Class SystemToolsTests
         Assert.True(again.radISDN.Checked)
         Assert.Equal(576D, again.nudMTU.Value)
 
-        Answering(Sub() CallPrivate(again, "btnRestoreNetwork_Click", Nothing, EventArgs.Empty), Press("Yes", "No"))
+        Answering(Sub() CallPrivate(again, "btnRestoreNetwork_Click", Nothing, EventArgs.Empty), PressAny("Yes", "No"))
         Assert.Equal(32, Registry.LocalMachine.OpenSubKey(TcpipParameters).GetValue("DefaultTTL"))
         Assert.Equal(1500, Registry.LocalMachine.OpenSubKey(TcpipParameters & "\Interfaces").GetValue("MTU"))
         network.Dispose()
@@ -160,7 +152,7 @@ Public Class SystemToolsTests
         CallPrivate(wifi, "ConnectManually", Nothing, EventArgs.Empty)
         Assert.Contains("wlan set profileparameter name=Office interface=Wi-Fi connectionmode=manual", netsh.Calls)
         wifi.livWiFiProfilesManager.Items(1).Selected = True
-        Answering(Sub() CallPrivate(wifi, "DeleteProfile", Nothing, EventArgs.Empty), Press("Yes"))
+        Answering(Sub() CallPrivate(wifi, "DeleteProfile", Nothing, EventArgs.Empty), PressAny("Yes"))
         Assert.Contains("wlan delete profile name=Office interface=Wi-Fi", netsh.Calls)
     End Sub
 
