@@ -1,9 +1,10 @@
 #!/bin/sh
-# Installs what is missing, builds every project, and runs the tests under Mono and Xvfb.
+# Installs what is missing, builds every project, and runs the tests under Mono and Xvfb
+# (xdotool answers a message that a started program shows).
 set -e
 cd "$(dirname "$0")"
 packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-management4.0-cil
- libmono-system-serviceprocess4.0-cil libmono-system-xml-linq4.0-cil libmono-system-runtime4.0-cil xvfb xauth"
+ libmono-system-serviceprocess4.0-cil libmono-system-xml-linq4.0-cil libmono-system-runtime4.0-cil xvfb xauth xdotool"
 missing=""
 for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"; done
 if [ -n "$missing" ]; then

@@ -11,11 +11,13 @@ Public Class PrivacyProtectorTests
     Private ReadOnly main As New frmMain
 
     Public Sub New()
+        Licence.StartFreshTrial()
         main.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Dispose()
+        Licence.StartFreshTrial()
     End Sub
 
     Private Function Panel(Of T As Form)(ByVal page As TabPage) As T
@@ -37,6 +39,23 @@ Public Class PrivacyProtectorTests
         Assert.NotNull(Panel(Of frmIndexDat)(main.IndexDatPage))
         Assert.NotNull(Panel(Of frmRecentDoc)(main.RecentDocPage))
         Assert.NotNull(Panel(Of frmTypedURLs)(main.TypedURLsPage))
+    End Sub
+
+    <Fact>
+    Public Sub Start_EndsAfterItsMessage_WhenTheTrialHasExpired()
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(Licence.Key)
+            key.SetValue("FirstRun", Date.Today.AddDays(-20).ToString("yyyy-MM-dd"))
+        End Using
+        main.Hide()
+        Pump()
+        Using program As Process = Programs.Start(Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "PrivacyProtector.exe"), "")
+            Assert.False(program.WaitForExit(5000), "the message waits for its answer")
+            ' OK, pressed on the only window of that name that shows: the program's message.
+            Process.Start("xdotool", "search --onlyvisible --name ""Privacy Protector"" windowfocus key Return").WaitForExit()
+            Dim ended As Boolean = program.WaitForExit(10000)
+            If Not ended Then program.Kill()
+            Assert.True(ended, "the program ends after its message")
+        End Using
     End Sub
 
     <Fact>
@@ -79,40 +98,46 @@ Public Class PrivacyProtectorTests
         Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
         Dim cache As String = Path.Combine(home, "Cache", "Content.IE5", "index.dat")
         Dim history As String = Path.Combine(home, ".config", "History", "History.IE5", "INDEX.DAT")
-        Directory.CreateDirectory(Path.GetDirectoryName(cache))
-        Directory.CreateDirectory(Path.GetDirectoryName(history))
+        Dim cookies As String = Path.Combine(home, ".config", "Cookies", "index.dat")
+        For Each file As String In {cache, history, cookies}
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+        Next
         File.WriteAllBytes(cache, Bytes(ChrW(255) & "http://www.Example.com/page?q=1" & ChrW(255) & "http://www.example.com/page%20x" & ChrW(255) & "http" & ChrW(255)))
-        File.WriteAllBytes(history, Bytes(ChrW(255) & "Cookie:user@shop.example/" & ChrW(255) & "Cookie:" & ChrW(255)))
+        File.WriteAllBytes(history, Bytes(ChrW(255) & "Visited: user@http://www.example.org/news" & ChrW(255)))
+        File.WriteAllBytes(cookies, Bytes(ChrW(255) & "Cookie:user@shop.example/" & ChrW(255) & "Cookie:" & ChrW(255)))
 
         main.Pages.SelectedTab = main.IndexDatPage
         Dim indexDat As frmIndexDat = Panel(Of frmIndexDat)(main.IndexDatPage)
         PumpUntil(Function() If(main.LabelItem13.Text, "").StartsWith("Index.Dat File(s)"))
-        Assert.Equal("Index.Dat File(s) (2)", main.LabelItem13.Text)
+        Assert.Equal("Index.Dat File(s) (3)", main.LabelItem13.Text)
         Dim files As List(Of ListViewItem) = indexDat.IndexDatListView.Items.Cast(Of ListViewItem)().ToList()
-        Assert.Equal({cache, history}.OrderBy(Function(f) f), files.Select(Function(i) i.Text).OrderBy(Function(f) f))
+        Assert.Equal({cache, history, cookies}.OrderBy(Function(f) f), files.Select(Function(i) i.Text).OrderBy(Function(f) f))
         Assert.True(files.All(Function(i) i.Checked))
 
-        Dim cacheItem As ListViewItem = files.Single(Function(i) i.Text = cache)
-        cacheItem.Selected = True
-        Assert.Equal({"http://www.example.com/page"}, indexDat.IndexEntriesView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        ' Each kind of file is read by its own scan: cache and history for addresses, cookies for Cookie: entries.
+        Dim entries As Func(Of String, IEnumerable(Of String)) = Function(file)
+                                                                     files.ForEach(Sub(i) i.Selected = i.Text = file)
+                                                                     Return indexDat.IndexEntriesView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
+                                                                 End Function
+        Assert.Equal({"http://www.example.org/news"}, entries(history))
+        Assert.Equal({"http://www.example.com/page"}, entries(cache))
         indexDat.IndexEntriesView.Items(0).Selected = True
         Assert.True(indexDat.OpenIndexDatButton.Enabled AndAlso indexDat.OpenMainButton.Enabled)
-
-        cacheItem.Selected = False
-        files.Single(Function(i) i.Text = history).Selected = True
-        Assert.Equal({"cookie:user@shop.example/"}, indexDat.IndexEntriesView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({"cookie:user@shop.example/"}, entries(cookies))
         indexDat.IndexEntriesView.Items(0).Selected = True
         Assert.False(indexDat.OpenIndexDatButton.Enabled OrElse indexDat.OpenMainButton.Enabled)
 
         indexDat.SelectAllCheckBox.Checked = False
         Assert.False(indexDat.DeleteButton.Enabled)
+        Dim cacheItem As ListViewItem = files.Single(Function(i) i.Text = cache)
         cacheItem.Checked = True
         Dim shown As List(Of String) = Answering(Sub() indexDat.DeleteButton.PerformClick(), Sub(f) Press(If(f.Text.Contains("?") OrElse AllControls(f).Any(Function(c) c.Text = "Yes"), "Yes", "OK"))(f))
         Assert.Equal(2, shown.Count)
         Assert.False(File.Exists(cache))
         Assert.True(File.Exists(history))
-        Assert.Equal({history}, indexDat.IndexDatListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({history, cookies}.OrderBy(Function(f) f), indexDat.IndexDatListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(f) f))
         File.Delete(history)
+        File.Delete(cookies)
     End Sub
 
     <Fact>

@@ -202,7 +202,7 @@ Public Class frmIndexDat
                 IndexEntriesView.Items.Clear()
                 Dim ShortHistoryList As SortedList
 
-                If IndexDatListView.SelectedItems(0).Text.ToLower.Contains("history") Then
+                If IndexDatListView.SelectedItems(0).Text.ToLower.Contains("cookie") Then
                     ShortHistoryList = GetIndexDatHistoryList(IndexDatListView.SelectedItems(0).Text, False)
                 Else
                     ShortHistoryList = GetIndexDatHistoryList(IndexDatListView.SelectedItems(0).Text, True)

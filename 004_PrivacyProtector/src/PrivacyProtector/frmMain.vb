@@ -1,3 +1,4 @@
+Imports W7MPCL
 Namespace PrivacyProtector
 ''' <summary>
 ''' The main window: one page for each of the four panels, each with the status line the panel
@@ -5,6 +6,11 @@ Namespace PrivacyProtector
 ''' </summary>
 Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' End stops the process at once, as in the suite's other main windows.
+        If (Not DetectWindowsVersion.WindowsVersionOK) OrElse InstanceRunning.InstanceRunning OrElse (Not RegisterPWDOK.RegisteredAndPasswordOK(Me)) Then
+            End
+        End If
+
         frmHistory.ObjfrmMain = Me
         frmIndexDat.ObjfrmMain = Me
         frmRecentDoc.ObjfrmMain = Me
@@ -17,11 +23,13 @@ Public Class frmMain
 
     Private Sub ShowPanel(ByVal panel As Form, ByVal page As TabPage)
         panel.TopLevel = False
-        panel.Dock = DockStyle.Fill
         page.Controls.Add(panel)
+        ' Shown before it is docked, so that it lays itself out at its designed size and its
+        ' anchored controls keep their places when it then takes the page's room.
+        panel.Show()
+        panel.Dock = DockStyle.Fill
         ' First in the page's controls, so it fills what the status line leaves.
         panel.BringToFront()
-        panel.Show()
     End Sub
 End Class
 End Namespace
