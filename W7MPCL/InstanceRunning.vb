@@ -3,7 +3,15 @@ Public NotInheritable Class InstanceRunning
     Public Shared Function InstanceRunning() As Boolean
         Dim current As Process = Process.GetCurrentProcess()
         For Each other As Process In Process.GetProcesses()
-            If other.Id <> current.Id AndAlso (other.ProcessName = current.ProcessName OrElse HostedAssembly(other.Id) = current.ProcessName) Then Return True
+            If other.Id = current.Id Then Continue For
+            Dim name As String
+            Try
+                name = other.ProcessName
+            Catch ex As InvalidOperationException
+                ' The process ended after the list was taken: it is no other instance.
+                Continue For
+            End Try
+            If name = current.ProcessName OrElse HostedAssembly(other.Id) = current.ProcessName Then Return True
         Next
         Return False
     End Function

@@ -1,5 +1,5 @@
 ' Stand-in for the DevComponents DotNetBar reflection controls: a label and a picture with a
-' background style (the reflection itself is not drawn).
+' background style (the reflection itself is not drawn). The label shows its text without its markup tags.
 Namespace DevComponents.DotNetBar
     Public Class ElementStyle
         Public Property [Class] As String = ""
@@ -12,6 +12,15 @@ Namespace DevComponents.DotNetBar.Controls
         Inherits Label
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle
+
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = System.Text.RegularExpressions.Regex.Replace(value, "<[^>]*>", "")
+            End Set
+        End Property
     End Class
 
     Public Class ReflectionImage

@@ -7,13 +7,17 @@ Namespace ServiceControllerExtended
     Public Class ServiceControllerEx
         Inherits ServiceProcess.ServiceController
 
+        ' Kept here, for Mono's ServiceController can't give its ServiceName back.
+        Private ReadOnly name As String
+
         Public Sub New(ByVal serviceName As String)
             MyBase.New(serviceName)
+            name = serviceName
         End Sub
 
         Private ReadOnly Property KeyPath As String
             Get
-                Return "SYSTEM\CurrentControlSet\Services\" & ServiceName
+                Return "SYSTEM\CurrentControlSet\Services\" & name
             End Get
         End Property
 

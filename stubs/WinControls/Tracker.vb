@@ -1,5 +1,6 @@
 ' Stand-in for the WinControls.Tracker history graph control: it keeps the values it is given and
-' draws them as a line, scaled between LowerRange and UpperRange.
+' draws them as a green line on a grid, scaled between LowerRange and UpperRange (ForeColor is the
+' control's text colour, not the line's).
 Namespace WinControls
     Public Class Tracker
         Inherits Control
@@ -9,7 +10,6 @@ Namespace WinControls
 
         Public Sub New()
             DoubleBuffered = True
-            ForeColor = Color.Lime
         End Sub
 
         Public Property LowerRange As Integer = 0
@@ -31,7 +31,7 @@ Namespace WinControls
             MyBase.OnPaint(e)
             e.Graphics.Clear(BackColor)
             Dim span As Integer = Math.Max(1, UpperRange - LowerRange)
-            Using gridPen As New Pen(Color.DarkGreen), linePen As New Pen(ForeColor, 2)
+            Using gridPen As New Pen(Color.DarkGreen), linePen As New Pen(Color.Lime, 2)
                 For y As Integer = 0 To Height Step 12
                     e.Graphics.DrawLine(gridPen, 0, y, Width, y)
                 Next

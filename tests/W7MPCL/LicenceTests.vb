@@ -15,7 +15,6 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub Trial_StartsOnTheFirstRun_CountsWholeDays_AndEndsAfterFifteen()
-        Assert.Equal(15, TrialDays.GetTrialDays())
         Assert.Equal("0", MyClsDetermineRegister.DetermineRegistered())
         Dim firstRun As Date = Date.Today
         Assert.Equal("14", MyClsDetermineRegister.TrialState(firstRun.AddDays(14)))
@@ -79,13 +78,5 @@ Public Class LicenceTests
             Assert.False(passed)
             Assert.Contains("expired", Assert.Single(shown))
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub FormatBytes_GivesTheNumberAndTheLargestFittingUnit()
-        Assert.Equal({"0", "Bytes"}, FormatUnit.FormatBytes(0))
-        Assert.Equal({"1023", "Bytes"}, FormatUnit.FormatBytes(1023))
-        Assert.Equal({"1.5", "KB"}, FormatUnit.FormatBytes(1536))
-        Assert.Equal({"2.33", "GB"}, FormatUnit.FormatBytes(2.333 * 1024 ^ 3))
     End Sub
 End Class

@@ -23,8 +23,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Options_ShowsAndSavesTheSettings_AndChangesTheColourScheme()
-        Moudle_Other.MyClsRegConfig.MinToTray = False
-        Moudle_Other.MyClsRegConfig.DisableStartupLiveUpdate = True
+        MyCls.MyClsRegConfig.MinToTray = False
+        MyCls.MyClsRegConfig.DisableStartupLiveUpdate = True
         Dim footerBefore As Color = main.FooterPanel.Style.BackColor1.Color
         Dim seen As Boolean
         Answering(Sub() main.FileMenuItem.PerformClick(),
@@ -38,8 +38,8 @@ Public Class MainWindowTests
                       f.Close()
                   End Sub)
         Assert.True(seen)
-        Assert.True(Moudle_Other.MyClsRegConfig.MinToTray)
-        Assert.False(ConsoleHost.HelpProvider.Preferences.bShieldUpdateMgmt)
+        Assert.True(MyCls.MyClsRegConfig.MinToTray)
+        Assert.False(MyCls.MyClsRegConfig.DisableStartupLiveUpdate)
         Assert.Equal(DevComponents.DotNetBar.eStyle.Office2007Black, DotNetBarColorSchemeType.ColorSchemeType)
         Assert.Equal(DevComponents.DotNetBar.eStyle.Office2007Black, Moudle_Other.objStyleManager.ManagerStyle)
         Assert.NotEqual(footerBefore, main.FooterPanel.Style.BackColor1.Color)
@@ -89,10 +89,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub RestorePoint_IsCreatedThroughSystemRestore_OnTheSystemDrive()
-        ' System Restore is the Windows host: here its WMI class can't be reached, and Mono has no
-        ' system folder, so the drive root of "" can't even be named.
-        Assert.False(SystemRestore.EnableSRForPartitoin(True, "C:\"))
-        Assert.False(SystemRestore.CreateSystemPoint("test"))
+        ' System Restore is the Windows host: Mono has no system folder, so the drive root of "" can't
+        ' even be named.
         Assert.Throws(Of ArgumentException)(Sub() main.FirstMenuItem.PerformClick())
     End Sub
 

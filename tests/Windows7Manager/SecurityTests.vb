@@ -27,12 +27,14 @@ Public Class SecurityTests
         ' not here, so the screen's Load stops there; the other tabs are filled as Load fills them.
         Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System").SetValue("DisableTaskMgr", 1, RegistryValueKind.DWord)
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System").SetValue("EnableLUA", 0, RegistryValueKind.DWord)
+        Registry.LocalMachine.CreateSubKey("System\CurrentControlSet\Control\Boptimization").SetValue("IgnoreShiftOveride", 1, RegistryValueKind.DWord)
         Dim security As New frmSysSecurity
         For Each init As String In {"InitSysSecurity", "IninSystemComponent", "InitUAC", "InitErrorReportUpdates"}
             CallPrivate(security, init)
         Next
         Assert.True(security.chkDisableTaskMgr.Checked)
         Assert.True(security.chkDisableUAC.Checked)
+        Assert.True(security.chkIgnoreShiftOveride.Checked, "skipping Startup Programs is disabled")
         Assert.False(security.grbUAC.Enabled)
         security.chkNoWinKeys.Checked = True
         security.chkDisableSystemKeys.Checked = True
@@ -43,6 +45,7 @@ Public Class SecurityTests
         security.txtDefaultPassword.Text = "secret"
         Answering(Sub() CallPrivate(security, "BtnSaveSysSecurity_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Assert.True(New MyCls.MyClsSysSecurity().NoWinKeys)
+        Assert.True(New Moudle_Function.MyClsSysSecurity().IgnoreShiftOveride)
         Assert.Equal("caps", New MyCls.MyClsSysSecurity().DisableSysKeys)
         Assert.Equal("1", Registry.LocalMachine.OpenSubKey(Winlogon).GetValue("AutoAdminLogon"))
         Assert.Equal("bob", Registry.LocalMachine.OpenSubKey(Winlogon).GetValue("DefaultUserName"))

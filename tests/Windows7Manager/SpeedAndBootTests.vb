@@ -8,6 +8,7 @@ Public Class SpeedAndBootTests
 
     Private Const Desktop As String = "Control Panel\Desktop"
     Private Const CrashControl As String = "SYSTEM\CurrentControlSet\Control\CrashControl"
+    Private Const SearchService As String = "SYSTEM\CurrentControlSet\Services\WSearch"
 
     Public Sub New()
         Licence.StartFreshTrial()
@@ -43,8 +44,11 @@ Public Class SpeedAndBootTests
 
     <Fact>
     Public Sub Save_WritesEveryTab_AndRestoreAsksThenPutsTheDefaultsBack()
+        Registry.LocalMachine.CreateSubKey(SearchService).SetValue("Start", 4, RegistryValueKind.DWord)
         Dim screen As New frmSysSpeed
         screen.Show()
+        Assert.True(screen.chkWindowsSearchServiceDisable.Checked, "the Search Indexer is disabled")
+        screen.chkWindowsSearchServiceDisable.Checked = False
         screen.chkDisableAutoReboot.Checked = True
         screen.tbHungAppTime.Value = 4
         screen.chkEnablePrefetcher.Checked = True
@@ -53,6 +57,7 @@ Public Class SpeedAndBootTests
         Assert.True(speed.DisableAutoReboot)
         Assert.Equal("2000", speed.HungAppTimeout)
         Assert.Equal(0, speed.EnablePrefetcher)
+        Assert.Equal(2, Registry.LocalMachine.OpenSubKey(SearchService).GetValue("Start"))
 
         Answering(Sub() screen.btnDefault.PerformClick(), Press("No"))
         Assert.True(speed.DisableAutoReboot)
@@ -120,7 +125,7 @@ Public Class SpeedAndBootTests
         Assert.Equal("Test entry|E:\Windows\system32\winload.exe|Other Boot|{new}|False", Texts(boot.BootList).Last())
 
         boot.BootList.Items(2).Selected = True
-        Answering(Sub() boot.DeleteButton.PerformClick(), Press("Yes"))
+        Assert.Contains("确定要删除" & ChrW(&H201C) & "Test entry" & ChrW(&H201D) & "吗", Assert.Single(Answering(Sub() boot.DeleteButton.PerformClick(), Press("Yes"))))
         boot.BootList.Items(1).Checked = True
         boot.BootList.Items(0).Text = "Seven"
         boot.BootList.SelectedItems.Clear()

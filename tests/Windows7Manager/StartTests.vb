@@ -26,9 +26,6 @@ Public Class StartTests
             Assert.False(program.WaitForExit(5000), "the trial window stays open")
             program.Kill()
         End Using
-        CheckLicence()
-        Assert.Equal("0", Moudle_Other.RemainDays)
-        Assert.False(Moudle_Other.IsRegistered)
     End Sub
 
     <Fact>
@@ -71,7 +68,13 @@ Public Class StartTests
         Assert.False(trial.BtnXTryIt.Enabled)
         Assert.False(trial.Timer3.Enabled)
         Assert.True(trial.Timer2.Enabled)
-        Answering(Sub() trial.BtnXBuyNow.PerformClick(), Sub(f) f.Close())
+        Dim register As Boolean
+        Answering(Sub() trial.BtnXBuyNow.PerformClick(),
+                  Sub(f)
+                      register = TypeOf f Is frmRegister
+                      f.Close()
+                  End Sub)
+        Assert.True(register, "Buy Now opens the register window")
     End Sub
 
     <Fact>

@@ -72,6 +72,7 @@ Public Class SystemToolsTests
         restore.Show()
         ' Shadow storage and restore points come from WMI, which has none here.
         Assert.Empty(restore.cboDrives.Items)
+        Assert.False(restore.GBShadowCopy.Enabled)
         Assert.Empty(restore.LVSRP.Items)
         restore.chkRPGlobalInterval.Checked = True
         Assert.True(restore.nudRPGlobalInterval.Enabled AndAlso restore.btnSRPropertyOK.Enabled)
@@ -93,11 +94,19 @@ Public Class SystemToolsTests
 
     <Fact>
     Public Sub Network_PresetsFillTheValues_SaveWritesThem_RestorePutsTheDefaultsBack()
-        ' Its share list comes from WMI (Win32_Share), which Mono lacks, so the screen's Load
-        ' stops there; the acceleration and tweak tabs are filled as Load fills them.
+        Dim main As frmMain = MainWindow.Open()
+        main.MainTabControl.SelectedTab = main.SecondTabItem
+        Dim shares As Integer = -1
+        Assert.Single(Answering(Sub() main.SixthButton.PerformClick(),
+                                Sub(f)
+                                    shares = DirectCast(f, frmNetWork).livShareList.Items.Count
+                                    f.Close()
+                                End Sub))
+        ' The share list comes from WMI (Win32_Share), which finds no share here.
+        Assert.Equal(0, shares)
+
         Dim network As New frmNetWork
-        CallPrivate(network, "InitNetworkAcceleration")
-        CallPrivate(network, "InitNetworkTweak")
+        network.Show()
         network.radISDN.Checked = True
         CallPrivate(network, "radT1_Click", network.radISDN, EventArgs.Empty)
         Assert.Equal(576D, network.nudMTU.Value)
@@ -105,14 +114,17 @@ Public Class SystemToolsTests
         Assert.True(network.chkSackOpts.Checked)
         network.radLimitNetworkThrottlingIndex.Checked = True
         Assert.True(network.nudNetworkThrottlingIndex.Enabled)
+        network.chkMaxIdleTime.Checked = True
+        network.CBMaxIdleTime.SelectedIndex = network.CBMaxIdleTime.FindStringExact("2 hours")
 
         Answering(Sub() CallPrivate(network, "btnSaveNetwork_Click", Nothing, EventArgs.Empty), PressAny("No"))
         Assert.Equal(64, Registry.LocalMachine.OpenSubKey(TcpipParameters).GetValue("DefaultTTL"))
         Assert.Equal(576, Registry.LocalMachine.OpenSubKey(TcpipParameters & "\Interfaces").GetValue("MTU"))
-        Assert.Equal(CStr(network.radISDN.Tag), Moudle_Other.MyClsRegConfig.NetworkType)
+        Assert.Equal(7200000, Registry.LocalMachine.OpenSubKey("SOFTWARE\Policies\Microsoft\Windows NT\Terminal Services").GetValue("MaxIdleTime"))
+        Assert.Equal(CStr(network.radISDN.Tag), MyCls.MyClsRegConfig.NetworkType)
 
         Dim again As New frmNetWork
-        CallPrivate(again, "InitNetworkAcceleration")
+        again.Show()
         Assert.True(again.radISDN.Checked)
         Assert.Equal(576D, again.nudMTU.Value)
 
@@ -124,7 +136,7 @@ Public Class SystemToolsTests
     End Sub
 
     <Fact>
-    Public Sub WiFi_ListsTheAdaptersProfilesFromNetsh_MovesDeletesConnects_AndShowsDetails()
+    Public Sub WiFi_ListsTheAdaptersProfilesFromNetsh_MovesDeletesConnects()
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.SecondTabItem
         Assert.Single(Answering(Sub() main.SecondButton.PerformClick(), Sub(f) f.Close()))

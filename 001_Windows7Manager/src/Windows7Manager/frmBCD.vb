@@ -150,7 +150,7 @@ Public Class frmBCD
 
     Private Sub btnXDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton.Click
         Try
-            If MessageBox.Show("确定要删除“" & BootList.SelectedItems(0).Text & "”吗？一旦保存将不可还原！", ConsoleHost.AppInfoHolder.AppInfo.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
+            If MessageBox.Show("确定要删除" & ChrW(&H201C) & BootList.SelectedItems(0).Text & ChrW(&H201D) & "吗？一旦保存将不可还原！", ConsoleHost.AppInfoHolder.AppInfo.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
                 ' The ID is recorded before the item leaves the list, because it is needed at save
                 ' time.
                 FLagtakeItem.Add(BootList.SelectedItems(0).SubItems(3).Text)

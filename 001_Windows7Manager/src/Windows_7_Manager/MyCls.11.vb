@@ -266,18 +266,31 @@ Partial Module MyCls
         ''' </summary>
         Public Property DisableSysKeys() As String
             Get
-                Dim map As Byte() = TryCast(Registry.LocalMachine.OpenSubKey(KeyboardLayout)?.GetValue("Scancode Map"), Byte())
-                If map Is Nothing Then Return ""
-                If map.SequenceEqual(ScancodeMap(&HE05B, &HE05C)) Then Return "win"
-                If map.SequenceEqual(ScancodeMap(&H3A)) Then Return "caps"
-                Return ""
+                Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey(KeyboardLayout)
+                If key Is Nothing Then
+                    Return ""
+                End If
+                Dim map As Byte() = TryCast(key.GetValue("Scancode Map"), Byte())
+                key.Close()
+                If map Is Nothing Then
+                    Return ""
+                ElseIf BitConverter.ToString(map) = BitConverter.ToString(ScancodeMap(&HE05B, &HE05C)) Then
+                    Return "win"
+                ElseIf BitConverter.ToString(map) = BitConverter.ToString(ScancodeMap(&H3A)) Then
+                    Return "caps"
+                Else
+                    Return ""
+                End If
             End Get
             Set(ByVal value As String)
                 Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(KeyboardLayout)
                     Select Case value
-                        Case "win" : key.SetValue("Scancode Map", ScancodeMap(&HE05B, &HE05C), RegistryValueKind.Binary)
-                        Case "caps" : key.SetValue("Scancode Map", ScancodeMap(&H3A), RegistryValueKind.Binary)
-                        Case Else : key.DeleteValue("Scancode Map", False)
+                        Case "win"
+                            key.SetValue("Scancode Map", ScancodeMap(&HE05B, &HE05C), RegistryValueKind.Binary)
+                        Case "caps"
+                            key.SetValue("Scancode Map", ScancodeMap(&H3A), RegistryValueKind.Binary)
+                        Case Else
+                            key.DeleteValue("Scancode Map", False)
                     End Select
                 End Using
             End Set

@@ -22,7 +22,7 @@ Public Class frmNetWork
 #Region "Network Acelerate"
     Private Sub InitNetworkAcceleration()
         'init network type
-        Dim strNetwordType As String = Moudle_Other.MyClsRegConfig.NetworkType
+        Dim strNetwordType As String = MyCls.MyClsRegConfig.NetworkType
         ' The stored type is matched case-insensitively against each radio's Tag. If nothing
         ' matches, no radio is checked.
         For Each temGrp As Control In grbNetworkType.Controls
@@ -158,7 +158,7 @@ Public Class frmNetWork
             .DisableTaskOffload = chkDisableTaskOffload.Checked
             .DisableAutoTuning = chkDisableAutoTuning.Checked
         End With
-        Moudle_Other.MyClsRegConfig.NetworkType = GetRBChecked
+        MyCls.MyClsRegConfig.NetworkType = GetRBChecked
     End Sub
 
     Private Sub RestoreNetworkAcceleration()
@@ -196,11 +196,11 @@ Public Class frmNetWork
                 tem.Add("15 minutes#-#900000")
                 tem.Add("30 minutes#-#1800000")
                 tem.Add("1 hour#-#3600000")
-                tem.Add("2 hours#-#72000000")
+                tem.Add("2 hours#-#7200000")
                 tem.Add("3 hours#-#10800000")
                 tem.Add("6 hours#-#21600000")
                 tem.Add("6 hours#-#21600000")
-                tem.Add("8 hours#-#28000000")
+                tem.Add("8 hours#-#28800000")
                 tem.Add("12 hours#-#43200000")
                 tem.Add("16 hours#-#57600000")
                 tem.Add("18 hours#-#64800000")
@@ -227,11 +227,11 @@ Public Class frmNetWork
                 tem.Add("15 minutes#-#900000")
                 tem.Add("30 minutes#-#1800000")
                 tem.Add("1 hour#-#3600000")
-                tem.Add("2 hours#-#72000000")
+                tem.Add("2 hours#-#7200000")
                 tem.Add("3 hours#-#10800000")
                 tem.Add("6 hours#-#21600000")
                 tem.Add("6 hours#-#21600000")
-                tem.Add("8 hours#-#28000000")
+                tem.Add("8 hours#-#28800000")
                 tem.Add("12 hours#-#43200000")
                 tem.Add("16 hours#-#57600000")
                 tem.Add("18 hours#-#64800000")

@@ -18,8 +18,8 @@ Public Class frmOptions
         Call InitColorSchemesType()
         ' Setting Checked raises CheckedChanged, which writes the same value straight back to the
         ' config.
-        chkMinToTray.Checked = Moudle_Other.MyClsRegConfig.MinToTray
-        chkDisableStartupLiveUpdate.Checked = Moudle_Other.MyClsRegConfig.DisableStartupLiveUpdate
+        chkMinToTray.Checked = MyCls.MyClsRegConfig.MinToTray
+        chkDisableStartupLiveUpdate.Checked = MyCls.MyClsRegConfig.DisableStartupLiveUpdate
         blnInitFinished = True
     End Sub
 #End Region
@@ -111,11 +111,11 @@ Public Class frmOptions
     End Sub
 
     Private Sub chkMinNoTray_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMinToTray.CheckedChanged
-        Moudle_Other.MyClsRegConfig.MinToTray = chkMinToTray.Checked
+        MyCls.MyClsRegConfig.MinToTray = chkMinToTray.Checked
     End Sub
 
     Private Sub chkDisableStartupLiveUpdate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDisableStartupLiveUpdate.CheckedChanged
-        Moudle_Other.MyClsRegConfig.DisableStartupLiveUpdate = chkDisableStartupLiveUpdate.Checked
+        MyCls.MyClsRegConfig.DisableStartupLiveUpdate = chkDisableStartupLiveUpdate.Checked
     End Sub
 #End Region
 

@@ -45,7 +45,7 @@ Partial Public Class frmSysSecurity
             '' Disable CMD feature
             chkDisableCMDAndBAT.Checked = .DisableCMDAndBAT
             ''  Ignore the "shift" key to auto-login as Administrator
-            chkIgnoreShiftOveride.Checked = .IgnoreShiftOverride
+            chkIgnoreShiftOveride.Checked = ObjFunctionSysSecurity.IgnoreShiftOveride
             ''  Disable Windows System Restore's Configure function
             chkDisableConfig.Checked = .DisableConfig
             '' chkNtfsDisableEncryption
@@ -108,7 +108,7 @@ Partial Public Class frmSysSecurity
             '' Disable CMD feature
             .DisableCMDAndBAT = chkDisableCMDAndBAT.Checked
             ''  Ignore the "shift" key to auto-login as Administrator
-            .IgnoreShiftOverride = chkIgnoreShiftOveride.Checked
+            ObjFunctionSysSecurity.IgnoreShiftOveride = chkIgnoreShiftOveride.Checked
             ''  Disable Windows System Restore's Configure function
             .DisableConfig = chkDisableConfig.Checked
             '' chkNtfsDisableEncryption
