@@ -410,10 +410,10 @@ namespace Windows7Manager
                     oComp.StartInfo.FileName = BcdeditFile;
                     oComp.StartInfo.Arguments = "/import \"" + BackupFileName + "\"";
                     oComp.Start();
-                    oComp.WaitForExit(ProcessWaitMS);
-                    // Returns true whenever the process starts. The outcome of the import itself
-                    // is not checked.
-                    return true;
+                    bool exited = oComp.WaitForExit(ProcessWaitMS);
+                    // Returns true only when the import finished within the wait and bcdedit
+                    // reported success.
+                    return exited && oComp.ExitCode == 0;
                 }
                 catch (Exception ex)
                 {
