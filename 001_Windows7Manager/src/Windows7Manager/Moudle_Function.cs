@@ -765,11 +765,10 @@ namespace Windows7Manager
                         }
                         else
                         {
-                            // Clearing removes the whole Installer policy key, not just
-                            // DisableMSI, so any other values kept there go too. The false
-                            // argument makes a missing key a no-op, but a key that still has
-                            // subkeys makes this throw, and the catch below absorbs it.
-                            Registry.LocalMachine.DeleteSubKey(@"SOFTWARE\Policies\Microsoft\Windows\Installer", false);
+                            // Clearing removes only the DisableMSI value, so other values kept
+                            // in the Installer policy key stay. A missing key makes OpenSubKey
+                            // return null and the call throw, and the catch below absorbs it.
+                            Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Policies\Microsoft\Windows\Installer", true).DeleteValue("DisableMSI", false);
                         }
                     }
                     catch (Exception localException)
