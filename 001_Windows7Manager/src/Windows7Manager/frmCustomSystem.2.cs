@@ -320,15 +320,15 @@ namespace Windows7Manager
             var Value = nudWheelScrollLines.Value;
             if (Value == 0)
             {
-                cboWheelScrollLines.Text = "Disable";
+                cboWheelScrollLines.SelectedValue = "Disable";
             }
             else if (Value == -1)
             {
-                cboWheelScrollLines.Text = "One Page";
+                cboWheelScrollLines.SelectedValue = "OnePage";
             }
             else
             {
-                cboWheelScrollLines.Text = "Scroll Lines";
+                cboWheelScrollLines.SelectedValue = "ScrollLines";
             }
         }
 
