@@ -36,9 +36,9 @@ namespace Windows7Manager
             CBFolderType.SelectedValue = "";
             chkDisableAutoArrange.Checked = true;
             cmbAutoArrange.SelectedValue = "No";
-            // This changes Enabled rather than Checked, so the border combo box's own enabled
-            // state follows chkThumbnailBorder's current Checked value.
-            chkThumbnailBorder.Enabled = true;
+            // This sets Checked, so the border combo box is enabled through
+            // chkThumbnailBorder's handler.
+            chkThumbnailBorder.Checked = true;
             CBThumbnailBorder.SelectedValue = "2";
             chkNoStrCmpLogical.Checked = false;
         }
@@ -508,11 +508,11 @@ namespace Windows7Manager
                         // livStartMenu_ItemChecked. A non-numeric text throws, and nothing in this
                         // method catches it, so the rows after it are not saved.
                         int num = Conversions.ToInteger(listViewItem.SubItems[1].Text);
-                        // -1 is written only when column 3 is "0", and then as 1. When column 3
+                        // -1 is written only when column 3 is "1", and then as 1. When column 3
                         // holds anything else the row is skipped and its value is left as it was.
                         if (num == -1)
                         {
-                            if (CompareString(listViewItem.SubItems[3].Text, "0", false) != 0)
+                            if (CompareString(listViewItem.SubItems[3].Text, "1", false) != 0)
                                 continue;
                             ObjMyClsPersonalSet.set_SMItemValue(listViewItem.Tag.ToString(), 1);
                         }
@@ -619,6 +619,7 @@ namespace Windows7Manager
             // Unchecking the panel's boxes happens before the specific boxes below are set to
             // checked again, so they end up checked. Putting this line later would clear them.
             SetCheckbox.UncheckAllCheckbox(this.panStartMenu, false);
+            cbOpenRealLocation.Checked = true;
             trkbarMenuShowTime.Value = 4;
             chkStart_MinMFU.Checked = true;
             nudStart_MinMFU.Value = 10m;
