@@ -370,7 +370,15 @@ namespace Windows7Manager
 			{
 				if (global::System.Windows.Forms.MessageBox.Show("Есть autorun.inf файл на Вашем " + DriveLetter + " разделе, удалить это?", global::Windows7Manager.My.MyProject.Application.Info.Title, global::System.Windows.Forms.MessageBoxButtons.YesNo, global::System.Windows.Forms.MessageBoxIcon.Question) == global::System.Windows.Forms.DialogResult.Yes)
 				{
-					global::System.IO.File.Delete(DriveLetter + ":\\Autorun.inf");
+					try
+					{
+						global::System.IO.File.Delete(DriveLetter + ":\\Autorun.inf");
+					}
+					catch (global::System.Exception)
+					{
+						global::System.Windows.Forms.MessageBox.Show("Невозможно иммунизировать раздел диска!", global::Windows7Manager.My.MyProject.Application.Info.Title, global::System.Windows.Forms.MessageBoxButtons.OK, global::System.Windows.Forms.MessageBoxIcon.Asterisk);
+						return;
+					}
 				}
 				else
 				{
