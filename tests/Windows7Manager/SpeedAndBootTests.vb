@@ -104,7 +104,7 @@ Public Class SpeedAndBootTests
     End Sub
 
     <Fact>
-    Public Sub BootManager_ListsTheEntries_AddsRenamesMovesDeletes_AndSavesThemWithOneDefault()
+    Public Sub BootManager_ListsTheEntries_AddsRenamesMovesDeletes_SavesThemWithOneDefault_AndRestoresABackup()
         Dim bcdedit As New FakeBcdedit()
         SetField(BCD.objBoot, "BcdeditFile", bcdedit.Program)
         Dim boot As New frmBCD
@@ -140,6 +140,12 @@ Public Class SpeedAndBootTests
         For Each saved As String In {"/set {current} Description Seven", "/displayorder {a1},{current}", "/delete {new}", "/timeout 5", "/default {a1}"}
             Assert.Contains(saved, bcdedit.Calls)
         Next
+
+        ' Restore is reported as done only when bcdedit imports the backup.
+        Dim backup As String = IO.Path.GetTempFileName()
+        Assert.False(BCD.objBoot.RestoreBoot(backup), "an empty file is no backup")
+        IO.File.WriteAllText(backup, "store")
+        Assert.True(BCD.objBoot.RestoreBoot(backup))
     End Sub
 
     Private Shared Function Texts(ByVal list As ListView) As IEnumerable(Of String)
@@ -148,7 +154,8 @@ Public Class SpeedAndBootTests
 
     ''' <summary>
     ''' A stand-in, for the tests only, of the Windows bcdedit program: it prints the boot manager
-    ''' and two loaders in bcdedit's text, adds a loader on /create, and writes down each call.
+    ''' and two loaders in bcdedit's text, adds a loader on /create, imports only a non-empty
+    ''' file, and writes down each call.
     ''' </summary>
     Private Class FakeBcdedit
         Public ReadOnly Program As String
@@ -173,6 +180,7 @@ Public Class SpeedAndBootTests
                 "'') cat '" & store & "' ;;" & vbLf &
                 "/create) printf 'Windows Boot Loader\n-------------------\nidentifier              {new}\ndevice                  partition=E:\npath                    \\Windows\\system32\\winload.exe\ndescription             %s\n\n' ""$3"" >> '" & store & "'" & vbLf &
                 "  echo 'The entry {new} was successfully created.' ;;" & vbLf &
+                "/import) [ -s ""$2"" ] ;;" & vbLf &
                 "esac" & vbLf)
             Process.Start("chmod", "+x " & Program).WaitForExit()
         End Sub

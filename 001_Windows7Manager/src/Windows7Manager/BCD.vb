@@ -359,9 +359,8 @@ Module BCD
                 p.StartInfo.FileName = BcdeditFile
                 p.StartInfo.Arguments = "/import """ & Replace(BackupFileName, """", "") & """"
                 p.Start()
-                p.WaitForExit(ProcessWaitMS)
-                ' Returns True whenever bcdedit could be started, whatever its result.
-                Return True
+                ' Returns True only when bcdedit finished within the wait and reported success.
+                Return p.WaitForExit(ProcessWaitMS) AndAlso p.ExitCode = 0
             Catch ex As Exception
                 Return False
             End Try

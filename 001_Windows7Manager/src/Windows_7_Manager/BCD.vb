@@ -330,10 +330,8 @@ Module BCD
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/import " & ControlChars.Quote & BackupFileName & ControlChars.Quote
                 Output.Start()
-                Output.WaitForExit(ProcessWaitMS)
-                ' True means bcdedit was started and waited for. The import result itself is not
-                ' read.
-                Return True
+                ' True only when bcdedit finished within the wait and reported success.
+                Return Output.WaitForExit(ProcessWaitMS) AndAlso Output.ExitCode = 0
             Catch ex As Exception
 
             End Try
