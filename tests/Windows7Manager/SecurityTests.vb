@@ -9,6 +9,7 @@ Public Class SecurityTests
 
     Private Const ExplorerPolicies As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
     Private Const Winlogon As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon"
+    Private Const InstallerPolicies As String = "SOFTWARE\Policies\Microsoft\Windows\Installer"
     Private Const Ifeo As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Image File Execution Options"
 
     Public Sub New()
@@ -28,6 +29,9 @@ Public Class SecurityTests
         Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System").SetValue("DisableTaskMgr", 1, RegistryValueKind.DWord)
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System").SetValue("EnableLUA", 0, RegistryValueKind.DWord)
         Registry.LocalMachine.CreateSubKey("System\CurrentControlSet\Control\Boptimization").SetValue("IgnoreShiftOveride", 1, RegistryValueKind.DWord)
+        Dim installer As RegistryKey = Registry.LocalMachine.CreateSubKey(InstallerPolicies)
+        installer.SetValue("DisableMSI", 2, RegistryValueKind.DWord)
+        installer.SetValue("DisableRollback", 1, RegistryValueKind.DWord)
         Dim security As New frmSysSecurity
         For Each init As String In {"InitSysSecurity", "IninSystemComponent", "InitUAC", "InitErrorReportUpdates"}
             CallPrivate(security, init)
@@ -36,6 +40,8 @@ Public Class SecurityTests
         Assert.True(security.chkDisableUAC.Checked)
         Assert.True(security.chkIgnoreShiftOveride.Checked, "skipping Startup Programs is disabled")
         Assert.False(security.grbUAC.Enabled)
+        Assert.True(security.chkDisableMSI.Checked)
+        security.chkDisableMSI.Checked = False
         security.chkNoWinKeys.Checked = True
         security.chkDisableSystemKeys.Checked = True
         security.cboDisableSystemKeys.SelectedValue = "caps"
@@ -44,6 +50,8 @@ Public Class SecurityTests
         security.txtDefaultUserName.Text = "bob"
         security.txtDefaultPassword.Text = "secret"
         Answering(Sub() CallPrivate(security, "BtnSaveSysSecurity_Click", Nothing, EventArgs.Empty), PressAny("No"))
+        ' Allowing Windows Installer again takes only its own value out of the policy key.
+        Assert.Equal({"DisableRollback"}, Registry.LocalMachine.OpenSubKey(InstallerPolicies).GetValueNames())
         Assert.True(New MyCls.MyClsSysSecurity().NoWinKeys)
         Assert.True(New Moudle_Function.MyClsSysSecurity().IgnoreShiftOveride)
         Assert.Equal("caps", New MyCls.MyClsSysSecurity().DisableSysKeys)

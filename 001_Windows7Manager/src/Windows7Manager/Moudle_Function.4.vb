@@ -306,10 +306,10 @@ Partial Module Moudle_Function
                         subKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer")
                         subKey.SetValue("DisableMSI", &H2, Microsoft.Win32.RegistryValueKind.DWord)
                     Else
-                        ' Clearing removes the whole Installer policy key, not just DisableMSI, so
-                        ' any other values under it go too. DeleteSubKey throws if the key has
-                        ' subkeys, and the Catch then leaves everything in place.
-                        Microsoft.Win32.Registry.LocalMachine.DeleteSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer", False)
+                        ' Clearing removes only the DisableMSI value, so other values in the
+                        ' Installer policy key stay. A missing key throws, and the Catch then
+                        ' leaves everything as it is.
+                        Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer", True).DeleteValue("DisableMSI", False)
                     End If
                 Catch ex As Exception
 

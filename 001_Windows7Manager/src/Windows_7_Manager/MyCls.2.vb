@@ -440,11 +440,10 @@ Partial Module MyCls
                     If value = True Then
                         Registry.LocalMachine.CreateSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer").SetValue("DisableMSI", 2, RegistryValueKind.DWord)
                     Else
-                        ' Turning the restriction off deletes the whole Installer policy key,
-                        ' taking any other values stored there with it. If the key has subkeys,
-                        ' DeleteSubKey throws and the catch leaves everything in place. The False
-                        ' argument keeps a missing key from raising.
-                        Registry.LocalMachine.DeleteSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer", False)
+                        ' Turning the restriction off deletes only the DisableMSI value, so other
+                        ' values in the Installer policy key stay. A missing key throws, and the
+                        ' catch leaves everything as it is.
+                        Registry.LocalMachine.OpenSubKey("SOFTWARE\Policies\Microsoft\Windows\Installer", True).DeleteValue("DisableMSI", False)
                     End If
                 Catch ex As Exception
 
