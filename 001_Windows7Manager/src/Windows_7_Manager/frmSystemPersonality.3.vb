@@ -172,7 +172,7 @@ Partial Public Class frmSystemPersonality
         chkFolderType.Enabled = True
         CBFolderType.SelectedValue = ""
 
-        chkThumbnailBorder.Enabled = True
+        chkThumbnailBorder.Checked = True
         CBThumbnailBorder.SelectedValue = "2"
 
         chkNoStrCmpLogical.Checked = False
