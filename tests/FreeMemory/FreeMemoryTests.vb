@@ -1,5 +1,4 @@
 Imports App
-Imports cc921a057fc21339cdb2166a7126a8148
 Imports Microsoft.Win32
 
 ''' <summary>The FreeMemory program (002_App), driven through its MainForm and options dialog.</summary>
@@ -70,8 +69,8 @@ Public Class FreeMemoryTests
     <Fact>
     Public Sub Clean_RunsTheHelperForEveryProcessTwice_AndEmptiesTheClipboard()
         form.Show()
-        OptionStore.ShowTrayIcon = True
-        OptionStore.RunAtLogon = False
+        OptionStore.EmptyClipboard = True
+        OptionStore.StopCleanOnBusy = False
         Clipboard.SetDataObject("something")
         Dim runs As List(Of String) = FakeHelper.Run(Sub() form.StartButton.PerformClick())
         Assert.Equal(2, runs.Where(Function(arg) arg = CStr(Process.GetCurrentProcess().Id)).Count())
@@ -84,24 +83,24 @@ Public Class FreeMemoryTests
     Public Sub Clean_IsSkippedWhileTheCpuIsBusy_WhenThatOptionIsOn()
         form.Show()
         SetField(form, "counterValue", 90)
-        OptionStore.RunAtLogon = True
+        OptionStore.StopCleanOnBusy = True
         Assert.Empty(FakeHelper.Run(Sub() form.StartButton.PerformClick()))
-        OptionStore.RunAtLogon = False
+        OptionStore.StopCleanOnBusy = False
         Assert.NotEmpty(FakeHelper.Run(Sub() form.StartButton.PerformClick()))
     End Sub
 
     <Fact>
     Public Sub AutoTimer_CleansBelowTheThreshold_OnlyWhenAutoCleanIsOn()
         form.Show()
-        OptionStore.RunAtLogon = False
+        OptionStore.StopCleanOnBusy = False
         OptionStore.CleanupPercent = 15
         SetField(form, "freePercent", 15)
-        OptionStore.ShowNotifications = True
+        OptionStore.AutoClean = True
         Assert.Empty(FakeHelper.Run(Sub() CallPrivate(form, "AutoTimer_Tick", Nothing, EventArgs.Empty)))
         SetField(form, "freePercent", 14)
-        OptionStore.ShowNotifications = False
+        OptionStore.AutoClean = False
         Assert.Empty(FakeHelper.Run(Sub() CallPrivate(form, "AutoTimer_Tick", Nothing, EventArgs.Empty)))
-        OptionStore.ShowNotifications = True
+        OptionStore.AutoClean = True
         Assert.NotEmpty(FakeHelper.Run(Sub() CallPrivate(form, "AutoTimer_Tick", Nothing, EventArgs.Empty)))
         Assert.True(form.AutoTimer.Enabled)
     End Sub

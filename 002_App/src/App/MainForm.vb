@@ -31,7 +31,7 @@ Partial Class MainForm
         memoryCounter.CategoryName = "Memory" 'loại thông số
         memoryCounter.CounterName = "Available Mbytes"
         memoryCounter.InstanceName = "Performance Counter" 'Instance = Process, vd: Performance Counter của Task Manager
-        totalMemory = OptionStore.GetFirstWorkingSet
+        totalMemory = OptionStore.GetTotalMemory
         OptionStore.LoadSettings()
 
         RefreshData()
@@ -59,7 +59,7 @@ Partial Class MainForm
 
     Private Sub RefreshData()
         Try
-            availableMemory = OptionStore.GetFirstPrivateBytes
+            availableMemory = OptionStore.GetAvailableMemory
             ' The Long division gives a Double, which is rounded into a Byte, for example 2048 /
             ' 8192 * 100 = 25. A zero total or a result above 255 throws, and the Catch leaves the
             ' old values on screen.
@@ -127,7 +127,7 @@ Partial Class MainForm
 
         Me.TrayIcon.Text = "Freeing memory..."
 
-        If OptionStore.ShowTrayIcon Then Clipboard.SetDataObject("")
+        If OptionStore.EmptyClipboard Then Clipboard.SetDataObject("")
         '------------------------
 
         For index As Byte = 0 To 1
@@ -154,7 +154,7 @@ Partial Class MainForm
     End Sub
 
     Private Function IsBusy() As Boolean
-        If OptionStore.RunAtLogon Then 'Ngn khng cho gii phng b nh nu ti nguyn trng
+        If OptionStore.StopCleanOnBusy Then 'Ngn khng cho gii phng b nh nu ti nguyn trng
             ' With no Return reached, the function gives False.
             If counterValue > busyLimit Then Return True 'Button Start
         End If
@@ -182,7 +182,7 @@ Partial Class MainForm
     Private Sub AutoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoTimer.Tick
         Me.AutoTimer.Enabled = False
         ' The timer is re-armed even when the auto check is skipped.
-        If OptionStore.ShowNotifications = False Then Me.AutoTimer.Enabled = True : Exit Sub
+        If OptionStore.AutoClean = False Then Me.AutoTimer.Enabled = True : Exit Sub
 
         ' Uses strict less-than, so nothing runs when the value is exactly at the threshold.
         If (freePercent < OptionStore.CleanupPercent) Then

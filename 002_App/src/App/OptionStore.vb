@@ -3,7 +3,6 @@ Imports Microsoft.VisualBasic
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Threading.Thread
-Imports cc921a057fc21339cdb2166a7126a8148
 
 Namespace App
 Module OptionStore
@@ -12,10 +11,10 @@ Module OptionStore
 
     Private wmiResults
     Private wmiItem
-    Public RunAtLogon As Boolean = True
-    Public ShowTrayIcon As Boolean = True
+    Public StopCleanOnBusy As Boolean = True
+    Public EmptyClipboard As Boolean = True
     Public CleanupPercent As Byte = 15
-    Public ShowNotifications As Boolean = True
+    Public AutoClean As Boolean = True
     Public IntervalSeconds As Int16 = 30
     Private registryPath As String = ResourceStrings.GetString(2810) + ApplicationInfo.Info.CompanyName + ResourceStrings.GetString(2829)
     Public Sub LoadSettings()
@@ -24,12 +23,12 @@ Module OptionStore
             ' OpenSubKey returns Nothing when the key is missing; the first GetValue then throws
             ' and every option keeps its default.
             RegFM = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registryPath)
-            RunAtLogon = CType(RegFM.GetValue(ResourceStrings.GetString(2280), 1), Boolean)
-            ShowTrayIcon = CType(RegFM.GetValue(ResourceStrings.GetString(2321), 1), Boolean)
+            StopCleanOnBusy = CType(RegFM.GetValue(ResourceStrings.GetString(2280), 1), Boolean)
+            EmptyClipboard = CType(RegFM.GetValue(ResourceStrings.GetString(2321), 1), Boolean)
             ' A stored value above 255 overflows Byte; the catch then leaves this and the later
             ' options at their defaults.
             CleanupPercent = CType(RegFM.GetValue(ResourceStrings.GetString(2350), 15), Byte)
-            ShowNotifications = CType(RegFM.GetValue(ResourceStrings.GetString(2375), 1), Boolean)
+            AutoClean = CType(RegFM.GetValue(ResourceStrings.GetString(2375), 1), Boolean)
             IntervalSeconds = CType(RegFM.GetValue(ResourceStrings.GetString(2394), 30), Int16)
         Catch ex As Exception
         End Try
@@ -41,10 +40,10 @@ Module OptionStore
             RegFM = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(registryPath)
             ' Booleans are written as DWord 1 or 0; LoadSettings reads any nonzero value back as
             ' True.
-            RegFM.SetValue(ResourceStrings.GetString(2280), RunAtLogon, Microsoft.Win32.RegistryValueKind.DWord)
-            RegFM.SetValue(ResourceStrings.GetString(2321), ShowTrayIcon, Microsoft.Win32.RegistryValueKind.DWord)
+            RegFM.SetValue(ResourceStrings.GetString(2280), StopCleanOnBusy, Microsoft.Win32.RegistryValueKind.DWord)
+            RegFM.SetValue(ResourceStrings.GetString(2321), EmptyClipboard, Microsoft.Win32.RegistryValueKind.DWord)
             RegFM.SetValue(ResourceStrings.GetString(2350), CleanupPercent, Microsoft.Win32.RegistryValueKind.DWord)
-            RegFM.SetValue(ResourceStrings.GetString(2375), ShowNotifications, Microsoft.Win32.RegistryValueKind.DWord)
+            RegFM.SetValue(ResourceStrings.GetString(2375), AutoClean, Microsoft.Win32.RegistryValueKind.DWord)
             RegFM.SetValue(ResourceStrings.GetString(2394), IntervalSeconds, Microsoft.Win32.RegistryValueKind.DWord)
         Catch ex As Exception
         End Try
@@ -139,14 +138,14 @@ Module OptionStore
         End Try
     End Sub
 
-    Public Function GetFirstWorkingSet() As Long
+    Public Function GetTotalMemory() As Long
         wmiResults = CallByName(wmiService, ResourceStrings.GetString(2491), CallType.Get, ResourceStrings.GetString(2510))
         ' Returns the property of the first result; an empty result falls through and returns 0.
         For Each item In wmiResults
             Return CLng(CallByName(item, ResourceStrings.GetString(2623), CallType.Get))
         Next
     End Function
-    Public Function GetFirstPrivateBytes() As Long
+    Public Function GetAvailableMemory() As Long
         wmiResults = CallByName(wmiService, ResourceStrings.GetString(2491), CallType.Get, ResourceStrings.GetString(2668))
         For Each item In wmiResults
             Return CLng(CallByName(item, ResourceStrings.GetString(2773), CallType.Get))

@@ -12,10 +12,10 @@ Public Class frmOption
         Try
             AutoStartupCheckBox.Checked = OptionStore.StartupEnabled
             OptionStore.LoadSettings()
-            StopCleanOnBusyCheckBox.Checked = OptionStore.RunAtLogon
-            EmptyClipboardCheckBox.Checked = OptionStore.ShowTrayIcon
+            StopCleanOnBusyCheckBox.Checked = OptionStore.StopCleanOnBusy
+            EmptyClipboardCheckBox.Checked = OptionStore.EmptyClipboard
             CleanPercentUpDown.Value = OptionStore.CleanupPercent
-            AutoCleanCheckBox.Checked = OptionStore.ShowNotifications
+            AutoCleanCheckBox.Checked = OptionStore.AutoClean
             AutoCleanSecondsUpDown.Value = OptionStore.IntervalSeconds
         Catch ex As Exception
         End Try
@@ -24,12 +24,12 @@ Public Class frmOption
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Try
             OptionStore.StartupEnabled = AutoStartupCheckBox.Checked
-            OptionStore.RunAtLogon = StopCleanOnBusyCheckBox.Checked
-            OptionStore.ShowTrayIcon = EmptyClipboardCheckBox.Checked
+            OptionStore.StopCleanOnBusy = StopCleanOnBusyCheckBox.Checked
+            OptionStore.EmptyClipboard = EmptyClipboardCheckBox.Checked
             ' CByte and CShort cannot overflow here because the controls cap values at 60 and
             ' 3600.
             OptionStore.CleanupPercent = CByte(CleanPercentUpDown.Value)
-            OptionStore.ShowNotifications = AutoCleanCheckBox.Checked
+            OptionStore.AutoClean = AutoCleanCheckBox.Checked
             OptionStore.IntervalSeconds = CShort(AutoCleanSecondsUpDown.Value)
             OptionStore.SaveSettings()
         Catch ex As Exception

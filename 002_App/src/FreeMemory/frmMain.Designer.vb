@@ -1,4 +1,4 @@
-Namespace ns0
+Namespace FreeMemory
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmMain
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports W7MPCL
-Namespace ns0
+Namespace FreeMemory
 Friend Class frmMain
     Dim cpuCounter As New PerformanceCounter
     Dim cpuUsage, freePercent As Byte
@@ -12,15 +12,15 @@ Friend Class frmMain
         If Not DetectWindowsVersion.WindowsVersionOK() OrElse InstanceRunning.InstanceRunning() OrElse Not RegisterPWDOK.RegisteredAndPasswordOK(Me) Then End
         ' The form stays transparent until the startup tick hides it to the tray, so it never
         ' shows on screen in that mode.
-        If Class7.bool_0 Then Me.Opacity = 0
+        If EntryModule.StartMinimized Then Me.Opacity = 0
         With cpuCounter
             .CategoryName = "Processor"
             .CounterName = "% Processor Time"
             .InstanceName = "_Total"
         End With
         ''Total Physical Memory
-        totalMemory = Class8.smethod_3()
-        Class8.smethod_0()
+        totalMemory = OptionStore.GetTotalMemory()
+        OptionStore.LoadSettings()
         RefreshInfo()
         timerGetData.Enabled = True
         TimerStarutp.Enabled = True
@@ -28,20 +28,20 @@ Friend Class frmMain
     Private Sub TimerStarutp_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerStarutp.Tick
         ' Disposing on the first tick makes this startup step run only once.
         TimerStarutp.Dispose()
-        If Class7.bool_0 Then
+        If EntryModule.StartMinimized Then
             Me.Hide()
             Me.Opacity = 1
             btnNotify_Click(Nothing, Nothing)
         End If
-        ' Class8.short_0 is in seconds, e.g. 30 gives 30000 ms; a value of 0 throws, as Interval
+        ' OptionStore.IntervalSeconds is in seconds, e.g. 30 gives 30000 ms; a value of 0 throws, as Interval
         ' must be at least 1.
-        TimerAuto.Interval = Class8.short_0 * 1000
+        TimerAuto.Interval = OptionStore.IntervalSeconds * 1000
         TimerAuto.Enabled = True
     End Sub
     Private Sub RefreshInfo()
         Try
             ''Available Physical Memory
-            availableMemory = Class8.smethod_4()
+            availableMemory = OptionStore.GetAvailableMemory()
             ' The Double result is rounded into a Byte, e.g. 3,145,728 of 8,388,608 gives 37.5,
             ' stored as 38. A zero total overflows the Byte conversion; the Catch then leaves the
             ' old labels as they were.
@@ -50,7 +50,7 @@ Friend Class frmMain
             lblAPM.Text = freePercent & "%"
             Application.DoEvents()
             lblAPM.Left = picAPM.Left + (picAPM.Width - lblAPM.Width) / 2
-            Class8.smethod_2(freePercent, picAPM)
+            OptionStore.DrawMeter(freePercent, picAPM)
             trkAPM.Value = freePercent
             ''Free memory
             lblPMTotal.Text = "Всего: " & FormatUnit.FormatBytes(totalMemory * 1024)(0) & " " & FormatUnit.FormatBytes(totalMemory * 1024)(1)
@@ -61,7 +61,7 @@ Friend Class frmMain
             ' A new counter returns 0 on its first NextValue, so the first CPU reading is always
             ' 0%.
             cpuUsage = cpuCounter.NextValue
-            Class8.smethod_2(cpuUsage, picCPU)
+            OptionStore.DrawMeter(cpuUsage, picCPU)
             lblCPU.ForeColor = ColorTranslator.FromOle(&HC000)
             lblCPU.Text = cpuUsage & "%"
             Application.DoEvents()
@@ -87,7 +87,7 @@ Friend Class frmMain
         btnOptions.Enabled = False
         btnStart.Enabled = False
         NotifyIcon1.Text = "Освобождение памяти..."
-        If Class8.bool_1 Then Clipboard.SetDataObject("")
+        If OptionStore.EmptyClipboard Then Clipboard.SetDataObject("")
         ' The whole pass over all processes runs twice.
         For k As Byte = 0 To 1
             Dim objProcess As New Process
@@ -113,7 +113,7 @@ Friend Class frmMain
     End Sub
     Private Function IsCpuBusy() As Boolean
         ' Exactly 80% does not count as busy; cpuUsage is the last sampled value.
-        If Class8.bool_0 AndAlso cpuUsage > cpuLimit Then Return True
+        If OptionStore.StopCleanOnBusy AndAlso cpuUsage > cpuLimit Then Return True
         Return False
     End Function
     Private Sub btnCanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCanel.Click
@@ -136,8 +136,8 @@ Friend Class frmMain
     Private Sub TimerAuto_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerAuto.Tick
         ' Stopped for the same reason: btnStart_Click pumps messages until the helper exits.
         TimerAuto.Enabled = False
-        If Not Class8.bool_2 Then TimerAuto.Enabled = True : Exit Sub
-        If freePercent < Class8.byte_0 Then btnStart_Click(Nothing, Nothing)
+        If Not OptionStore.AutoClean Then TimerAuto.Enabled = True : Exit Sub
+        If freePercent < OptionStore.CleanupPercent Then btnStart_Click(Nothing, Nothing)
         TimerAuto.Enabled = True
     End Sub
     Private Sub btnNotify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotify.Click
