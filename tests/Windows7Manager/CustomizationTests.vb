@@ -39,7 +39,7 @@ Public Class CustomizationTests
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.SecondaryTabItem
         Dim caret As Decimal, infoTip As Boolean, wheel As String = "", icons As New List(Of String)
-        Dim opened As List(Of String) = Answering(Sub() main.SettingsButton.PerformClick(),
+        Dim opened As List(Of String) = Answering(Sub() main.btnXCustomSystem.PerformClick(),
                                                   Sub(f)
                                                       Dim screen As frmSystemPersonality = DirectCast(f, frmSystemPersonality)
                                                       caret = screen.nudCaretWidth.Value

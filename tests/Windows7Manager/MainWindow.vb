@@ -24,7 +24,7 @@ Public Module MainWindow
 
     ''' <summary>Load ends by starting the update helper and the licence check on workers: waits for both.</summary>
     Public Function Loaded(ByVal main As frmMain) As frmMain
-        PumpUntil(Function() main.RefreshButton.Enabled AndAlso Not main.LoadWorker.IsBusy)
+        PumpUntil(Function() main.btnXUpdates.Enabled AndAlso Not main.LoadWorker.IsBusy)
         Return main
     End Function
 End Module

@@ -27,7 +27,7 @@ Public Class MainWindowTests
         MyCls.MyClsRegConfig.DisableStartupLiveUpdate = True
         Dim footerBefore As Color = main.FooterPanel.Style.BackColor1.Color
         Dim seen As Boolean
-        Answering(Sub() main.FileMenuItem.PerformClick(),
+        Answering(Sub() main.biOptions.PerformClick(),
                   Sub(f)
                       Dim options As frmOptions = DirectCast(f, frmOptions)
                       seen = Not options.chkMinToTray.Checked AndAlso options.chkDisableStartupLiveUpdate.Checked
@@ -68,14 +68,14 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub RegisterAndAbout_OpenTheirDialogs_ForAnUnregisteredCopy()
-        Dim register As List(Of String) = Answering(Sub() main.HelpMenuItem.PerformClick(),
+        Dim register As List(Of String) = Answering(Sub() main.BiBuyAndRegister.PerformClick(),
                                                     Sub(f)
                                                         Assert.IsType(Of frmRegister)(f)
                                                         f.Close()
                                                     End Sub)
         Assert.Single(register)
         Dim licensed As String = ""
-        Answering(Sub() main.OptionsMenuItem.PerformClick(),
+        Answering(Sub() main.BiAbout.PerformClick(),
                   Sub(f)
                       Dim about As frmAbout = DirectCast(f, frmAbout)
                       Assert.Equal(SoftwareInfo.CompanyURL, about.WebsiteLink.Text)
@@ -91,26 +91,26 @@ Public Class MainWindowTests
     Public Sub RestorePoint_IsCreatedThroughSystemRestore_OnTheSystemDrive()
         ' System Restore is the Windows host: Mono has no system folder, so the drive root of "" can't
         ' even be named.
-        Assert.Throws(Of ArgumentException)(Sub() main.FirstMenuItem.PerformClick())
+        Assert.Throws(Of ArgumentException)(Sub() main.biCreate.PerformClick())
     End Sub
 
     <Fact>
     Public Sub HelpTopicsAndHelpers_StartTheirProgramsBesideThisOne_AndReportWhenOneIsMissing()
         ' The help topics and helper programs are hidden names (placeholders here), so no such
         ' program exists and each reports it.
-        For Each button As Control In {main.RegistryButton, main.BackupButton, main.RestoreButton, main.CleanButton, main.DefragButton, main.RefreshButton}
+        For Each button As Control In {main.RegistryButton, main.BackupButton, main.RestoreButton, main.CleanButton, main.DefragButton, main.btnXUpdates}
             Assert.Single(Answering(Sub() DirectCast(button, Button).PerformClick(), Press("OK")))
             Assert.Equal(Cursors.Default, main.Cursor)
         Next
-        Assert.Single(Answering(Sub() main.ToolsMenuItem.PerformClick(), Press("OK")))
-        Assert.Empty(Answering(Sub() main.SecondMenuItem.PerformClick(), Press("OK")))
+        Assert.Single(Answering(Sub() main.BiHelp.PerformClick(), Press("OK")))
+        Assert.Empty(Answering(Sub() main.biRestore.PerformClick(), Press("OK")))
     End Sub
 
     <Fact>
     Public Sub PrivacyProtectorButton_StartsThatProgramBesideThisOne()
         main.MainTabControl.SelectedTab = main.FirstTabItem
         Dim before As Integer = Programs.Running("PrivacyProtector")
-        Assert.Empty(Answering(Sub() main.UsersButton.PerformClick(), Press("OK")))
+        Assert.Empty(Answering(Sub() main.btnXPrivacyProtector.PerformClick(), Press("OK")))
         PumpUntil(Function() Programs.Running("PrivacyProtector") > before)
         Assert.Equal(before + 1, Programs.Running("PrivacyProtector"))
         Programs.Stop("PrivacyProtector")

@@ -91,7 +91,7 @@ Public Class SecurityTests
     Public Sub DrivesAndPrograms_HidesDrives_DeniesRemovableStorage_AndKeepsTheProgramLists()
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.FirstTabItem
-        Assert.Single(Answering(Sub() main.DriversButton.PerformClick(), Sub(f) f.Close()))
+        Assert.Single(Answering(Sub() main.btnXDrivesAndPrograms.PerformClick(), Sub(f) f.Close()))
 
         Dim screen As New frmSecDrvProgram
         screen.Show()
@@ -167,7 +167,7 @@ Public Class SecurityTests
 
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.FirstTabItem
-        Assert.Single(Answering(Sub() main.StartupButton.PerformClick(), Sub(f) f.Close()))
+        Assert.Single(Answering(Sub() main.btnXFilesAndFolder.PerformClick(), Sub(f) f.Close()))
 
         Dim screen As New frmFileFolderSec
         screen.Show()

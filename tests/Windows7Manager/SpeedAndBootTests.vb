@@ -31,7 +31,7 @@ Public Class SpeedAndBootTests
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTabIndex = 1
         Dim hung As Integer, noReboot As Boolean
-        Assert.Single(Answering(Sub() main.TwentyThirdButton.PerformClick(),
+        Assert.Single(Answering(Sub() main.btnXSystemSpeed.PerformClick(),
                                 Sub(f)
                                     Dim screen As frmSysSpeed = DirectCast(f, frmSysSpeed)
                                     hung = screen.tbHungAppTime.Value
@@ -88,7 +88,7 @@ Public Class SpeedAndBootTests
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTabIndex = 1
         Dim opened As New List(Of String)
-        Dim asked As List(Of String) = Answering(Sub() main.TwentySecondButton.PerformClick(),
+        Dim asked As List(Of String) = Answering(Sub() main.btnXBCD.PerformClick(),
                                                  Sub(f)
                                                      opened.Add(f.GetType().Name)
                                                      If TypeOf f Is frmBCD Then

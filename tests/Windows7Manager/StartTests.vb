@@ -108,14 +108,14 @@ Public Class StartTests
         Assert.Same(main, frmOptions.ObjfrmMain)
         Dim scale As Single = DPI.GetDPIScale()
         Assert.Equal(New Size(CInt(175 * scale), CInt(58 * scale)), main.MainTabControl.FixedTabSize)
-        Assert.Equal(SoftwareInfo.ProductVersion, main.TitleLabel.Text)
-        Assert.EndsWith(If(Environment.Is64BitOperatingSystem, "#64969", "#64984"), main.StatusLabelItem.Text)
-        Assert.True(main.InfoLabel.Visible, "the unregistered label shows in the trial")
+        Assert.Equal(SoftwareInfo.ProductVersion, main.lblVer.Text)
+        Assert.EndsWith(If(Environment.Is64BitOperatingSystem, "#64969", "#64984"), main.lbiOS.Text)
+        Assert.True(main.lblUnregistered.Visible, "the unregistered label shows in the trial")
 
         ' The update helper starts on a worker; the refresh button comes back on the form's own thread.
-        main.RefreshButton.Enabled = False
+        main.btnXUpdates.Enabled = False
         Dim enabledOn As Integer = 0
-        AddHandler main.RefreshButton.EnabledChanged, Sub() enabledOn = Threading.Thread.CurrentThread.ManagedThreadId
+        AddHandler main.btnXUpdates.EnabledChanged, Sub() enabledOn = Threading.Thread.CurrentThread.ManagedThreadId
         main.ScanWorker.RunWorkerAsync()
         Loaded(main)
         Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, enabledOn)
@@ -128,12 +128,12 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindow_TitleBar_ImagesFollowTheMouse_FooterColoursFollowTheHeader_AndTheFormDrags()
         Dim main As frmMain = MainWindow.Open()
-        CallPrivate(main, "OnTitleButtonEnter", main.IconPictureBox, EventArgs.Empty)
-        Assert.Same(ConsoleHost.Icons.CloseButtonEnter, main.IconPictureBox.Image)
-        CallPrivate(main, "OnTitleButtonDown", main.IconPictureBox, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Assert.Same(ConsoleHost.Icons.CloseButtonDown, main.IconPictureBox.Image)
-        CallPrivate(main, "OnTitleButtonLeave", main.LogoPictureBox, EventArgs.Empty)
-        Assert.Same(ConsoleHost.Icons.MinButtonNormal, main.LogoPictureBox.Image)
+        CallPrivate(main, "OnTitleButtonEnter", main.picClose, EventArgs.Empty)
+        Assert.Same(ConsoleHost.Icons.CloseButtonEnter, main.picClose.Image)
+        CallPrivate(main, "OnTitleButtonDown", main.picClose, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Same(ConsoleHost.Icons.CloseButtonDown, main.picClose.Image)
+        CallPrivate(main, "OnTitleButtonLeave", main.picMin, EventArgs.Empty)
+        Assert.Same(ConsoleHost.Icons.MinButtonNormal, main.picMin.Image)
 
         Dim header As Color = main.HeaderPanel.Style.BackColor1.Color
         Assert.Equal(RGBHSL.ModifyBrightness(header, 0.6), main.FooterPanel.Style.BackColor1.Color)

@@ -32,7 +32,7 @@ Public Class SystemToolsTests
     Public Sub ControlPanel_AddsTheThreeTools_HidesUnhidesAndDeletesAnItem_AndSetsThePolicy()
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.FirstTabItem
-        Assert.Single(Answering(Sub() main.ProcessesButton.PerformClick(), Sub(f) f.Close()))
+        Assert.Single(Answering(Sub() main.btnXOtherSecurity.PerformClick(), Sub(f) f.Close()))
 
         Dim panel As New frmControlPanel
         panel.Show()
@@ -66,7 +66,7 @@ Public Class SystemToolsTests
     <Fact>
     Public Sub SystemRestore_KeepsItsPolicies_AndReportsWhatOnlyWindowsCanDo()
         Dim main As frmMain = MainWindow.Open()
-        Assert.Single(Answering(Sub() main.TwentyFifthButton.PerformClick(), Sub(f) f.Close()))
+        Assert.Single(Answering(Sub() main.btnXSystemRestore.PerformClick(), Sub(f) f.Close()))
 
         Dim restore As New frmShadowStorage
         restore.Show()
@@ -97,7 +97,7 @@ Public Class SystemToolsTests
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.SecondTabItem
         Dim shares As Integer = -1
-        Assert.Single(Answering(Sub() main.SixthButton.PerformClick(),
+        Assert.Single(Answering(Sub() main.btnXSystemNetwork.PerformClick(),
                                 Sub(f)
                                     shares = DirectCast(f, frmNetWork).livShareList.Items.Count
                                     f.Close()
@@ -139,7 +139,7 @@ Public Class SystemToolsTests
     Public Sub WiFi_ListsTheAdaptersProfilesFromNetsh_MovesDeletesConnects()
         Dim main As frmMain = MainWindow.Open()
         main.MainTabControl.SelectedTab = main.SecondTabItem
-        Assert.Single(Answering(Sub() main.SecondButton.PerformClick(), Sub(f) f.Close()))
+        Assert.Single(Answering(Sub() main.btnXWifiManager.PerformClick(), Sub(f) f.Close()))
 
         Dim netsh As New FakeNetsh()
         Dim wifi As New frmWiFiManager

@@ -10,16 +10,16 @@ Partial Class frmMain
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.HeaderPanel = New DevComponents.DotNetBar.PanelEx
         Me.FooterPanel = New DevComponents.DotNetBar.PanelEx
-        Me.InfoLabel = New System.Windows.Forms.Label
-        Me.TitleLabel = New System.Windows.Forms.Label
+        Me.lblUnregistered = New System.Windows.Forms.Label
+        Me.lblVer = New System.Windows.Forms.Label
         Me.PrimaryButton = New DevComponents.DotNetBar.ButtonX
-        Me.FileMenuItem = New DevComponents.DotNetBar.ButtonItem
-        Me.ToolsMenuItem = New DevComponents.DotNetBar.ButtonItem
-        Me.HelpMenuItem = New DevComponents.DotNetBar.ButtonItem
-        Me.OptionsMenuItem = New DevComponents.DotNetBar.ButtonItem
-        Me.RefreshButton = New DevComponents.DotNetBar.ButtonX
-        Me.LogoPictureBox = New System.Windows.Forms.PictureBox
-        Me.IconPictureBox = New System.Windows.Forms.PictureBox
+        Me.biOptions = New DevComponents.DotNetBar.ButtonItem
+        Me.BiHelp = New DevComponents.DotNetBar.ButtonItem
+        Me.BiBuyAndRegister = New DevComponents.DotNetBar.ButtonItem
+        Me.BiAbout = New DevComponents.DotNetBar.ButtonItem
+        Me.btnXUpdates = New DevComponents.DotNetBar.ButtonX
+        Me.picMin = New System.Windows.Forms.PictureBox
+        Me.picClose = New System.Windows.Forms.PictureBox
         Me.BannerPictureBox = New System.Windows.Forms.PictureBox
         Me.StatusLabel = New System.Windows.Forms.Label
         Me.NavigationPanel = New DevComponents.DotNetBar.PanelEx
@@ -29,9 +29,9 @@ Partial Class frmMain
         Me.ScanWorker = New System.ComponentModel.BackgroundWorker
         Me.MainTabControl = New DevComponents.DotNetBar.SuperTabControl
         Me.MainTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
-        Me.TwentyFifthButton = New DevComponents.DotNetBar.ButtonX
-        Me.FirstMenuItem = New DevComponents.DotNetBar.ButtonItem
-        Me.SecondMenuItem = New DevComponents.DotNetBar.ButtonItem
+        Me.btnXSystemRestore = New DevComponents.DotNetBar.ButtonX
+        Me.biCreate = New DevComponents.DotNetBar.ButtonItem
+        Me.biRestore = New DevComponents.DotNetBar.ButtonItem
         Me.BackupButton = New DevComponents.DotNetBar.ButtonX
         Me.RestoreButton = New DevComponents.DotNetBar.ButtonX
         Me.CleanButton = New DevComponents.DotNetBar.ButtonX
@@ -49,8 +49,8 @@ Partial Class frmMain
         Me.NineteenthButton = New DevComponents.DotNetBar.ButtonX
         Me.TwentiethButton = New DevComponents.DotNetBar.ButtonX
         Me.TwentyFirstButton = New DevComponents.DotNetBar.ButtonX
-        Me.TwentySecondButton = New DevComponents.DotNetBar.ButtonX
-        Me.TwentyThirdButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXBCD = New DevComponents.DotNetBar.ButtonX
+        Me.btnXSystemSpeed = New DevComponents.DotNetBar.ButtonX
         Me.FifthTabItem = New DevComponents.DotNetBar.SuperTabItem
         Me.ThirdTabPanel2 = New DevComponents.DotNetBar.SuperTabControlPanel
         Me.TwelfthButton = New DevComponents.DotNetBar.ButtonX
@@ -68,32 +68,32 @@ Partial Class frmMain
         Me.ExitButton = New DevComponents.DotNetBar.ButtonX
         Me.AboutButton = New DevComponents.DotNetBar.ButtonX
         Me.HelpButton = New DevComponents.DotNetBar.ButtonX
-        Me.SettingsButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXCustomSystem = New DevComponents.DotNetBar.ButtonX
         Me.SecondaryTabItem = New DevComponents.DotNetBar.SuperTabItem
         Me.ThirdTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
         Me.ServicesButton = New DevComponents.DotNetBar.ButtonX
-        Me.StartupButton = New DevComponents.DotNetBar.ButtonX
-        Me.ProcessesButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXFilesAndFolder = New DevComponents.DotNetBar.ButtonX
+        Me.btnXOtherSecurity = New DevComponents.DotNetBar.ButtonX
         Me.NetworkButton = New DevComponents.DotNetBar.ButtonX
-        Me.UsersButton = New DevComponents.DotNetBar.ButtonX
-        Me.DriversButton = New DevComponents.DotNetBar.ButtonX
-        Me.FirstButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXPrivacyProtector = New DevComponents.DotNetBar.ButtonX
+        Me.btnXDrivesAndPrograms = New DevComponents.DotNetBar.ButtonX
+        Me.btnXSystemSecurity = New DevComponents.DotNetBar.ButtonX
         Me.FirstTabItem = New DevComponents.DotNetBar.SuperTabItem
         Me.FirstTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
-        Me.SecondButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXWifiManager = New DevComponents.DotNetBar.ButtonX
         Me.ThirdButton = New DevComponents.DotNetBar.ButtonX
         Me.FourthButton = New DevComponents.DotNetBar.ButtonX
         Me.FifthButton = New DevComponents.DotNetBar.ButtonX
-        Me.SixthButton = New DevComponents.DotNetBar.ButtonX
+        Me.btnXSystemNetwork = New DevComponents.DotNetBar.ButtonX
         Me.SecondTabItem = New DevComponents.DotNetBar.SuperTabItem
         Me.FifthTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
         Me.SixthTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
         Me.SeventhTabPanel = New DevComponents.DotNetBar.SuperTabControlPanel
-        Me.StatusLabelItem = New DevComponents.DotNetBar.LabelItem
+        Me.lbiOS = New DevComponents.DotNetBar.LabelItem
         Me.HeaderPanel.SuspendLayout()
         Me.FooterPanel.SuspendLayout()
-        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.IconPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picMin, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picClose, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BannerPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MainTabControl, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainTabControl.SuspendLayout()
@@ -124,12 +124,12 @@ Partial Class frmMain
         'FooterPanel
         Me.FooterPanel.CanvasColor = System.Drawing.SystemColors.Control
         Me.FooterPanel.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.FooterPanel.Controls.Add(Me.InfoLabel)
-        Me.FooterPanel.Controls.Add(Me.TitleLabel)
+        Me.FooterPanel.Controls.Add(Me.lblUnregistered)
+        Me.FooterPanel.Controls.Add(Me.lblVer)
         Me.FooterPanel.Controls.Add(Me.PrimaryButton)
-        Me.FooterPanel.Controls.Add(Me.RefreshButton)
-        Me.FooterPanel.Controls.Add(Me.LogoPictureBox)
-        Me.FooterPanel.Controls.Add(Me.IconPictureBox)
+        Me.FooterPanel.Controls.Add(Me.btnXUpdates)
+        Me.FooterPanel.Controls.Add(Me.picMin)
+        Me.FooterPanel.Controls.Add(Me.picClose)
         Me.FooterPanel.Controls.Add(Me.BannerPictureBox)
         Me.FooterPanel.Controls.Add(Me.StatusLabel)
         Me.FooterPanel.Dock = System.Windows.Forms.DockStyle.Top
@@ -144,25 +144,25 @@ Partial Class frmMain
         Me.FooterPanel.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
         Me.FooterPanel.Style.GradientAngle = 90
         Me.FooterPanel.TabIndex = 10
-        'InfoLabel
-        Me.InfoLabel.AutoSize = True
-        Me.InfoLabel.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.InfoLabel.ForeColor = System.Drawing.Color.DarkOrange
-        Me.InfoLabel.Location = New System.Drawing.Point(404, 38)
-        Me.InfoLabel.Name = "LabelX7"
-        Me.InfoLabel.Size = New System.Drawing.Size(100, 20)
-        Me.InfoLabel.TabIndex = 29
-        Me.InfoLabel.Text = "ابحث عن البرامج"
-        'TitleLabel
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TitleLabel.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TitleLabel.ForeColor = System.Drawing.Color.White
-        Me.TitleLabel.Location = New System.Drawing.Point(540, 38)
-        Me.TitleLabel.Name = "LabelX1"
-        Me.TitleLabel.Size = New System.Drawing.Size(62, 20)
-        Me.TitleLabel.TabIndex = 1
-        Me.TitleLabel.Text = "تـخصيص"
+        'lblUnregistered
+        Me.lblUnregistered.AutoSize = True
+        Me.lblUnregistered.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.lblUnregistered.ForeColor = System.Drawing.Color.DarkOrange
+        Me.lblUnregistered.Location = New System.Drawing.Point(404, 38)
+        Me.lblUnregistered.Name = "LabelX7"
+        Me.lblUnregistered.Size = New System.Drawing.Size(100, 20)
+        Me.lblUnregistered.TabIndex = 29
+        Me.lblUnregistered.Text = "ابحث عن البرامج"
+        'lblVer
+        Me.lblVer.AutoSize = True
+        Me.lblVer.BackColor = System.Drawing.Color.Transparent
+        Me.lblVer.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblVer.ForeColor = System.Drawing.Color.White
+        Me.lblVer.Location = New System.Drawing.Point(540, 38)
+        Me.lblVer.Name = "LabelX1"
+        Me.lblVer.Size = New System.Drawing.Size(62, 20)
+        Me.lblVer.TabIndex = 1
+        Me.lblVer.Text = "تـخصيص"
         'PrimaryButton
         Me.PrimaryButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.PrimaryButton.AutoExpandOnClick = True
@@ -178,59 +178,59 @@ Partial Class frmMain
         Me.PrimaryButton.PopupSide = DevComponents.DotNetBar.ePopupSide.Bottom
         Me.PrimaryButton.Size = New System.Drawing.Size(84, 21)
         Me.PrimaryButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.PrimaryButton.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.FileMenuItem, Me.ToolsMenuItem, Me.HelpMenuItem, Me.OptionsMenuItem})
+        Me.PrimaryButton.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.biOptions, Me.BiHelp, Me.BiBuyAndRegister, Me.BiAbout})
         Me.PrimaryButton.TabIndex = 3
         Me.PrimaryButton.Text = "إجعلني جميلاً"
-        'FileMenuItem
-        Me.FileMenuItem.Name = "ButtonItem38"
-        Me.FileMenuItem.PopupSide = DevComponents.DotNetBar.ePopupSide.Bottom
-        Me.FileMenuItem.Text = "إدارة اللغات"
-        'ToolsMenuItem
-        Me.ToolsMenuItem.Name = "ButtonItem39"
-        Me.ToolsMenuItem.Text = "تفضيلات البرنامج"
-        'HelpMenuItem
-        Me.HelpMenuItem.Name = "ButtonItem40"
-        Me.HelpMenuItem.Text = "إختصارات لوحة المفاتيح"
-        'OptionsMenuItem
-        Me.OptionsMenuItem.Name = "ButtonItem41"
-        Me.OptionsMenuItem.Text = "إجعلني جميلاً"
-        'RefreshButton
-        Me.RefreshButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.RefreshButton.BackColor = System.Drawing.Color.Transparent
-        Me.RefreshButton.ColorTable = DevComponents.DotNetBar.eButtonColor.Flat
-        Me.RefreshButton.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RefreshButton.ForeColor = System.Drawing.Color.White
-        Me.RefreshButton.Image = CType(resources.GetObject("ButtonX12.Image"), System.Drawing.Image)
-        Me.RefreshButton.ImageFixedSize = New System.Drawing.Size(18, 18)
-        Me.RefreshButton.Location = New System.Drawing.Point(627, 39)
-        Me.RefreshButton.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.RefreshButton.Name = "ButtonX12"
-        Me.RefreshButton.Size = New System.Drawing.Size(88, 21)
-        Me.RefreshButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RefreshButton.TabIndex = 2
-        Me.RefreshButton.Text = "توصيات الخبراء"
-        'LogoPictureBox
-        Me.LogoPictureBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        'biOptions
+        Me.biOptions.Name = "ButtonItem38"
+        Me.biOptions.PopupSide = DevComponents.DotNetBar.ePopupSide.Bottom
+        Me.biOptions.Text = "إدارة اللغات"
+        'BiHelp
+        Me.BiHelp.Name = "ButtonItem39"
+        Me.BiHelp.Text = "تفضيلات البرنامج"
+        'BiBuyAndRegister
+        Me.BiBuyAndRegister.Name = "ButtonItem40"
+        Me.BiBuyAndRegister.Text = "إختصارات لوحة المفاتيح"
+        'BiAbout
+        Me.BiAbout.Name = "ButtonItem41"
+        Me.BiAbout.Text = "إجعلني جميلاً"
+        'btnXUpdates
+        Me.btnXUpdates.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXUpdates.BackColor = System.Drawing.Color.Transparent
+        Me.btnXUpdates.ColorTable = DevComponents.DotNetBar.eButtonColor.Flat
+        Me.btnXUpdates.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnXUpdates.ForeColor = System.Drawing.Color.White
+        Me.btnXUpdates.Image = CType(resources.GetObject("ButtonX12.Image"), System.Drawing.Image)
+        Me.btnXUpdates.ImageFixedSize = New System.Drawing.Size(18, 18)
+        Me.btnXUpdates.Location = New System.Drawing.Point(627, 39)
+        Me.btnXUpdates.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.btnXUpdates.Name = "ButtonX12"
+        Me.btnXUpdates.Size = New System.Drawing.Size(88, 21)
+        Me.btnXUpdates.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXUpdates.TabIndex = 2
+        Me.btnXUpdates.Text = "توصيات الخبراء"
+        'picMin
+        Me.picMin.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LogoPictureBox.BackColor = System.Drawing.Color.Transparent
-        Me.LogoPictureBox.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
-        Me.LogoPictureBox.Location = New System.Drawing.Point(750, 4)
-        Me.LogoPictureBox.Name = "PictureBox3"
-        Me.LogoPictureBox.Size = New System.Drawing.Size(28, 28)
-        Me.LogoPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.LogoPictureBox.TabIndex = 27
-        Me.LogoPictureBox.TabStop = False
-        'IconPictureBox
-        Me.IconPictureBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.picMin.BackColor = System.Drawing.Color.Transparent
+        Me.picMin.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
+        Me.picMin.Location = New System.Drawing.Point(750, 4)
+        Me.picMin.Name = "PictureBox3"
+        Me.picMin.Size = New System.Drawing.Size(28, 28)
+        Me.picMin.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.picMin.TabIndex = 27
+        Me.picMin.TabStop = False
+        'picClose
+        Me.picClose.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.IconPictureBox.BackColor = System.Drawing.Color.Transparent
-        Me.IconPictureBox.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
-        Me.IconPictureBox.Location = New System.Drawing.Point(788, 4)
-        Me.IconPictureBox.Name = "PictureBox2"
-        Me.IconPictureBox.Size = New System.Drawing.Size(28, 28)
-        Me.IconPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.IconPictureBox.TabIndex = 28
-        Me.IconPictureBox.TabStop = False
+        Me.picClose.BackColor = System.Drawing.Color.Transparent
+        Me.picClose.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.picClose.Location = New System.Drawing.Point(788, 4)
+        Me.picClose.Name = "PictureBox2"
+        Me.picClose.Size = New System.Drawing.Size(28, 28)
+        Me.picClose.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.picClose.TabIndex = 28
+        Me.picClose.TabStop = False
         'BannerPictureBox
         Me.BannerPictureBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
         Me.BannerPictureBox.Location = New System.Drawing.Point(34, 11)
@@ -324,10 +324,10 @@ Partial Class frmMain
         Me.MainTabControl.TabAlignment = DevComponents.DotNetBar.eTabStripAlignment.Left
         Me.MainTabControl.TabFont = New System.Drawing.Font("_Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.MainTabControl.TabIndex = 16
-        Me.MainTabControl.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.MainTabItem, Me.FifthTabItem, Me.FourthTabItem, Me.SecondaryTabItem, Me.FirstTabItem, Me.SecondTabItem, Me.ThirdTabItem, Me.StatusLabelItem})
+        Me.MainTabControl.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.MainTabItem, Me.FifthTabItem, Me.FourthTabItem, Me.SecondaryTabItem, Me.FirstTabItem, Me.SecondTabItem, Me.ThirdTabItem, Me.lbiOS})
         Me.MainTabControl.TabStyle = DevComponents.DotNetBar.eSuperTabStyle.Office2010BackstageBlue
         'MainTabPanel
-        Me.MainTabPanel.Controls.Add(Me.TwentyFifthButton)
+        Me.MainTabPanel.Controls.Add(Me.btnXSystemRestore)
         Me.MainTabPanel.Controls.Add(Me.BackupButton)
         Me.MainTabPanel.Controls.Add(Me.RestoreButton)
         Me.MainTabPanel.Controls.Add(Me.CleanButton)
@@ -340,30 +340,30 @@ Partial Class frmMain
         Me.MainTabPanel.Size = New System.Drawing.Size(637, 509)
         Me.MainTabPanel.TabIndex = 0
         Me.MainTabPanel.TabItem = Me.MainTabItem
-        'TwentyFifthButton
-        Me.TwentyFifthButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.TwentyFifthButton.AutoExpandOnClick = True
-        Me.TwentyFifthButton.BackColor = System.Drawing.Color.Transparent
-        Me.TwentyFifthButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.TwentyFifthButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.TwentyFifthButton.Image = CType(resources.GetObject("ButtonX24.Image"), System.Drawing.Image)
-        Me.TwentyFifthButton.ImageTextSpacing = 6
-        Me.TwentyFifthButton.Location = New System.Drawing.Point(25, 8)
-        Me.TwentyFifthButton.Name = "ButtonX24"
-        Me.TwentyFifthButton.Size = New System.Drawing.Size(275, 85)
-        Me.TwentyFifthButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.TwentyFifthButton.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.FirstMenuItem, Me.SecondMenuItem})
-        Me.TwentyFifthButton.TabIndex = 18
-        Me.TwentyFifthButton.Text = "خادمك الشخصي؟"
-        Me.TwentyFifthButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'FirstMenuItem
-        Me.FirstMenuItem.GlobalItem = False
-        Me.FirstMenuItem.Name = "ButtonItem66"
-        Me.FirstMenuItem.Text = "ImageEx.ir 4000GB"
-        'SecondMenuItem
-        Me.SecondMenuItem.GlobalItem = False
-        Me.SecondMenuItem.Name = "ButtonItem67"
-        Me.SecondMenuItem.Text = "خصائص أكثر"
+        'btnXSystemRestore
+        Me.btnXSystemRestore.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXSystemRestore.AutoExpandOnClick = True
+        Me.btnXSystemRestore.BackColor = System.Drawing.Color.Transparent
+        Me.btnXSystemRestore.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXSystemRestore.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXSystemRestore.Image = CType(resources.GetObject("ButtonX24.Image"), System.Drawing.Image)
+        Me.btnXSystemRestore.ImageTextSpacing = 6
+        Me.btnXSystemRestore.Location = New System.Drawing.Point(25, 8)
+        Me.btnXSystemRestore.Name = "ButtonX24"
+        Me.btnXSystemRestore.Size = New System.Drawing.Size(275, 85)
+        Me.btnXSystemRestore.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXSystemRestore.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.biCreate, Me.biRestore})
+        Me.btnXSystemRestore.TabIndex = 18
+        Me.btnXSystemRestore.Text = "خادمك الشخصي؟"
+        Me.btnXSystemRestore.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'biCreate
+        Me.biCreate.GlobalItem = False
+        Me.biCreate.Name = "ButtonItem66"
+        Me.biCreate.Text = "ImageEx.ir 4000GB"
+        'biRestore
+        Me.biRestore.GlobalItem = False
+        Me.biRestore.Name = "ButtonItem67"
+        Me.biRestore.Text = "خصائص أكثر"
         'BackupButton
         Me.BackupButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.BackupButton.BackColor = System.Drawing.Color.Transparent
@@ -541,8 +541,8 @@ Partial Class frmMain
         Me.FourthTabPanel.Controls.Add(Me.NineteenthButton)
         Me.FourthTabPanel.Controls.Add(Me.TwentiethButton)
         Me.FourthTabPanel.Controls.Add(Me.TwentyFirstButton)
-        Me.FourthTabPanel.Controls.Add(Me.TwentySecondButton)
-        Me.FourthTabPanel.Controls.Add(Me.TwentyThirdButton)
+        Me.FourthTabPanel.Controls.Add(Me.btnXBCD)
+        Me.FourthTabPanel.Controls.Add(Me.btnXSystemSpeed)
         Me.FourthTabPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FourthTabPanel.Location = New System.Drawing.Point(187, 0)
         Me.FourthTabPanel.Name = "SuperTabControlPanel6"
@@ -591,34 +591,34 @@ Partial Class frmMain
         Me.TwentyFirstButton.TabIndex = 7
         Me.TwentyFirstButton.Text = "علامات التبويب إغلاق"
         Me.TwentyFirstButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'TwentySecondButton
-        Me.TwentySecondButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.TwentySecondButton.BackColor = System.Drawing.Color.Transparent
-        Me.TwentySecondButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.TwentySecondButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.TwentySecondButton.Image = CType(resources.GetObject("ButtonX49.Image"), System.Drawing.Image)
-        Me.TwentySecondButton.ImageTextSpacing = 6
-        Me.TwentySecondButton.Location = New System.Drawing.Point(321, 8)
-        Me.TwentySecondButton.Name = "ButtonX49"
-        Me.TwentySecondButton.Size = New System.Drawing.Size(275, 85)
-        Me.TwentySecondButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.TwentySecondButton.TabIndex = 6
-        Me.TwentySecondButton.Text = "ما تفضله"
-        Me.TwentySecondButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'TwentyThirdButton
-        Me.TwentyThirdButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.TwentyThirdButton.BackColor = System.Drawing.Color.Transparent
-        Me.TwentyThirdButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.TwentyThirdButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.TwentyThirdButton.Image = CType(resources.GetObject("ButtonX51.Image"), System.Drawing.Image)
-        Me.TwentyThirdButton.ImageTextSpacing = 6
-        Me.TwentyThirdButton.Location = New System.Drawing.Point(25, 8)
-        Me.TwentyThirdButton.Name = "ButtonX51"
-        Me.TwentyThirdButton.Size = New System.Drawing.Size(275, 85)
-        Me.TwentyThirdButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.TwentyThirdButton.TabIndex = 5
-        Me.TwentyThirdButton.Text = "منظر اسطواني"
-        Me.TwentyThirdButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXBCD
+        Me.btnXBCD.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXBCD.BackColor = System.Drawing.Color.Transparent
+        Me.btnXBCD.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXBCD.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXBCD.Image = CType(resources.GetObject("ButtonX49.Image"), System.Drawing.Image)
+        Me.btnXBCD.ImageTextSpacing = 6
+        Me.btnXBCD.Location = New System.Drawing.Point(321, 8)
+        Me.btnXBCD.Name = "ButtonX49"
+        Me.btnXBCD.Size = New System.Drawing.Size(275, 85)
+        Me.btnXBCD.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXBCD.TabIndex = 6
+        Me.btnXBCD.Text = "ما تفضله"
+        Me.btnXBCD.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXSystemSpeed
+        Me.btnXSystemSpeed.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXSystemSpeed.BackColor = System.Drawing.Color.Transparent
+        Me.btnXSystemSpeed.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXSystemSpeed.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXSystemSpeed.Image = CType(resources.GetObject("ButtonX51.Image"), System.Drawing.Image)
+        Me.btnXSystemSpeed.ImageTextSpacing = 6
+        Me.btnXSystemSpeed.Location = New System.Drawing.Point(25, 8)
+        Me.btnXSystemSpeed.Name = "ButtonX51"
+        Me.btnXSystemSpeed.Size = New System.Drawing.Size(275, 85)
+        Me.btnXSystemSpeed.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXSystemSpeed.TabIndex = 5
+        Me.btnXSystemSpeed.Text = "منظر اسطواني"
+        Me.btnXSystemSpeed.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'FifthTabItem
         Me.FifthTabItem.AttachedControl = Me.FourthTabPanel
         Me.FifthTabItem.GlobalItem = False
@@ -755,7 +755,7 @@ Partial Class frmMain
         Me.SecondaryTabPanel.Controls.Add(Me.ExitButton)
         Me.SecondaryTabPanel.Controls.Add(Me.AboutButton)
         Me.SecondaryTabPanel.Controls.Add(Me.HelpButton)
-        Me.SecondaryTabPanel.Controls.Add(Me.SettingsButton)
+        Me.SecondaryTabPanel.Controls.Add(Me.btnXCustomSystem)
         Me.SecondaryTabPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SecondaryTabPanel.Location = New System.Drawing.Point(187, 0)
         Me.SecondaryTabPanel.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
@@ -847,20 +847,20 @@ Partial Class frmMain
         Me.HelpButton.TabIndex = 9
         Me.HelpButton.Text = "Help"
         Me.HelpButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'SettingsButton
-        Me.SettingsButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.SettingsButton.BackColor = System.Drawing.Color.Transparent
-        Me.SettingsButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.SettingsButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.SettingsButton.Image = CType(resources.GetObject("SettingsButton.Image"), System.Drawing.Image)
-        Me.SettingsButton.ImageTextSpacing = 6
-        Me.SettingsButton.Location = New System.Drawing.Point(26, 8)
-        Me.SettingsButton.Name = "SettingsButton"
-        Me.SettingsButton.Size = New System.Drawing.Size(275, 85)
-        Me.SettingsButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.SettingsButton.TabIndex = 8
-        Me.SettingsButton.Text = "Settings"
-        Me.SettingsButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXCustomSystem
+        Me.btnXCustomSystem.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXCustomSystem.BackColor = System.Drawing.Color.Transparent
+        Me.btnXCustomSystem.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXCustomSystem.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXCustomSystem.Image = CType(resources.GetObject("SettingsButton.Image"), System.Drawing.Image)
+        Me.btnXCustomSystem.ImageTextSpacing = 6
+        Me.btnXCustomSystem.Location = New System.Drawing.Point(26, 8)
+        Me.btnXCustomSystem.Name = "SettingsButton"
+        Me.btnXCustomSystem.Size = New System.Drawing.Size(275, 85)
+        Me.btnXCustomSystem.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXCustomSystem.TabIndex = 8
+        Me.btnXCustomSystem.Text = "Settings"
+        Me.btnXCustomSystem.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'SecondaryTabItem
         Me.SecondaryTabItem.AttachedControl = Me.SecondaryTabPanel
         Me.SecondaryTabItem.CanCustomize = False
@@ -873,12 +873,12 @@ Partial Class frmMain
         Me.SecondaryTabItem.TextAlignment = DevComponents.DotNetBar.eItemAlignment.Near
         'ThirdTabPanel
         Me.ThirdTabPanel.Controls.Add(Me.ServicesButton)
-        Me.ThirdTabPanel.Controls.Add(Me.StartupButton)
-        Me.ThirdTabPanel.Controls.Add(Me.ProcessesButton)
+        Me.ThirdTabPanel.Controls.Add(Me.btnXFilesAndFolder)
+        Me.ThirdTabPanel.Controls.Add(Me.btnXOtherSecurity)
         Me.ThirdTabPanel.Controls.Add(Me.NetworkButton)
-        Me.ThirdTabPanel.Controls.Add(Me.UsersButton)
-        Me.ThirdTabPanel.Controls.Add(Me.DriversButton)
-        Me.ThirdTabPanel.Controls.Add(Me.FirstButton)
+        Me.ThirdTabPanel.Controls.Add(Me.btnXPrivacyProtector)
+        Me.ThirdTabPanel.Controls.Add(Me.btnXDrivesAndPrograms)
+        Me.ThirdTabPanel.Controls.Add(Me.btnXSystemSecurity)
         Me.ThirdTabPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ThirdTabPanel.Location = New System.Drawing.Point(187, 0)
         Me.ThirdTabPanel.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
@@ -900,34 +900,34 @@ Partial Class frmMain
         Me.ServicesButton.TabIndex = 12
         Me.ServicesButton.Text = "Services"
         Me.ServicesButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'StartupButton
-        Me.StartupButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.StartupButton.BackColor = System.Drawing.Color.Transparent
-        Me.StartupButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.StartupButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.StartupButton.Image = CType(resources.GetObject("StartupButton.Image"), System.Drawing.Image)
-        Me.StartupButton.ImageTextSpacing = 6
-        Me.StartupButton.Location = New System.Drawing.Point(322, 105)
-        Me.StartupButton.Name = "StartupButton"
-        Me.StartupButton.Size = New System.Drawing.Size(275, 85)
-        Me.StartupButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.StartupButton.TabIndex = 10
-        Me.StartupButton.Text = "Startup"
-        Me.StartupButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'ProcessesButton
-        Me.ProcessesButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.ProcessesButton.BackColor = System.Drawing.Color.Transparent
-        Me.ProcessesButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.ProcessesButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ProcessesButton.Image = CType(resources.GetObject("ProcessesButton.Image"), System.Drawing.Image)
-        Me.ProcessesButton.ImageTextSpacing = 6
-        Me.ProcessesButton.Location = New System.Drawing.Point(322, 8)
-        Me.ProcessesButton.Name = "ProcessesButton"
-        Me.ProcessesButton.Size = New System.Drawing.Size(275, 85)
-        Me.ProcessesButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.ProcessesButton.TabIndex = 8
-        Me.ProcessesButton.Text = "Processes"
-        Me.ProcessesButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXFilesAndFolder
+        Me.btnXFilesAndFolder.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXFilesAndFolder.BackColor = System.Drawing.Color.Transparent
+        Me.btnXFilesAndFolder.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXFilesAndFolder.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXFilesAndFolder.Image = CType(resources.GetObject("StartupButton.Image"), System.Drawing.Image)
+        Me.btnXFilesAndFolder.ImageTextSpacing = 6
+        Me.btnXFilesAndFolder.Location = New System.Drawing.Point(322, 105)
+        Me.btnXFilesAndFolder.Name = "StartupButton"
+        Me.btnXFilesAndFolder.Size = New System.Drawing.Size(275, 85)
+        Me.btnXFilesAndFolder.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXFilesAndFolder.TabIndex = 10
+        Me.btnXFilesAndFolder.Text = "Startup"
+        Me.btnXFilesAndFolder.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXOtherSecurity
+        Me.btnXOtherSecurity.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXOtherSecurity.BackColor = System.Drawing.Color.Transparent
+        Me.btnXOtherSecurity.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXOtherSecurity.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXOtherSecurity.Image = CType(resources.GetObject("ProcessesButton.Image"), System.Drawing.Image)
+        Me.btnXOtherSecurity.ImageTextSpacing = 6
+        Me.btnXOtherSecurity.Location = New System.Drawing.Point(322, 8)
+        Me.btnXOtherSecurity.Name = "ProcessesButton"
+        Me.btnXOtherSecurity.Size = New System.Drawing.Size(275, 85)
+        Me.btnXOtherSecurity.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXOtherSecurity.TabIndex = 8
+        Me.btnXOtherSecurity.Text = "Processes"
+        Me.btnXOtherSecurity.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'NetworkButton
         Me.NetworkButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.NetworkButton.BackColor = System.Drawing.Color.Transparent
@@ -942,48 +942,48 @@ Partial Class frmMain
         Me.NetworkButton.TabIndex = 13
         Me.NetworkButton.Text = "Network"
         Me.NetworkButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'UsersButton
-        Me.UsersButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.UsersButton.BackColor = System.Drawing.Color.Transparent
-        Me.UsersButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.UsersButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.UsersButton.Image = CType(resources.GetObject("UsersButton.Image"), System.Drawing.Image)
-        Me.UsersButton.ImageTextSpacing = 6
-        Me.UsersButton.Location = New System.Drawing.Point(26, 202)
-        Me.UsersButton.Name = "UsersButton"
-        Me.UsersButton.Size = New System.Drawing.Size(275, 85)
-        Me.UsersButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.UsersButton.TabIndex = 11
-        Me.UsersButton.Text = "Users"
-        Me.UsersButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'DriversButton
-        Me.DriversButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.DriversButton.BackColor = System.Drawing.Color.Transparent
-        Me.DriversButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.DriversButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.DriversButton.Image = CType(resources.GetObject("DriversButton.Image"), System.Drawing.Image)
-        Me.DriversButton.ImageTextSpacing = 6
-        Me.DriversButton.Location = New System.Drawing.Point(26, 105)
-        Me.DriversButton.Name = "DriversButton"
-        Me.DriversButton.Size = New System.Drawing.Size(275, 85)
-        Me.DriversButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.DriversButton.TabIndex = 9
-        Me.DriversButton.Text = "Drivers"
-        Me.DriversButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'FirstButton
-        Me.FirstButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.FirstButton.BackColor = System.Drawing.Color.Transparent
-        Me.FirstButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.FirstButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.FirstButton.Image = CType(resources.GetObject("FirstButton.Image"), System.Drawing.Image)
-        Me.FirstButton.ImageTextSpacing = 6
-        Me.FirstButton.Location = New System.Drawing.Point(26, 8)
-        Me.FirstButton.Name = "FirstButton"
-        Me.FirstButton.Size = New System.Drawing.Size(275, 85)
-        Me.FirstButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.FirstButton.TabIndex = 7
-        Me.FirstButton.Text = "System Information"
-        Me.FirstButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXPrivacyProtector
+        Me.btnXPrivacyProtector.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXPrivacyProtector.BackColor = System.Drawing.Color.Transparent
+        Me.btnXPrivacyProtector.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXPrivacyProtector.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXPrivacyProtector.Image = CType(resources.GetObject("UsersButton.Image"), System.Drawing.Image)
+        Me.btnXPrivacyProtector.ImageTextSpacing = 6
+        Me.btnXPrivacyProtector.Location = New System.Drawing.Point(26, 202)
+        Me.btnXPrivacyProtector.Name = "UsersButton"
+        Me.btnXPrivacyProtector.Size = New System.Drawing.Size(275, 85)
+        Me.btnXPrivacyProtector.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXPrivacyProtector.TabIndex = 11
+        Me.btnXPrivacyProtector.Text = "Users"
+        Me.btnXPrivacyProtector.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXDrivesAndPrograms
+        Me.btnXDrivesAndPrograms.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXDrivesAndPrograms.BackColor = System.Drawing.Color.Transparent
+        Me.btnXDrivesAndPrograms.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXDrivesAndPrograms.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXDrivesAndPrograms.Image = CType(resources.GetObject("DriversButton.Image"), System.Drawing.Image)
+        Me.btnXDrivesAndPrograms.ImageTextSpacing = 6
+        Me.btnXDrivesAndPrograms.Location = New System.Drawing.Point(26, 105)
+        Me.btnXDrivesAndPrograms.Name = "DriversButton"
+        Me.btnXDrivesAndPrograms.Size = New System.Drawing.Size(275, 85)
+        Me.btnXDrivesAndPrograms.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXDrivesAndPrograms.TabIndex = 9
+        Me.btnXDrivesAndPrograms.Text = "Drivers"
+        Me.btnXDrivesAndPrograms.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXSystemSecurity
+        Me.btnXSystemSecurity.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXSystemSecurity.BackColor = System.Drawing.Color.Transparent
+        Me.btnXSystemSecurity.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXSystemSecurity.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXSystemSecurity.Image = CType(resources.GetObject("FirstButton.Image"), System.Drawing.Image)
+        Me.btnXSystemSecurity.ImageTextSpacing = 6
+        Me.btnXSystemSecurity.Location = New System.Drawing.Point(26, 8)
+        Me.btnXSystemSecurity.Name = "FirstButton"
+        Me.btnXSystemSecurity.Size = New System.Drawing.Size(275, 85)
+        Me.btnXSystemSecurity.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXSystemSecurity.TabIndex = 7
+        Me.btnXSystemSecurity.Text = "System Information"
+        Me.btnXSystemSecurity.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'FirstTabItem
         Me.FirstTabItem.AttachedControl = Me.ThirdTabPanel
         Me.FirstTabItem.CanCustomize = False
@@ -995,11 +995,11 @@ Partial Class frmMain
         Me.FirstTabItem.Text = "System"
         Me.FirstTabItem.TextAlignment = DevComponents.DotNetBar.eItemAlignment.Near
         'FirstTabPanel
-        Me.FirstTabPanel.Controls.Add(Me.SecondButton)
+        Me.FirstTabPanel.Controls.Add(Me.btnXWifiManager)
         Me.FirstTabPanel.Controls.Add(Me.ThirdButton)
         Me.FirstTabPanel.Controls.Add(Me.FourthButton)
         Me.FirstTabPanel.Controls.Add(Me.FifthButton)
-        Me.FirstTabPanel.Controls.Add(Me.SixthButton)
+        Me.FirstTabPanel.Controls.Add(Me.btnXSystemNetwork)
         Me.FirstTabPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FirstTabPanel.Location = New System.Drawing.Point(187, 0)
         Me.FirstTabPanel.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
@@ -1007,20 +1007,20 @@ Partial Class frmMain
         Me.FirstTabPanel.Size = New System.Drawing.Size(637, 509)
         Me.FirstTabPanel.TabIndex = 5
         Me.FirstTabPanel.TabItem = Me.SecondTabItem
-        'SecondButton
-        Me.SecondButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.SecondButton.BackColor = System.Drawing.Color.Transparent
-        Me.SecondButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.SecondButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.SecondButton.Image = CType(resources.GetObject("ButtonX53.Image"), System.Drawing.Image)
-        Me.SecondButton.ImageTextSpacing = 6
-        Me.SecondButton.Location = New System.Drawing.Point(25, 202)
-        Me.SecondButton.Name = "ButtonX53"
-        Me.SecondButton.Size = New System.Drawing.Size(275, 85)
-        Me.SecondButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.SecondButton.TabIndex = 9
-        Me.SecondButton.Text = "إخلاء"
-        Me.SecondButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXWifiManager
+        Me.btnXWifiManager.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXWifiManager.BackColor = System.Drawing.Color.Transparent
+        Me.btnXWifiManager.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXWifiManager.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXWifiManager.Image = CType(resources.GetObject("ButtonX53.Image"), System.Drawing.Image)
+        Me.btnXWifiManager.ImageTextSpacing = 6
+        Me.btnXWifiManager.Location = New System.Drawing.Point(25, 202)
+        Me.btnXWifiManager.Name = "ButtonX53"
+        Me.btnXWifiManager.Size = New System.Drawing.Size(275, 85)
+        Me.btnXWifiManager.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXWifiManager.TabIndex = 9
+        Me.btnXWifiManager.Text = "إخلاء"
+        Me.btnXWifiManager.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'ThirdButton
         Me.ThirdButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.ThirdButton.BackColor = System.Drawing.Color.Transparent
@@ -1063,20 +1063,20 @@ Partial Class frmMain
         Me.FifthButton.TabIndex = 6
         Me.FifthButton.Text = "العرض"
         Me.FifthButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
-        'SixthButton
-        Me.SixthButton.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.SixthButton.BackColor = System.Drawing.Color.Transparent
-        Me.SixthButton.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.SixthButton.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.SixthButton.Image = CType(resources.GetObject("ButtonX57.Image"), System.Drawing.Image)
-        Me.SixthButton.ImageTextSpacing = 6
-        Me.SixthButton.Location = New System.Drawing.Point(25, 8)
-        Me.SixthButton.Name = "ButtonX57"
-        Me.SixthButton.Size = New System.Drawing.Size(275, 85)
-        Me.SixthButton.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.SixthButton.TabIndex = 5
-        Me.SixthButton.Text = "خيارات الموقع العام"
-        Me.SixthButton.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
+        'btnXSystemNetwork
+        Me.btnXSystemNetwork.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnXSystemNetwork.BackColor = System.Drawing.Color.Transparent
+        Me.btnXSystemNetwork.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnXSystemNetwork.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnXSystemNetwork.Image = CType(resources.GetObject("ButtonX57.Image"), System.Drawing.Image)
+        Me.btnXSystemNetwork.ImageTextSpacing = 6
+        Me.btnXSystemNetwork.Location = New System.Drawing.Point(25, 8)
+        Me.btnXSystemNetwork.Name = "ButtonX57"
+        Me.btnXSystemNetwork.Size = New System.Drawing.Size(275, 85)
+        Me.btnXSystemNetwork.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnXSystemNetwork.TabIndex = 5
+        Me.btnXSystemNetwork.Text = "خيارات الموقع العام"
+        Me.btnXSystemNetwork.TextAlignment = DevComponents.DotNetBar.eButtonTextAlignment.Left
         'SecondTabItem
         Me.SecondTabItem.AttachedControl = Me.FirstTabPanel
         Me.SecondTabItem.CanCustomize = False
@@ -1108,12 +1108,12 @@ Partial Class frmMain
         Me.SeventhTabPanel.Name = "SuperTabControlPanel15"
         Me.SeventhTabPanel.Size = New System.Drawing.Size(637, 509)
         Me.SeventhTabPanel.TabIndex = 0
-        'StatusLabelItem
-        Me.StatusLabelItem.BeginGroup = True
-        Me.StatusLabelItem.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StatusLabelItem.Name = "LabelItem1"
-        Me.StatusLabelItem.TextAlignment = System.Drawing.StringAlignment.Center
-        Me.StatusLabelItem.WordWrap = True
+        'lbiOS
+        Me.lbiOS.BeginGroup = True
+        Me.lbiOS.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbiOS.Name = "LabelItem1"
+        Me.lbiOS.TextAlignment = System.Drawing.StringAlignment.Center
+        Me.lbiOS.WordWrap = True
         'frmMain
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
@@ -1133,8 +1133,8 @@ Partial Class frmMain
         Me.HeaderPanel.ResumeLayout(False)
         Me.FooterPanel.ResumeLayout(False)
         Me.FooterPanel.PerformLayout()
-        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.IconPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picMin, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picClose, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BannerPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MainTabControl, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainTabControl.ResumeLayout(False)

@@ -46,12 +46,12 @@ Partial Public Class frmMain
         ScaleControlSizes() '设置图标大小
         InitializeTitleButtons()
 
-        Me.StatusLabelItem.Text = GetOsDescription() '获得操作系统信息
+        Me.lbiOS.Text = GetOsDescription() '获得操作系统信息
 
         ' In both branches LoadWorker runs exactly once: directly here, or from ScanWorker after
-        ' the helper starts. RefreshButton stays disabled until ScanWorker re-enables it.
+        ' the helper starts. btnXUpdates stays disabled until ScanWorker re-enables it.
         If Not ConsoleHost.HelpProvider.Preferences.bShieldUpdateMgmt Then
-            Me.RefreshButton.Enabled = False
+            Me.btnXUpdates.Enabled = False
             ScanWorker.RunWorkerAsync()
         Else
             Application.DoEvents()
@@ -76,7 +76,7 @@ Partial Public Class frmMain
         Dim cof As Single = DPI.GetDPIScale
         ' The new size is built from the current size, so this method must run only once or the
         ' scaling compounds.
-        Me.RefreshButton.ImageFixedSize = New System.Drawing.Size(CInt(Me.RefreshButton.ImageFixedSize.Width * cof), CInt(Me.RefreshButton.ImageFixedSize.Height * cof))
+        Me.btnXUpdates.ImageFixedSize = New System.Drawing.Size(CInt(Me.btnXUpdates.ImageFixedSize.Width * cof), CInt(Me.btnXUpdates.ImageFixedSize.Height * cof))
         Me.PrimaryButton.ImageFixedSize = New System.Drawing.Size(CInt(Me.PrimaryButton.ImageFixedSize.Width * cof), CInt(Me.PrimaryButton.ImageFixedSize.Height * cof))
 
         Dim ictrl As Integer = 40
@@ -243,7 +243,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HelperProcessStarted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ScanWorker.RunWorkerCompleted
-        Me.RefreshButton.Enabled = True
+        Me.btnXUpdates.Enabled = True
         Application.DoEvents()
         LoadWorker.RunWorkerAsync()
     End Sub
@@ -313,7 +313,7 @@ Partial Public Class frmMain
         ' set.
         DeepTitleColor()
 
-        ' The LogoPictureBox (minimise) and IconPictureBox (close) hover handlers swap between
+        ' The picMin (minimise) and picClose (close) hover handlers swap between
         ' these images.
         _sidebarImage = Icons.MinButtonEnter
         _headerImage = Icons.MinButtonNormal
@@ -323,11 +323,11 @@ Partial Public Class frmMain
         _logoImage = Icons.CloseButtonNormal
         _footerImage = Icons.CloseButtonDown
 
-        Me.TitleLabel.Text = SoftwareInfo.ProductVersion
+        Me.lblVer.Text = SoftwareInfo.ProductVersion
 
         FormSetting.MoveFormByMouseDown(Me.FooterPanel, Me)
 
-        If ConsoleHost.HelpProvider.IsRegistered Then Me.InfoLabel.Visible = False
+        If ConsoleHost.HelpProvider.IsRegistered Then Me.lblUnregistered.Visible = False
 
     End Sub
 
@@ -343,41 +343,41 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' IconPictureBox closes the form and LogoPictureBox minimises it.
+    ''' picClose closes the form and picMin minimises it.
     ''' </summary>
-    Private Sub OnTitleButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoPictureBox.Click, IconPictureBox.Click
-        If sender Is IconPictureBox Then
+    Private Sub OnTitleButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMin.Click, picClose.Click
+        If sender Is picClose Then
             Me.Close()
-        ElseIf sender Is LogoPictureBox Then
+        ElseIf sender Is picMin Then
             Me.WindowState = FormWindowState.Minimized
         End If
     End Sub
 
-    Private Sub OnTitleButtonEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoPictureBox.MouseEnter, IconPictureBox.MouseEnter
-        If sender Is IconPictureBox Then
-            IconPictureBox.Image = _buttonImage
+    Private Sub OnTitleButtonEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMin.MouseEnter, picClose.MouseEnter
+        If sender Is picClose Then
+            picClose.Image = _buttonImage
         Else
-            LogoPictureBox.Image = _sidebarImage
+            picMin.Image = _sidebarImage
         End If
     End Sub
 
-    Private Sub OnTitleButtonLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoPictureBox.MouseLeave, IconPictureBox.MouseLeave
-        If sender Is IconPictureBox Then
-            IconPictureBox.Image = _logoImage
+    Private Sub OnTitleButtonLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMin.MouseLeave, picClose.MouseLeave
+        If sender Is picClose Then
+            picClose.Image = _logoImage
         Else
-            LogoPictureBox.Image = _headerImage
+            picMin.Image = _headerImage
         End If
     End Sub
 
-    Private Sub OnTitleButtonDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LogoPictureBox.MouseDown, IconPictureBox.MouseDown
-        If sender Is IconPictureBox Then
-            IconPictureBox.Image = _footerImage
+    Private Sub OnTitleButtonDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picMin.MouseDown, picClose.MouseDown
+        If sender Is picClose Then
+            picClose.Image = _footerImage
         Else
-            LogoPictureBox.Image = _tabIconImage
+            picMin.Image = _tabIconImage
         End If
     End Sub
 
-    Private Sub OpenUserGuide(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
+    Private Sub OpenUserGuide(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXUpdates.Click
         Try
             ' This starts the same file as the background helper, but without its argument.
             Process.Start(Application.StartupPath & StringPool.ReadString(65362))
@@ -386,12 +386,12 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileMenuItem.Click
+    Private Sub ShowOptionsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biOptions.Click
         Dim newFrm As New frmOptions
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub OpenReadme(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolsMenuItem.Click
+    Private Sub OpenReadme(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BiHelp.Click
         Try
             Process.Start(Application.StartupPath & StringPool.ReadString(65837))
         Catch ex As Exception
@@ -399,7 +399,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowRegistrationDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
+    Private Sub ShowRegistrationDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BiBuyAndRegister.Click
         If ConsoleHost.HelpProvider.IsRegistered Then
             MessageBox.Show(AppInfoHolder.AppInfo.Info.Title & StringPool.ReadString(65856) & W7MPCL.MyClsDetermineRegister.GetRegName, AppInfoHolder.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
@@ -408,7 +408,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
+    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BiAbout.Click
         Dim newfrm As New frmAbout
         newfrm.ShowDialog()
     End Sub
@@ -417,7 +417,7 @@ Partial Public Class frmMain
 
 #Region "创建还原点"
 
-    Private Sub CreateRestorePointClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstMenuItem.Click
+    Private Sub CreateRestorePointClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biCreate.Click
         Me.Cursor = Cursors.WaitCursor
         ' The form is disabled while the restore point is created, so a second request cannot
         ' start.
@@ -430,7 +430,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "打开系统目录下的程序"
-    Private Sub OpenSystemFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondMenuItem.Click
+    Private Sub OpenSystemFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biRestore.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Process.Start(Environment.SystemDirectory.ToString & StringPool.ReadString(65905))
@@ -441,59 +441,59 @@ Partial Public Class frmMain
 #End Region
 
 #Region "工具"
-    Private Sub btnXCustomSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsButton.Click
+    Private Sub btnXCustomSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXCustomSystem.Click
         Dim newFrm As New frmSystemPersonality
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXSystemSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click
+    Private Sub btnXSystemSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXSystemSecurity.Click
         Dim newFrm As New frmSysSecurity
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXDrivesAndPrograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DriversButton.Click
+    Private Sub btnXDrivesAndPrograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXDrivesAndPrograms.Click
         Dim newFrm As New frmSecDrvProgram
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXFilesAndFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartupButton.Click
+    Private Sub btnXFilesAndFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXFilesAndFolder.Click
         Dim newFrm As New frmFileFolderSec
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXOtherSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProcessesButton.Click
+    Private Sub btnXOtherSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXOtherSecurity.Click
         Dim newFrm As New frmControlPanel
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXSystemRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentyFifthButton.Click
+    Private Sub btnXSystemRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXSystemRestore.Click
         Dim newFrm As New frmShadowStorage
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXSystemNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthButton.Click
+    Private Sub btnXSystemNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXSystemNetwork.Click
         Dim newFrm As New frmNetWork
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXWifiManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
+    Private Sub btnXWifiManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXWifiManager.Click
         Dim newFrm As New frmWiFiManager
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXSystemSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentyThirdButton.Click
+    Private Sub btnXSystemSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXSystemSpeed.Click
         Dim newFrm As New frmSysSpeed
         newFrm.ShowDialog()
     End Sub
 
-    Private Sub btnXBCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwentySecondButton.Click
+    Private Sub btnXBCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXBCD.Click
         Dim newFrm As New frmBCD
         newFrm.ShowDialog()
     End Sub
 #End Region
 
 #Region "隐私保护"
-    Private Sub btnXPrivacyProtector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersButton.Click
+    Private Sub btnXPrivacyProtector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXPrivacyProtector.Click
         RunSeparateProgram(Me, "PrivacyProtector.exe")
     End Sub
 #End Region

@@ -7,15 +7,7 @@ Partial Public Class frmMain
     Friend WithEvents SidebarPanel As DevComponents.DotNetBar.PanelEx
     Friend WithEvents StatusPanel As DevComponents.DotNetBar.PanelEx
     Friend WithEvents FooterPanel As DevComponents.DotNetBar.PanelEx
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents PrimaryButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents FileMenuItem As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ToolsMenuItem As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents HelpMenuItem As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents OptionsMenuItem As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents RefreshButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents IconPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents BannerPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents LoadWorker As System.ComponentModel.BackgroundWorker
@@ -34,14 +26,9 @@ Partial Public Class frmMain
     Friend WithEvents ExitButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents AboutButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents HelpButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents SettingsButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents SecondaryTabItem As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents ThirdTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents ServicesButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents StartupButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents ProcessesButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents NetworkButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents UsersButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents DriversButton As DevComponents.DotNetBar.ButtonX
 End Class
 End Namespace

@@ -2,14 +2,11 @@ Namespace Windows7Manager
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FirstButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents FirstTabItem As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents FirstTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents SecondButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ThirdButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents FourthButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents FifthButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents SixthButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents SecondTabItem As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SecondTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents SeventhButton As DevComponents.DotNetBar.ButtonX
@@ -31,17 +28,10 @@ Partial Class frmMain
     Friend WithEvents NineteenthButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents TwentiethButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents TwentyFirstButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents TwentySecondButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents TwentyThirdButton As DevComponents.DotNetBar.ButtonX
     Private WithEvents FifthTabItem As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents FifthTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents SixthTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents SeventhTabPanel As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents StatusLabelItem As DevComponents.DotNetBar.LabelItem
-    Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents TwentyFourthButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents TwentyFifthButton As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents FirstMenuItem As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents SecondMenuItem As DevComponents.DotNetBar.ButtonItem
 End Class
 End Namespace
