@@ -262,7 +262,7 @@ Partial Module Moudle_Function
                     p.StartInfo.UseShellExecute = False
                     p.StartInfo.RedirectStandardOutput = True
                     p.StartInfo.CreateNoWindow = True
-                    p.StartInfo.FileName = System.Environment.SystemDirectory.ToString + "\Netsh.exe"
+                    p.StartInfo.FileName = System.Environment.SystemDirectory + "\Netsh.exe"
                     p.StartInfo.Arguments = "int tcp show global"
                     p.Start()
 

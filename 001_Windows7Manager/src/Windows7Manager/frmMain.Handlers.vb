@@ -433,7 +433,7 @@ Partial Public Class frmMain
     Private Sub OpenSystemFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biRestore.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Process.Start(Environment.SystemDirectory.ToString & StringPool.ReadString(65905))
+            Process.Start(Environment.SystemDirectory & StringPool.ReadString(65905))
         Catch ex As Exception
         End Try
         Me.Cursor = Cursors.Default

@@ -61,7 +61,7 @@ Public Class frmWelcome
 
         Try
             ' Launch errors are ignored so the cursor reset below is still reached.
-            Process.Start(Environment.SystemDirectory.ToString & "\sysdm.cpl")
+            Process.Start(Environment.SystemDirectory & "\sysdm.cpl")
         Catch
         End Try
 

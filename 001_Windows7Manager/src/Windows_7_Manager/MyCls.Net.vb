@@ -140,7 +140,7 @@ Partial Module MyCls
                     pro.StartInfo.UseShellExecute = False
                     pro.StartInfo.RedirectStandardOutput = True
                     pro.StartInfo.CreateNoWindow = True
-                    pro.StartInfo.FileName = Environment.SystemDirectory.ToString + "\netsh.exe"
+                    pro.StartInfo.FileName = Environment.SystemDirectory + "\netsh.exe"
                     pro.StartInfo.Arguments = "interface tcp show global"
                     pro.Start()
                     streamrd = pro.StandardOutput
