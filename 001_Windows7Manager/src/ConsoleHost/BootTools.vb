@@ -48,11 +48,11 @@ Module BootTools
                     ' A dashed line separates blocks, and the header line follows it.
                     If s.Contains("---------") Then
                         s = output.ReadLine
-                        ' A block whose header contains "Windows Boot Loader" is only read for its
+                        ' A block whose header contains "{bootmgr}" is only read for its
                         ' default and timeout lines and never becomes a row. The blank line that
                         ' ends it has been consumed, so Continue goes straight on to the next
                         ' line.
-                        If s.Contains("Windows Boot Loader") Then
+                        If s.Contains("{bootmgr}") Then
                             ' ReadLine returns Nothing at end of stream, and VB treats Nothing as
                             ' equal to "", so this loop also stops at end of output.
                             While s <> ""
@@ -114,6 +114,7 @@ Module BootTools
                         fields(1) = ""
                         fields(2) = ""
                         fields(3) = ""
+                        value2 = ""
                     End If
                 End While
 
@@ -138,7 +139,9 @@ Module BootTools
                 proc.StartInfo.Arguments = "/set " & Id & " " & value2 & StringPool.ReadString(439)
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
 
             End Try
         End Sub
@@ -155,8 +158,9 @@ Module BootTools
                 proc.StartInfo.Arguments = "/default " & value2
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -169,8 +173,9 @@ Module BootTools
                 proc.StartInfo.Arguments = "/displayorder " & target
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -183,8 +188,9 @@ Module BootTools
                 proc.StartInfo.Arguments = StringPool.ReadString(490) & value2
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -200,8 +206,9 @@ Module BootTools
                 proc.StartInfo.Arguments = "/timeout " & value2
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -220,8 +227,9 @@ Module BootTools
                 proc.StartInfo.Arguments = "/set " & Id & " device partition=" & drivePath
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -248,8 +256,9 @@ Module BootTools
                 proc.StartInfo.Arguments = StringPool.ReadString(714)
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
+                proc.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -268,7 +277,6 @@ Module BootTools
                 proc.StartInfo.FileName = cmdBCDEDIT
                 proc.StartInfo.Arguments = StringPool.ReadString(775) & entryName & StringPool.ReadString(800)
                 proc.Start()
-                proc.WaitForExit()
 
                 Dim output As IO.StreamReader = proc.StandardOutput
                 identifier = ""
@@ -281,6 +289,7 @@ Module BootTools
                         identifier = "{" & s.Split("{"c)(1).Split("}"c)(0) & StringPool.ReadString(847)
                     End If
                 End While
+                proc.WaitForExit()
 
                 If identifier <> "" Then
                     proc.StartInfo.Arguments = "/set " & identifier & " device partition=" & desiredDriveLetter
@@ -295,7 +304,7 @@ Module BootTools
                     proc.Start()
                     proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
 
-                    proc.StartInfo.Arguments = "/set " & identifier & " path " & desiredDriveLetter
+                    proc.StartInfo.Arguments = "/set " & identifier & " osdevice partition=" & desiredDriveLetter
                     proc.Start()
                     proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
 
@@ -310,7 +319,7 @@ Module BootTools
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -322,7 +331,7 @@ Module BootTools
         Public Function GetVolumeLabel(ByVal drivePath As String) As String
             Try
                 For Each d As IO.DriveInfo In IO.DriveInfo.GetDrives
-                    If drivePath.ToLower & ":" = d.Name.ToLower Then
+                    If drivePath.ToLower & ":" = d.Name.ToLower.TrimEnd("\"c) Then
                         Return d.VolumeLabel.ToString
                     End If
                     ' This keeps the form responsive while drives are enumerated. VolumeLabel
@@ -345,9 +354,10 @@ Module BootTools
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
 
-                ' The result comes from IO.File.Exists on the same string, not from bcdedit's exit
-                ' code.
-                Return IO.File.Exists(bootEntryID)
+                ' The result comes from bcdedit's exit code; a wait that timed out counts as failure.
+                Dim succeeded As Boolean = proc.HasExited AndAlso proc.ExitCode = 0
+                proc.Close()
+                Return succeeded
             Catch ex As Exception
             End Try
             Return False
@@ -363,9 +373,10 @@ Module BootTools
                 proc.Start()
                 proc.WaitForExit(TIMEOUT_WAIT_FOR_PROCESSES)
 
-                ' This returns True whenever the process started, whatever bcdedit returned and
-                ' even if the wait timed out.
-                Return True
+                ' This returns True only when bcdedit exited with code 0 within the wait.
+                Dim succeeded As Boolean = proc.HasExited AndAlso proc.ExitCode = 0
+                proc.Close()
+                Return succeeded
             Catch ex As Exception
             End Try
             Return False
