@@ -35,6 +35,8 @@ Module Load
             ' False means a missing value raises no error.
             regKey.DeleteValue("", False)
         Catch ex As Exception
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
         Try
             regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("")
@@ -45,6 +47,8 @@ Module Load
                 Threading.Thread.Sleep(3000)
             End If
         Catch ex As Exception
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
     End Sub
 End Module
