@@ -17,6 +17,8 @@ Partial Module Moudle_Function
                     vStrArray(1) = ObjRK.GetValue(A.l("SearchContentExtension"), "").ToString
                 Catch ex As Exception
 
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
                 Return vStrArray
             End Get
@@ -30,6 +32,8 @@ Partial Module Moudle_Function
                     ObjRK.SetValue(A.l("SearchContentExtension"), value(1))
                 Catch ex As Exception
 
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Set
         End Property
@@ -71,11 +75,13 @@ Partial Module Moudle_Function
                     ' Both sides are lowercased, so a stored path that differs only in letter case
                     ' still counts as set. A missing key makes OpenSubKey return Nothing, and the
                     ' resulting exception ends as False.
-                    If Registry.LocalMachine.OpenSubKey(A.l("System")).GetValue(A.l("SupportPath"), "").ToString.ToLower = (Application.StartupPath & A.l("SysH")).ToLower Then
-                        Return True
-                    Else
-                        Return False
-                    End If
+                    Using vObjRK As RegistryKey = Registry.LocalMachine.OpenSubKey(A.l("System"))
+                        If vObjRK.GetValue(A.l("SupportPath"), "").ToString.ToLower = (Application.StartupPath & A.l("SysH")).ToLower Then
+                            Return True
+                        Else
+                            Return False
+                        End If
+                    End Using
                 Catch ex As Exception
 
                 End Try
@@ -85,7 +91,9 @@ Partial Module Moudle_Function
                 Try
                     ' This write runs for both True and False, before the branch. A failure here
                     ' does not stop the SupportPath update below.
-                    Registry.ClassesRoot.CreateSubKey(A.l("lnk")).SetValue(A.l("IsShortcut"), "")
+                    Using vObjRK As RegistryKey = Registry.ClassesRoot.CreateSubKey(A.l("lnk"))
+                        vObjRK.SetValue(A.l("IsShortcut"), "")
+                    End Using
                 Catch
 
                 End Try
@@ -94,7 +102,9 @@ Partial Module Moudle_Function
                         ' Writing under LocalMachine normally needs administrator rights. A
                         ' refused write is swallowed, so the getter can still read False after
                         ' this was set to True.
-                        Registry.LocalMachine.CreateSubKey(A.l("System")).SetValue(A.l("SupportPath"), Application.StartupPath & A.l("SysH"))
+                        Using vObjRK As RegistryKey = Registry.LocalMachine.CreateSubKey(A.l("System"))
+                            vObjRK.SetValue(A.l("SupportPath"), Application.StartupPath & A.l("SysH"))
+                        End Using
                     Catch ex As Exception
 
                     End Try
@@ -103,7 +113,9 @@ Partial Module Moudle_Function
                         ' DeleteValue is told not to throw when the value is already absent, so
                         ' clearing twice is harmless. Only a missing key or denied access lands in
                         ' the Catch.
-                        Registry.LocalMachine.OpenSubKey(A.l("System"), True).DeleteValue(A.l("SupportPath"), False)
+                        Using vObjRK As RegistryKey = Registry.LocalMachine.OpenSubKey(A.l("System"), True)
+                            vObjRK.DeleteValue(A.l("SupportPath"), False)
+                        End Using
                     Catch ex As Exception
 
                     End Try
@@ -128,6 +140,8 @@ Partial Module Moudle_Function
                     Return True
                 Catch
                     Return False
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
 
             End Get
@@ -146,6 +160,8 @@ Partial Module Moudle_Function
                         ObjRK.SetValue(A.l("Link"), vArrBytData)
                     End If
                 Catch
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Set
         End Property
@@ -208,10 +224,10 @@ Partial Module Moudle_Function
         End Property
         Public Property HideDesktopIcons() As Boolean
             Get
-                Return (MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, A.l("SStartMenu"), "NoRecentDocsHistory"))
+                Return (MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, A.l("SStartMenu"), "HideIcons"))
             End Get
             Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, A.l("SStartMenu"), "NoRecentDocsHistory", value)
+                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, A.l("SStartMenu"), "HideIcons", value)
             End Set
         End Property
         Public Property NoTaskGrouping() As Boolean
