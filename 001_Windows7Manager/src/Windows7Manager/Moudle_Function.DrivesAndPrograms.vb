@@ -100,14 +100,14 @@ Partial Module Moudle_Function
                 ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
                 ' -1 is returned when the value is absent and means no policy. A stored 0 is a
                 ' policy with no drives.
-                CUNoDrivesOrNoViewOnDriveValue = CLng(ObjRK.GetValue("NoDrives", -1)) 'DWORD 0
-                CUNoViewOnDriveValue = CLng(ObjRK.GetValue("NoViewOnDrive", -1)) 'DWORD 0
+                CUNoDrivesOrNoViewOnDriveValue = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoDrives", -1))) 'DWORD 0
+                CUNoViewOnDriveValue = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoViewOnDrive", -1))) 'DWORD 0
 
-                ' If the current user's Explorer policy key is missing, ObjRK is Nothing and the
-                ' exception skips this key too, so no item is ticked.
+                ' If the current user's Explorer policy key is missing, its masks stay -1 and this
+                ' key is still read.
                 ObjRK = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                LMNoDrivesOrNoViewOnDriveValue = CLng(ObjRK.GetValue("NoDrives", -1)) 'DWORD 0
-                LMNoViewOnDriveValue = CLng(ObjRK.GetValue("NoViewOnDrive", -1)) 'DWORD 0
+                LMNoDrivesOrNoViewOnDriveValue = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoDrives", -1))) 'DWORD 0
+                LMNoViewOnDriveValue = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoViewOnDrive", -1))) 'DWORD 0
 
                 '转盘符
                 CUNDODriverLetter = GetNoDrivesOrNoViewOnDriveLetter(CUNoDrivesOrNoViewOnDriveValue)
@@ -155,7 +155,7 @@ Partial Module Moudle_Function
 
         ''' <summary>
         ''' Turns a drive mask into the EnumNoDrivesOrNoViewOnDrive member names whose bits it
-        ''' shares, each preceded by a space. Returns "" for -1 or when the conversion throws.
+        ''' shares, separated by spaces. Returns "" for -1 or when the conversion throws.
         ''' </summary>
         Private Function GetNoDrivesOrNoViewOnDriveLetter(ByVal NoDrivesOrNoViewOnDriveValue As Long) As String
             If NoDrivesOrNoViewOnDriveValue <> -1 Then
@@ -173,7 +173,7 @@ Partial Module Moudle_Function
                         End If
 
                     Next CurrentValue
-                    SB.Length = SB.Length - 1
+                    If SB.Length > 0 Then SB.Remove(0, 1)
                     Return SB.ToString
 
                 Catch ex As Exception
@@ -210,22 +210,30 @@ Partial Module Moudle_Function
                             UnHideOrNoViewDrives(True, False)
                         Else
                             ' The highest bit, for Z, is 2^25, so the sum fits a DWORD.
-                            Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoDrives", CUHideValue, RegistryValueKind.DWord)
+                            Using PolicyKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
+                                PolicyKey.SetValue("NoDrives", CUHideValue, RegistryValueKind.DWord)
+                            End Using
                         End If
                         If CUNoviewValue = 0 Then
                             UnHideOrNoViewDrives(False, False)
                         Else
-                            Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoViewOnDrive", CUNoviewValue, RegistryValueKind.DWord)
+                            Using PolicyKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
+                                PolicyKey.SetValue("NoViewOnDrive", CUNoviewValue, RegistryValueKind.DWord)
+                            End Using
                         End If
                         If LMHideValue = 0 Then
                             UnHideOrNoViewDrives(True, True)
                         Else
-                            Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoDrives", LMHideValue, RegistryValueKind.DWord)
+                            Using PolicyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
+                                PolicyKey.SetValue("NoDrives", LMHideValue, RegistryValueKind.DWord)
+                            End Using
                         End If
                         If LMNoviewValue = 0 Then
                             UnHideOrNoViewDrives(False, True)
                         Else
-                            Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoViewOnDrive", LMNoviewValue, RegistryValueKind.DWord)
+                            Using PolicyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
+                                PolicyKey.SetValue("NoViewOnDrive", LMNoviewValue, RegistryValueKind.DWord)
+                            End Using
                         End If
                     Catch ex As Exception
 
