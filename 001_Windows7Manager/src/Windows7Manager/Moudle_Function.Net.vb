@@ -231,6 +231,8 @@ Partial Module Moudle_Function
                     End If
                 Catch ex As Exception
                     Return False
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Get
             Set(ByVal value As Boolean)
@@ -245,6 +247,8 @@ Partial Module Moudle_Function
                     End If
                 Catch ex As Exception
 
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Set
         End Property
@@ -286,6 +290,8 @@ Partial Module Moudle_Function
                             ' line without a colon makes sValue(1) throw, which the Catch turns
                             ' into False.
                             Dim sValue As String() = strr.Split(":"c)
+                            readerr.Close()
+                            p.Close()
                             If Trim(sValue(1)).ToLower = "disabled" Then
                                 Return True
                             Else
@@ -443,10 +449,10 @@ Partial Module Moudle_Function
         ''' <remarks></remarks>
         Public Property NoActiveProbe() As Boolean
             Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "SYSTEM\ControlSet001\Services\NlaSvc\Parameters\Internet", "EnableActiveProbing")
+                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, True, "SYSTEM\ControlSet001\Services\NlaSvc\Parameters\Internet", "EnableActiveProbing")
             End Get
             Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "SYSTEM\ControlSet001\Services\NlaSvc\Parameters\Internet", "EnableActiveProbing", value)
+                MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, True, "SYSTEM\ControlSet001\Services\NlaSvc\Parameters\Internet", "EnableActiveProbing", value)
             End Set
         End Property
         ''' <summary>
