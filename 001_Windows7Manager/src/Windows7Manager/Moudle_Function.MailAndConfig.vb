@@ -31,10 +31,11 @@ Partial Module Moudle_Function
             Try
                ' The value name is the full executable path and its data is the launch flag; a
                ' missing key or value throws or misses, and both read as False.
-               Dim reg As RegistryKey = Registry.CurrentUser.OpenSubKey(IE_REG)
-               If reg.GetValue(Str, "").ToString() = "RUNASINVOKER" Then
-                  Return True
-               End If
+               Using reg As RegistryKey = Registry.CurrentUser.OpenSubKey(IE_REG)
+                  If reg.GetValue(Str, "").ToString() = "RUNASINVOKER" Then
+                     Return True
+                  End If
+               End Using
             Catch ex As Exception
             End Try
             Return False
@@ -58,13 +59,15 @@ Partial Module Moudle_Function
             End Try
             Try
                If value = True Then
-                  Dim reg As RegistryKey = Registry.CurrentUser.CreateSubKey(IE_REG)
-                  reg.SetValue(FileName, "RUNASINVOKER")
+                  Using reg As RegistryKey = Registry.CurrentUser.CreateSubKey(IE_REG)
+                     reg.SetValue(FileName, "RUNASINVOKER")
+                  End Using
                Else
                   ' A missing key or value throws here and is swallowed, so clearing an unset flag
                   ' does nothing.
-                  Dim reg As RegistryKey = Registry.CurrentUser.OpenSubKey(IE_REG, True)
-                  reg.DeleteValue(FileName)
+                  Using reg As RegistryKey = Registry.CurrentUser.OpenSubKey(IE_REG, True)
+                     reg.DeleteValue(FileName)
+                  End Using
                End If
             Catch ex As Exception
             End Try
@@ -114,6 +117,8 @@ Partial Module Moudle_Function
                End If
             Catch
                Return False
+            Finally
+               If ObjRK IsNot Nothing Then ObjRK.Close()
             End Try
          End Get
          Set(ByVal value As Boolean)
@@ -129,6 +134,8 @@ Partial Module Moudle_Function
                   ObjRK.DeleteValue("AutoShareWks", False)
                End If
             Catch
+            Finally
+               If ObjRK IsNot Nothing Then ObjRK.Close()
             End Try
          End Set
       End Property
@@ -145,6 +152,8 @@ Partial Module Moudle_Function
                End If
             Catch
                Return False
+            Finally
+               If ObjRK IsNot Nothing Then ObjRK.Close()
             End Try
          End Get
          Set(ByVal value As Boolean)
@@ -156,6 +165,8 @@ Partial Module Moudle_Function
                   ObjRK.DeleteValue("restrictanonymous", False)
                End If
             Catch
+            Finally
+               If ObjRK IsNot Nothing Then ObjRK.Close()
             End Try
          End Set
       End Property
@@ -173,10 +184,11 @@ Partial Module Moudle_Function
          End Get
          Set(ByVal value As Boolean)
             Try
-               ' If the policy key does not exist, nothing is created and the setting is silently
-               ' not written.
+               ' If the policy key does not exist, it is created only when the setting is turned
+               ' on.
                ObjRK = Registry.CurrentUser.OpenSubKey(Poliby_REG, True)
                If value = True Then
+                  If ObjRK Is Nothing Then ObjRK = Registry.CurrentUser.CreateSubKey(Poliby_REG)
                   ObjRK.SetValue("NoRecentDocsNetHood", 1)
                Else
                   ObjRK.DeleteValue("NoRecentDocsNetHood", False)
