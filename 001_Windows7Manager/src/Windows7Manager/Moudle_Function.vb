@@ -31,6 +31,8 @@ Partial Module Moudle_Function
                         Return True
                     End If
                 Catch ex As Exception
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
                 Return False
             End Get
@@ -63,6 +65,7 @@ Partial Module Moudle_Function
                         ObjRK = Registry.CurrentUser.CreateSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\Bags\AllFolders\Shell\" & ClassID)
                         ObjRK.SetValue("FFlags", 1124073473, RegistryValueKind.DWord)
                         ObjRK.SetValue("Mode", 4, RegistryValueKind.DWord)
+                        ObjRK.Close()
                     Else
                         ' Turning the flag off removes the whole subkey instead of resetting the
                         ' values. The False argument makes an absent key a no-op instead of an
@@ -117,7 +120,9 @@ Partial Module Moudle_Function
                 ' LocalizedString is read from the machine-wide CLSID entry. A missing class key,
                 ' a missing value or any read error returns the empty string, so callers cannot
                 ' tell "no name" from "not found".
-                Return Registry.LocalMachine.OpenSubKey("Software\Classes\CLSID\" & ClassID).GetValue("LocalizedString", "").ToString
+                Using ClassKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Classes\CLSID\" & ClassID)
+                    Return ClassKey.GetValue("LocalizedString", "").ToString
+                End Using
             Catch ex As Exception
             End Try
             Return ""
@@ -301,9 +306,9 @@ Partial Module Moudle_Function
         Public Property MultipleInvokePromptMinimum As Boolean
             Get
                 Try
-                    ' Only a stored value whose text is exactly "3" counts as set. A missing value
+                    ' Only a stored value whose text is exactly "16" counts as set. A missing value
                     ' falls back to "15" and reads as False.
-                    If Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer").GetValue("MultipleInvokePromptMinimum", "15").ToString = "3" Then
+                    If Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer").GetValue("MultipleInvokePromptMinimum", "15").ToString = "16" Then
                         Return True
                     End If
                 Catch ex As Exception
