@@ -21,6 +21,9 @@ Public Class frmAbout
             RegisterLabel.Text = "注册用户: 未注册，请购买"
             RegisterLabel.ForeColor = Color.Red
         End If
+    End Sub
+
+    Private Sub frmAbout_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Fades in over about 100 steps of 10 ms, roughly one second, blocking the UI thread;
         ' Update repaints each step because no messages are pumped meanwhile.
         Dim tmpOpacity As Single = 0    '设置渐显动画
