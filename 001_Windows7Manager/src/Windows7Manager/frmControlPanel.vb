@@ -12,7 +12,7 @@ Public Class frmControlPanel
     End Sub
 
     Private Sub chkNoControlPanel_Click(sender As Object, e As EventArgs) Handles chkNoControlPanel.Click
-        If chkNoControlPanel.Checked = True Then livControlPanel.Enabled = False : btnRefresh.Enabled = False : btnAddItem.Enabled = False : btnExecute.Enabled = False : btnHide.Enabled = False : btnDelete.Enabled = False Else If livControlPanel.SelectedItems.Count > 0 Then btnExecute.Enabled = True : btnHide.Enabled = True : btnDelete.Enabled = True Else btnExecute.Enabled = False : btnHide.Enabled = False : btnDelete.Enabled = False
+        If chkNoControlPanel.Checked = True Then livControlPanel.Enabled = False : btnRefresh.Enabled = False : btnAddItem.Enabled = False : btnExecute.Enabled = False : btnHide.Enabled = False : btnDelete.Enabled = False Else livControlPanel.Enabled = True : btnRefresh.Enabled = True : btnAddItem.Enabled = True : If livControlPanel.SelectedItems.Count > 0 Then btnExecute.Enabled = True : btnHide.Enabled = True : btnDelete.Enabled = True Else btnExecute.Enabled = False : btnHide.Enabled = False : btnDelete.Enabled = False
         ' The setting is written after the controls are updated, so a failure here leaves them
         ' already changed.
         CPLMgr.HideControlPanel = chkNoControlPanel.Checked
