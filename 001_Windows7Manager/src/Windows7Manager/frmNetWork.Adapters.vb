@@ -14,7 +14,8 @@ Partial Public Class frmNetWork
         ' Rows from this first query get image 0 and the 37249 string as both column 1 and Tag;
         ' UpdateItemStates keeps the action buttons off for them.
         Dim mos As New ManagementObjectSearcher(ConsoleHost.StringPool.ReadString(78469))
-        For Each objMgt As Object In mos.Get()
+        Using results As ManagementObjectCollection = mos.Get()
+        For Each objMgt As Object In results
             ' Each read property must be non-null, because ToString on a null value throws and
             ' nothing in this method catches it.
             arrItems(0) = objMgt(ConsoleHost.StringPool.ReadString(76409)).ToString
@@ -26,10 +27,13 @@ Partial Public Class frmNetWork
             lvwItem.Tag = ConsoleHost.StringPool.ReadString(37249)
             NetworkList.Items.Add(lvwItem)
         Next
+        End Using
+        mos.Dispose()
         ' Rows from this second query are the only ones that enable the action buttons, because
         ' their Tag matches the check in UpdateItemStates.
         mos = New ManagementObjectSearcher(ConsoleHost.StringPool.ReadString(78552))
-        For Each objMgt As Object In mos.Get()
+        Using results As ManagementObjectCollection = mos.Get()
+        For Each objMgt As Object In results
             arrItems(0) = objMgt(ConsoleHost.StringPool.ReadString(76409)).ToString
             arrItems(1) = ConsoleHost.StringPool.ReadString(78629)
             arrItems(2) = objMgt(ConsoleHost.StringPool.ReadString(3246)).ToString
@@ -39,6 +43,8 @@ Partial Public Class frmNetWork
             lvwItem.Tag = ConsoleHost.StringPool.ReadString(78629)
             NetworkList.Items.Add(lvwItem)
         Next
+        End Using
+        mos.Dispose()
 
         ' Refreshes the button state for the new rows.
         UpdateItemStates(Nothing, Nothing)
@@ -82,10 +88,11 @@ Partial Public Class frmNetWork
         Dim cimhwc As ManagementClass = New ManagementClass(ConsoleHost.StringPool.ReadString(78737))
         Dim shutdown As ManagementBaseObject
         Try
+            Dim selectedPath As String = NetworkList.SelectedItems(0).SubItems(2).Text.ToUpper
             For Each device As Object In cimhwc.GetInstances
                 ' The match ignores case, and the loop does not stop at the first hit, so every
                 ' matching instance gets the call.
-                If device(ConsoleHost.StringPool.ReadString(3246)).ToString.ToUpper = NetworkList.SelectedItems(0).SubItems(2).Text.ToUpper Then
+                If device(ConsoleHost.StringPool.ReadString(3246)).ToString.ToUpper = selectedPath Then
                     shutdown = CallByName(device, ConsoleHost.StringPool.ReadString(78760), CallType.Method, ConsoleHost.StringPool.ReadString(2929), Nothing, Nothing)
                     Dim statusText As String = GetStatusText(Convert.ToInt16(shutdown.Properties(ConsoleHost.StringPool.ReadString(78785)).Value))
                     ' Only code 0 removes the row; any other code is shown, and an unlisted code
@@ -98,6 +105,7 @@ Partial Public Class frmNetWork
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
