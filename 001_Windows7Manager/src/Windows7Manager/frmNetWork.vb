@@ -319,8 +319,8 @@ Partial Public Class frmNetWork
         ' Each of these three values is written only when its gate holds. Otherwise the stored
         ' value stays. SelectedValue is converted with CInt, so it must hold something convertible
         ' to an integer.
-        If SecureOnlyCheck.Enabled Then c1.Congestion_Control_TAB2 = CInt(InterfaceCombo.SelectedValue)
-        If EnableFirewallCheck.Enabled Then c1.Receive_Side_Scaling_TAB2 = CInt(ProfileCombo.SelectedValue)
+        If SecureOnlyCheck.Checked Then c1.Congestion_Control_TAB2 = CInt(InterfaceCombo.SelectedValue)
+        If EnableFirewallCheck.Checked Then c1.Receive_Side_Scaling_TAB2 = CInt(ProfileCombo.SelectedValue)
         If AllowTrafficCheck.Checked Then c1.Scaling_heuristic_TAB2 = CInt(ThresholdInput.Value)
         c1.Checkbox_1_TAB2 = NotifyCheck.Checked
         c1.Checkbox_2_TAB2 = VerboseCheck.Checked
