@@ -56,7 +56,8 @@ Public Class frmShadowStorage
                 End Try
             End If
         Catch ex As Exception
-
+            GBShadowCopy.Enabled = False
+            MessageBox.Show(ex.Message)
         End Try
 
         Try
@@ -174,7 +175,7 @@ Public Class frmShadowStorage
         Else
             lblFreePercentTip.Text = TrackBar1.Value & " % (无限制)"
             ' When the slider is 0 or the size is at or below the 300 MB floor, the size is reset
-            ' to 314572800. So btnOK sends 300 MB even though the label says unlimited.
+            ' to 314572800. When the slider is 0, btnOK sends UNBOUNDED to match the label.
             UsdCompareSize = 314572800
         End If
     End Sub
@@ -191,7 +192,7 @@ Public Class frmShadowStorage
             Dim shellProc As New Process()
             shellProc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             shellProc.StartInfo.FileName = Environment.SystemDirectory & "\vssadmin.exe"
-            shellProc.StartInfo.Arguments = "Add ShadowStorage /for=" & CurDriveLetter & ": /on=" & CurDriveLetter & ": /maxsize=" & FormatUnit.FormatBytes(UsdCompareSize)(0) + FormatUnit.FormatBytes(UsdCompareSize)(1)
+            shellProc.StartInfo.Arguments = "Add ShadowStorage /for=" & CurDriveLetter & ": /on=" & CurDriveLetter & ": /maxsize=" & If(TrackBar1.Value = 0, "UNBOUNDED", FormatUnit.FormatBytes(UsdCompareSize)(0) + FormatUnit.FormatBytes(UsdCompareSize)(1))
             shellProc.Start()
             ' This polls with DoEvents so the window keeps painting while vssadmin runs.
             While shellProc.HasExited = False
@@ -230,7 +231,7 @@ Public Class frmShadowStorage
 
     Private Sub LLSPS_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LLSPS.LinkClicked
         Try
-            Dim shellProc As Process = Process.Start(Environment.SystemDirectory & "\vssadmin.exe ""list shadowstorage")
+            Dim shellProc As Process = Process.Start(Environment.SystemDirectory & "\vssadmin.exe", "list shadowstorage")
         Catch ex As Exception
             Dim msgresult As DialogResult = MessageBox.Show(ex.Message)
         End Try
@@ -270,7 +271,7 @@ Public Class frmShadowStorage
             For Each cDrive As Object In objFSW.InstancesOf("Win32_Volume")
                 ' Only the text after the first "{" of each string is compared, ignoring case. If
                 ' either string lacks "{", indexing throws and the function returns "".
-                If cDrive.Path_.ToString.Split(Chr(123))(1).ToLower & "}" = compareString.Split(Chr(123))(1).ToLower Then
+                If cDrive.Path_.ToString.Split(Chr(123))(1).ToLower = compareString.Split(Chr(123))(1).ToLower Then
                     Return cDrive.Caption
                 End If
             Next
