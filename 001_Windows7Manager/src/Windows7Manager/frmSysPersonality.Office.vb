@@ -299,7 +299,7 @@ Partial Public Class frmSysPersonality
         cmbOutlookFonts.SelectedValue = ""
         chkOutlookMailSendForMat.Checked = True
         cmbOutlookMailSendForMat.SelectedValue = IEnumerators.English.MailFormatRich
-        chkOutLookNavigationSettings.Enabled = True
+        chkOutLookNavigationSettings.Checked = True
         cmbOutLookNavigationSettings.SelectedValue = IEnumerators.English.DefaultNavigationSetting
         chkOutlookMail.Checked = False
     End Sub
