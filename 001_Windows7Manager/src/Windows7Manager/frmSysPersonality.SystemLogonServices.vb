@@ -22,6 +22,7 @@ Namespace Windows7Manager
                 chkEncryptFolder.Checked = .c_DisableEncryptFolder
                 chkDesktopIcons.Checked = .c_DisableDesktopIcons
                 chkFast_Keyboard.Checked = .c_DisableStickyKeys
+                chkPowerFanOptions.Checked = .c_DisablePowerFanOptions
                 chkDisplay_color.Checked = .c_DisableDisplay_colorCalibration
                 chkWindowsErrorReporting.Checked = .c_DisableWindowsErrorReporting
                 chkStartWindows.Checked = .c_DisableStartWindows
