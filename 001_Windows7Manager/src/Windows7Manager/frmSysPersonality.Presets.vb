@@ -102,7 +102,8 @@ Partial Public Class frmSysPersonality
                     Case "systemFiles", "logonTime", "turnOffSVC"
                         .ListItemChecked(lvi.Tag.ToString) = lvi.Checked
                     Case Else
-                        Dim iAutoCreate As Integer = CInt(lvi.SubItems(1).Text)
+                        Dim iAutoCreate As Integer
+                        If Not Integer.TryParse(lvi.SubItems(1).Text, iAutoCreate) Then iAutoCreate = -1
                         If iAutoCreate = -1 Then
                             If lvi.SubItems(3).Text = "Enable" Then
                                 .AutoCreate(lvi.Tag.ToString) = 1
