@@ -182,6 +182,7 @@ Partial Public Class frmSysPersonality
     Private Sub c016dbbc72c1d3fb54f7cf5c347253bb8()
         With c1b0f74136ae7ed6c660345f75ecc03ab
             .c6d5d4f9592f9d7c6ef401c897a0d4c19 = cd6bc6df8083b7971ef02c7a47f23946b.Checked
+            .c5531b878316f94b05e68b5ea4368d230 = cfcf8fa943bd8aba81497726af887a9fb.Checked
             .c289fb8f636e07e83918f9ff584482528 = cdc544a77425541d8f5021257afed538b.Checked
             .cf1ab995ee2ef074e104b63d197c947cc = ce0af4cb48b5346ce00437917963aa52a.Checked
             .c6f08e0ca16d8a4a987bd021a3b1f8488 = c3ea0d1d6d346eab82b21e81da46a1b8c.Checked
