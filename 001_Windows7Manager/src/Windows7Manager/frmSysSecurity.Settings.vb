@@ -11,6 +11,7 @@ Partial Public Class frmSysSecurity
     ''' setting unchanged.
     ''' </summary>
     Dim c32a41755eba3df94908e8e13c0314b37 As cb3a82b35c7f87ab60372955c12dc5b2d
+    Private fileSharingValuesRead As Boolean
 
     ''' <summary>
     ''' UncheckAllControls clears every check box in this panel before it restores the count
@@ -67,6 +68,7 @@ Partial Public Class frmSysSecurity
     ''' after that point are left unwritten.
     ''' </summary>
     Private Sub GetFileSharingControlValues()
+        fileSharingValuesRead = False
         With c32a41755eba3df94908e8e13c0314b37
             ' This group box is enabled only while cc668de2fbd290e500731dbb24fae19f4 is unchecked,
             ' so the basic and custom sharing settings are never both read.
@@ -138,6 +140,7 @@ Partial Public Class frmSysSecurity
                 .cc566fd105a18d2edf915311bb3f199b1 = False
                 .c6d009e9b0fa11c0e6f143622d103143d = 0
             End If
+            fileSharingValuesRead = True
         End With
     End Sub
 
@@ -318,9 +321,13 @@ Partial Public Class frmSysSecurity
         cb21d64febb4f398a4ca01ce96121b5ba()
         c6369f0c38bc47c5fb910f9eec3341bc1()
         cb8fdbe85327a21d9e18a4012dc4d05b5()
-        ' An early Return inside this method does not stop GetControlValues or the call below from
-        ' running.
+        ' An early Return inside this method leaves fileSharingValuesRead False, and then nothing
+        ' further is stored or applied.
         GetFileSharingControlValues()
+        If Not fileSharingValuesRead Then
+            Me.Cursor = Cursors.Default
+            Return
+        End If
         GetControlValues()
         Me.Cursor = Cursors.Default
         A.c84d4ba2517fbf223f4cf2479c54b9a1c.c5901cb7497e627ce22e66b833c077e24()
