@@ -37,7 +37,7 @@ Partial Public Class frmSysSecurityOther
     Private Sub LoadMain()
         W7MPCL.DPI.SetListViewColumnWidth(ListView1)
         Try
-            Dim Service As New ServiceControllerEx(NameOf(ServiceProcess.ServiceController))
+            Dim Service As New ServiceControllerEx("VSS")
             If Service.StartupType = "Disabled" Then
                 If MessageBox.Show(W7M_T_VSSDisabled, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     Service.StartupType = W7M_T_Automatic
@@ -67,7 +67,8 @@ Partial Public Class frmSysSecurityOther
 
             End If
         Catch ex As Exception
-
+            Panel3.Enabled = False
+            MessageBox.Show(ex.Message)
         End Try
 
         Try
