@@ -100,13 +100,15 @@ Partial Public Class frmSysSecurityOther
     Private Property SRInterval() As Int32
         Get
             Try
-                Dim sr As Integer = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore").GetValue("SystemRestorePointCreationFrequency", 0)
-                ' Values below &H15180, including 0 or a missing key (OpenSubKey then returns
-                ' Nothing and the call throws), read back as 1. Above that, "/" divides as
-                ' floating point and the Int32 result rounds to even, so 129600 gives 2, not 1.
-                If sr >= &H15180 Then
-                    Return sr / &H15180
-                End If
+                Using key As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore")
+                    Dim sr As Integer = key.GetValue("SystemRestorePointCreationFrequency", 0)
+                    ' Values below &H15180, including 0 or a missing key (OpenSubKey then returns
+                    ' Nothing and the call throws), read back as 1. Above that, "/" divides as
+                    ' floating point and the Int32 result rounds to even, so 129600 gives 2, not 1.
+                    If sr >= &H15180 Then
+                        Return sr / &H15180
+                    End If
+                End Using
             Catch ex As Exception
             End Try
             Return 1
@@ -114,10 +116,11 @@ Partial Public Class frmSysSecurityOther
         Set(ByVal value As Int32)
             Try
                 ' The day count is stored multiplied by &H15180 (86400): 3 is written as 259200. A
-                ' count above 24855 overflows Int32, the exception is swallowed and the registry
-                ' keeps its old value.
+                ' count above 24855 overflows Int32, the exception is passed to the caller and the
+                ' registry keeps its old value.
                 Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore").SetValue("SystemRestorePointCreationFrequency", value * &H15180)
             Catch ex As Exception
+                Throw
             End Try
         End Set
     End Property
@@ -128,8 +131,12 @@ Partial Public Class frmSysSecurityOther
     End Sub
     Private Sub btnSRApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSRApply.Click
         ' Decimal to Int32 conversion rounds to even, so 2.5 stores 2 days.
-        SRInterval = numSRSpace.Value
-        MessageBox.Show("更改成功！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Try
+            SRInterval = numSRSpace.Value
+            MessageBox.Show("更改成功！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Function RestorePtGetInfo(ByVal SrtEn As String) As String
