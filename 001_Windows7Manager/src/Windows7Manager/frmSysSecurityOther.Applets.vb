@@ -42,7 +42,10 @@ Partial Public Class frmSysSecurityOther
 
                     If MatchExtractGUID.MatchGUID(s) Then
                         s1(1) = s
-                        Dim s2 As String = Registry.LocalMachine.OpenSubKey(CPRegPath & "\" & s).GetValue("", "").ToString
+                        Dim s2 As String
+                        Using nk As RegistryKey = Registry.LocalMachine.OpenSubKey(CPRegPath & "\" & s)
+                            s2 = nk.GetValue("", "").ToString
+                        End Using
                         Dim k As RegistryKey = Registry.ClassesRoot.OpenSubKey("CLSID\" & s)
                         Dim bHide As Boolean
                         ' Without a CLSID key the item is still listed, using only the namespace
@@ -65,6 +68,7 @@ Partial Public Class frmSysSecurityOther
                                 s1(8) = k.OpenSubKey("").GetValue("", "").ToString
                             Catch ex2 As Exception
                             End Try
+                            k.Close()
                         End If
                         If s1(3) <> "" AndAlso s1(3).StartsWith("") Then
                             s1(0) = GetResourceStringFromFile.GetResourceFromIndirectString(s1(3))
@@ -191,7 +195,8 @@ Partial Public Class frmSysSecurityOther
                         Next
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
+                    Exit Property
                 End Try
 
                 'in case is the last item to be unhidden, the explorer process doesn't load 
