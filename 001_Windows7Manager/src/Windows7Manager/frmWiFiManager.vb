@@ -140,6 +140,7 @@ Public Class frmWiFiManager
                                              _interfaceName & """ priority=" & CStr(_selectedItemIndex - 1)
             l_process.Start()
             l_process.WaitForExit()
+            l_process.Close()
         Catch ex As Exception
 
         End Try
@@ -164,6 +165,7 @@ Public Class frmWiFiManager
                                     _interfaceName & """ priority=" & CStr(_selectedItemIndex + 1)
             p.Start()
             p.WaitForExit()
+            p.Close()
         Catch ex As Exception
 
         End Try
@@ -196,6 +198,7 @@ Public Class frmWiFiManager
                                                 _interfaceName & """"
                 l_process.Start()
                 l_process.WaitForExit()
+                l_process.Close()
             Catch ex As Exception
 
             End Try
@@ -218,6 +221,7 @@ Public Class frmWiFiManager
                                             _interfaceName & """ connectionmode=manual"
             l_process.Start()
             l_process.WaitForExit()
+            l_process.Close()
         Catch ex As Exception
 
         End Try
@@ -483,14 +487,14 @@ Public Class frmWiFiManager
                 End Try
 
             End While
+            _profileInfo.Close()
+            l_process.Close()
             ' Starts another netsh process for every row. A match sets the status text and the
             ' colour that disables Delete.
             If l_SSID = GetPreOrderProfile(l_group) Then
                 _profileItem.SubItems(4).Text = "Next to connect"
                 _profileItem.ForeColor = l_profileColor
             End If
-            _profileInfo.Close()
-            l_process.Close()
 
         Next
 
