@@ -29,7 +29,7 @@ Module BCD
 
             'Create Out
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 'Set up the process to run 
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.RedirectStandardOutput = True
@@ -108,6 +108,7 @@ Module BCD
                             strArrInfos(1) = ""
                             strArrInfos(2) = ""
                             strArrInfos(3) = ""
+                            strPath = ""
                         End If
                     End If
 
@@ -115,32 +116,35 @@ Module BCD
                 OutputReader.Close()
 
                 Output.Close()
+                End Using
             Catch ex As Exception
 
             End Try
         End Sub
         Public Sub SetDescription(ByVal ID As String, ByVal Description As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/set " & ID & " Description " & ControlChars.Quote & Description & ControlChars.Quote
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
         End Sub
         Public Sub SetDefault(ByVal ID As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/default " & ID
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
@@ -151,26 +155,28 @@ Module BCD
         ''' </summary>
         Public Sub SetDisplayOrder(ByVal IDOrder As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/displayorder " & IDOrder
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
         End Sub
         Public Sub Delete(ByVal ID As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/delete " & ID
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
@@ -181,26 +187,28 @@ Module BCD
         ''' </summary>
         Public Sub SetTimeout(ByVal intTimeout As Integer)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/timeout " & intTimeout
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
         End Sub
         Public Sub SetPartition(ByVal ID As String, ByVal Partition As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
                 Output.StartInfo.Arguments = "/set " & ID & " device partition=" & Partition
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
@@ -212,7 +220,7 @@ Module BCD
         ''' </summary>
         Public Sub CreateXPEntry(ByVal Caption As String, ByVal PartitionWithColon As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.CreateNoWindow = True
                 Output.StartInfo.FileName = BcdeditFile
@@ -228,6 +236,7 @@ Module BCD
                 Output.StartInfo.Arguments = "/displayorder {ntldr} /addlast"
                 Output.Start()
                 Output.WaitForExit(ProcessWaitMS)
+                End Using
             Catch ex As Exception
 
             End Try
@@ -238,7 +247,7 @@ Module BCD
         ''' </summary>
         Public Sub CreateVistaEntry(ByVal Caption As String, ByVal PartitionWithColon As String)
             Try
-                Dim Output As Process = New Process
+                Using Output As Process = New Process
                 Output.StartInfo.UseShellExecute = False
                 Output.StartInfo.RedirectStandardOutput = True
                 Output.StartInfo.CreateNoWindow = True
@@ -279,6 +288,7 @@ Module BCD
                     Output.Start()
                     Output.WaitForExit(ProcessWaitMS)
                 End If
+                End Using
             Catch ex As Exception
 
             End Try
