@@ -94,8 +94,8 @@ Module publicVarFun
         ' 256 entries, one for each virtual-key code, which is the buffer GetKeyboardState fills.
         Dim NewB(255) As Byte
         GetKeyboardState(NewB(0))
-        ' Entry 20 is the Caps Lock virtual key; any nonzero byte counts as on.
-        Return NewB(20) <> 0
+        ' Entry 20 is the Caps Lock virtual key; its low bit is the toggle state.
+        Return (NewB(20) And 1) <> 0
     End Function
 
     Public Function CompactPath(ByVal Path As String, ByVal Destination As Graphics, _
