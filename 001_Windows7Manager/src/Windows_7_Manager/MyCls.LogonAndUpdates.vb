@@ -126,7 +126,7 @@ Partial Module MyCls
                 Proc.StartInfo.UseShellExecute = False
                 Proc.StartInfo.RedirectStandardOutput = True
                 Proc.StartInfo.CreateNoWindow = True
-                Proc.StartInfo.FileName = "c:\windows\system32\net.exe"
+                Proc.StartInfo.FileName = System.Environment.SystemDirectory + "\net.exe"
                 Proc.StartInfo.Arguments = "accounts"
                 Proc.Start()
                 Dim Rd As StreamReader = Proc.StandardOutput
@@ -141,6 +141,8 @@ Partial Module MyCls
                         Catch ex As Exception
                         End Try
                         If N6 >= 0 AndAlso N6 <= 999 Then
+                            Rd.Close()
+                            Proc.Close()
                             Return N6
                         End If
                     End If
@@ -225,6 +227,8 @@ Partial Module MyCls
                 Next
                 Return False '未隐藏
             Catch ex As System.Exception
+            Finally
+                If ObjRK IsNot Nothing Then ObjRK.Close()
             End Try
         End Function
         ''' <summary>
