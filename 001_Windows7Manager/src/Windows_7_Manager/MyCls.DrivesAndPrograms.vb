@@ -25,15 +25,15 @@ Partial Module MyCls
             Dim NoViewOnDriveLMList As String
 
             Try
-                ' If either Explorer policy key is missing, the first access throws and the whole
-                ' pass is skipped, leaving every row as it was.
+                ' A missing Explorer policy key counts as no restriction (-1), and the other key is
+                ' still read.
                 ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                NoDrivesValueCU = CLng(ObjRK.GetValue("NoDrives", -1))
-                NoViewOnDriveValueCU = CLng(ObjRK.GetValue("NoViewOnDrive", -1))
+                NoDrivesValueCU = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoDrives", -1)))
+                NoViewOnDriveValueCU = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoViewOnDrive", -1)))
 
                 ObjRK = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                NoDrivesValueLM = CLng(ObjRK.GetValue("NoDrives", -1))
-                NoViewOnDriveValueLM = CLng(ObjRK.GetValue("NoViewOnDrive", -1))
+                NoDrivesValueLM = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoDrives", -1)))
+                NoViewOnDriveValueLM = If(ObjRK Is Nothing, -1, CLng(ObjRK.GetValue("NoViewOnDrive", -1)))
 
                 NoDrivesCUList = GetNoDrivesOrNoViewOnDriveLetter(NoDrivesValueCU)
                 NoViewOnDriveCUList = GetNoDrivesOrNoViewOnDriveLetter(NoViewOnDriveValueCU)
@@ -140,26 +140,26 @@ Partial Module MyCls
                         If NoDrivesValueCU = 0 Then
                             UnHideOrNoViewDrives(True)
                         Else
-                            Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoDrives", NoDrivesValueCU, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", NoDrivesValueCU, RegistryValueKind.DWord)
                         End If
 
                         If NoViewOnDriveValueCU = 0 Then
                             UnHideOrNoViewDrives(False)
                         Else
-                            Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoViewOnDrive", NoViewOnDriveValueCU, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive", NoViewOnDriveValueCU, RegistryValueKind.DWord)
                         End If
 
 
                         If NoDrivesValueLM = 0 Then
                             UnHideOrNoViewDrives(True, True)
                         Else
-                            Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoDrives", NoDrivesValueLM, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", NoDrivesValueLM, RegistryValueKind.DWord)
                         End If
 
                         If NoViewOnDriveValueLM = 0 Then
                             UnHideOrNoViewDrives(False, True)
                         Else
-                            Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").SetValue("NoViewOnDrive", NoViewOnDriveValueLM, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive", NoViewOnDriveValueLM, RegistryValueKind.DWord)
                         End If
 
                     Catch ex As Exception
@@ -442,10 +442,12 @@ Partial Module MyCls
                     Next
                 End If
 
+                ObjRK.Close()
                 ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
 
                 ' The flag is set only after the list has been written.
                 ObjRK.SetValue("RestrictRun", 1)
+                ObjRK.Close()
             Catch ex As Exception
 
             End Try
