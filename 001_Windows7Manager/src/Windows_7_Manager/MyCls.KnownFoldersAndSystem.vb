@@ -135,8 +135,10 @@ Partial Module MyCls
                         ' containing %VAR% references stays unexpanded in the registry. This
                         ' writes under HKLM, so without admin rights the exception is caught and
                         ' Success stays False.
-                        Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Environment").SetValue("TEMP", TargetPath, RegistryValueKind.ExpandString)
-                        Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Environment").SetValue("TMP", TargetPath, RegistryValueKind.ExpandString)
+                        Using EnvKey As RegistryKey = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Environment")
+                            EnvKey.SetValue("TEMP", TargetPath, RegistryValueKind.ExpandString)
+                            EnvKey.SetValue("TMP", TargetPath, RegistryValueKind.ExpandString)
+                        End Using
                         Success = True
                     End If
                 Else
@@ -234,9 +236,11 @@ Partial Module MyCls
         Public Property VerboseStatus() As Boolean
             Get
                 Try
-                    If Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System").GetValue("DisableStatusMessages", 0) = 1 Then
-                        Return False
-                    End If
+                    Using SysKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System")
+                        If SysKey.GetValue("DisableStatusMessages", 0) = 1 Then
+                            Return False
+                        End If
+                    End Using
                     Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System", "VerboseStatus")
                 Catch ex As Exception
                 End Try
@@ -247,7 +251,9 @@ Partial Module MyCls
                     ' overriding VerboseStatus. Passing False to DeleteValue makes an absent value
                     ' not an error. Disabling leaves DisableStatusMessages as it is.
                     If value Then
-                        Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System", True).DeleteValue("DisableStatusMessages", False)
+                        Using SysKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System", True)
+                            SysKey.DeleteValue("DisableStatusMessages", False)
+                        End Using
                     End If
                     MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\policies\System", "VerboseStatus", value)
                 Catch ex As Exception
@@ -519,10 +525,12 @@ Partial Module MyCls
         ''' </summary>
         Public Function GetMUIVerbName(ByVal CommandName As String) As String
             Try
-                Dim CurvSZ As String = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\CommandStore\shell\" & CommandName).GetValue("MUIVerb", "")
-                If CurvSZ <> "" Then
-                    Return W7MPCL.GetResourceStringFromFile.GetFriendlyTypeName(CurvSZ)
-                End If
+                Using CmdKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\CommandStore\shell\" & CommandName)
+                    Dim CurvSZ As String = CmdKey.GetValue("MUIVerb", "")
+                    If CurvSZ <> "" Then
+                        Return W7MPCL.GetResourceStringFromFile.GetFriendlyTypeName(CurvSZ)
+                    End If
+                End Using
             Catch ex As Exception
             End Try
             Return ""
@@ -571,7 +579,10 @@ Partial Module MyCls
         Public Property TurnOffNavPane() As Boolean
             Get
                 Try
-                    Dim NavPaneExpandedClosedWidth() As Byte = DirectCast(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer").GetValue("PageSpaceControlSizer", Nothing), Byte())
+                    Dim NavPaneExpandedClosedWidth() As Byte
+                    Using SizerKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer")
+                        NavPaneExpandedClosedWidth = DirectCast(SizerKey.GetValue("PageSpaceControlSizer", Nothing), Byte())
+                    End Using
                     ' This array must stay identical to the one written in the setter below, or
                     ' the getter will never report True.
                     Dim Txtwidth0() As Byte = {&HC8, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &HD7, &H3, &H0, &H0}
@@ -585,9 +596,13 @@ Partial Module MyCls
                     If value Then
                         ' CreateSubKey creates the Sizer key if it is absent, so the setter works
                         ' on a profile that has never stored this value.
-                        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer").SetValue("PageSpaceControlSizer", (New Byte() {&HC8, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &HD7, &H3, &H0, &H0}), RegistryValueKind.Binary)
+                        Using SizerKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer")
+                            SizerKey.SetValue("PageSpaceControlSizer", (New Byte() {&HC8, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &HD7, &H3, &H0, &H0}), RegistryValueKind.Binary)
+                        End Using
                     Else
-                        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer").SetValue("PageSpaceControlSizer", (New Byte() {&H48, &H1, &H0, &H0, &H1, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H5, &H0, &H0}), RegistryValueKind.Binary)
+                        Using SizerKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer")
+                            SizerKey.SetValue("PageSpaceControlSizer", (New Byte() {&H48, &H1, &H0, &H0, &H1, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H5, &H0, &H0}), RegistryValueKind.Binary)
+                        End Using
                     End If
                 Catch ex As Exception
                 End Try
