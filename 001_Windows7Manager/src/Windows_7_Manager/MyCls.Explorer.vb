@@ -43,7 +43,9 @@ Partial Module MyCls
 				' swallowed. The getter then ends without a Return and yields False. The other
 				' navigation-pane getters behave the same way.
 				Try
-					Dim Value As Integer = Registry.ClassesRoot.OpenSubKey("CLSID\{323CA680-C24D-4099-B94D-446DD2D7249E}\ShellFolder").GetValue("Attributes", 0)
+					Dim Key As RegistryKey = Registry.ClassesRoot.OpenSubKey("CLSID\{323CA680-C24D-4099-B94D-446DD2D7249E}\ShellFolder")
+					Dim Value As Integer = Key.GetValue("Attributes", 0)
+					Key.Close()
 					' 2839544064 is the unsigned form of &HA9400100, the hide value written below.
 					' Any other value reads as False, including a missing one (0).
 					If FixGetValueMoreThanINT(Value) = 2839544064 Then
@@ -224,6 +226,7 @@ Partial Module MyCls
 				Try
 					' ObjRK is a member of the class, so this overwrites whatever another property
 					' last stored in it.
+					If ObjRK IsNot Nothing Then ObjRK.Close()
 					ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\ShellNoRoam")
 					' A missing value comes back as Nothing, which does not equal 1000, so the
 					' result is False. Only the ShellNoRoam key is read, even though the setter
