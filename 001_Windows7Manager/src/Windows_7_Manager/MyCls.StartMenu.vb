@@ -45,9 +45,11 @@ Namespace Windows_7_Manager
                         ' OpenSubKey gives Nothing for a missing key, so GetValue throws and the
                         ' Catch falls through to False. A missing value becomes -1, and only a
                         ' stored 16 reads True.
-                        If Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer").GetValue("MultipleInvokePromptMinimum", -1) = 16 Then
-                            Return True
-                        End If
+                        Using ObjSubKey As Microsoft.Win32.RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer")
+                            If ObjSubKey.GetValue("MultipleInvokePromptMinimum", -1) = 16 Then
+                                Return True
+                            End If
+                        End Using
                     Catch ERR As Exception
                     End Try
 
@@ -61,6 +63,7 @@ Namespace Windows_7_Manager
                             ' Stored explicitly as DWord, matching the 16 the getter compares
                             ' against.
                             ObjSubKey.SetValue("MultipleInvokePromptMinimum", 16, Microsoft.Win32.RegistryValueKind.DWord)
+                            ObjSubKey.Close()
                         Else
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
@@ -68,6 +71,7 @@ Namespace Windows_7_Manager
                             ' DeleteValue with False tolerates an absent value, and a missing key
                             ' ends in the Catch.
                             ObjSubKey.DeleteValue("MultipleInvokePromptMinimum", False)
+                            ObjSubKey.Close()
                         End If
                     Catch ERR As Exception
                     End Try
@@ -89,10 +93,12 @@ Namespace Windows_7_Manager
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{7b0db17d-9cd2-4a93-9733-46cc89022e7c}")
                             ObjSubKey.SetValue("ParsingName", "::{59031a47-3f72-44a7-89c5-5595fe6b30ee}\{FDD39AD0-238F-46AF-ADB4-6C85480369C7}")
+                            ObjSubKey.Close()
                         Else
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{7b0db17d-9cd2-4a93-9733-46cc89022e7c}")
                             ObjSubKey.SetValue("ParsingName", "::{031E4825-7B94-4dc3-B131-E946B44C8DD5}\{7b0db17d-9cd2-4a93-9733-46cc89022e7c}")
+                            ObjSubKey.Close()
                         End If
                     Catch ERR As Exception
                     End Try
@@ -112,10 +118,12 @@ Namespace Windows_7_Manager
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{A990AE9F-A03B-4e80-94BC-9912D7504104}")
                             ObjSubKey.SetValue("ParsingName", "::{59031a47-3f72-44a7-89c5-5595fe6b30ee}\{33E28130-4E1E-4676-835A-98395C3BC3BB}")
+                            ObjSubKey.Close()
                         Else
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{A990AE9F-A03B-4e80-94BC-9912D7504104}")
                             ObjSubKey.SetValue("ParsingName", "::{031E4825-7B94-4dc3-B131-E946B44C8DD5}\{A990AE9F-A03B-4e80-94BC-9912D7504104}")
+                            ObjSubKey.Close()
                         End If
                     Catch ERR As Exception
                     End Try
@@ -134,10 +142,12 @@ Namespace Windows_7_Manager
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{2112AB0A-C86A-4ffe-A368-0DE96E47012E}")
                             ObjSubKey.SetValue("ParsingName", "::{59031a47-3f72-44a7-89c5-5595fe6b30ee}\{4BD8D571-6D19-48D3-BE97-422220080E43}")
+                            ObjSubKey.Close()
                         Else
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{2112AB0A-C86A-4ffe-A368-0DE96E47012E}")
                             ObjSubKey.SetValue("ParsingName", "::{031E4825-7B94-4dc3-B131-E946B44C8DD5}\{2112AB0A-C86A-4ffe-A368-0DE96E47012E}")
+                            ObjSubKey.Close()
                         End If
                     Catch ERR As Exception
                     End Try
@@ -156,10 +166,12 @@ Namespace Windows_7_Manager
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{491E922F-5643-4af4-A7EB-4E7A138D8174}")
                             ObjSubKey.SetValue("ParsingName", "::{59031a47-3f72-44a7-89c5-5595fe6b30ee}\{18989B1D-99B5-455B-841C-AB7C74E4DDFC}")
+                            ObjSubKey.Close()
                         Else
                             Dim ObjSubKey As Microsoft.Win32.RegistryKey
                             ObjSubKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\FolderDescriptions\{491E922F-5643-4af4-A7EB-4E7A138D8174}")
                             ObjSubKey.SetValue("ParsingName", "::{031E4825-7B94-4dc3-B131-E946B44C8DD5}\{491E922F-5643-4af4-A7EB-4E7A138D8174}")
+                            ObjSubKey.Close()
                         End If
                     Catch ERR As Exception
                     End Try
@@ -325,6 +337,7 @@ Namespace Windows_7_Manager
                         ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\SearchExtensions")
                         R(0) = ObjRK.GetValue("InternetExtensionName", "")
                         R(1) = ObjRK.GetValue("InternetExtensionAction", "")
+                        ObjRK.Close()
                     Catch ERR As Exception
 
                     End Try
@@ -338,6 +351,7 @@ Namespace Windows_7_Manager
                         ObjRK = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\SearchExtensions")
                         ObjRK.SetValue("InternetExtensionName", Value(0))
                         ObjRK.SetValue("InternetExtensionAction", Value(1))
+                        ObjRK.Close()
                     Catch ERR As Exception
                     End Try
                 End Set
@@ -370,7 +384,7 @@ Namespace Windows_7_Manager
             Public Property NoIsShortcut() As Boolean
                 Get
                     Try
-                        Dim ObjSubKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons")
+                        Using ObjSubKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons")
                         ' Compared case-insensitively against Empty.ico in the running program's
                         ' folder. Moving the program makes this read False even though the stored
                         ' value stays.
@@ -379,6 +393,7 @@ Namespace Windows_7_Manager
                         Else
                             Return False
                         End If
+                        End Using
                     Catch
                         Return False
                     End Try
@@ -389,6 +404,7 @@ Namespace Windows_7_Manager
                         ' IsShortcut on lnkfile as an empty string.
                         Dim ObjSubKey As Microsoft.Win32.RegistryKey = Registry.ClassesRoot.CreateSubKey("lnkfile")
                         ObjSubKey.SetValue("IsShortcut", "")
+                        ObjSubKey.Close()
                     Catch
                     End Try
                     If Value Then
@@ -397,6 +413,7 @@ Namespace Windows_7_Manager
                             ' Only the path is stored; whether Empty.ico exists is not checked
                             ' here.
                             ObjSubKey.SetValue("29", (System.Windows.Forms.Application.StartupPath & "\Empty.ico"))
+                            ObjSubKey.Close()
                         Catch
                         End Try
                     Else
@@ -405,6 +422,7 @@ Namespace Windows_7_Manager
                             ' With throwOnMissingValue set to False, deleting an absent value does
                             ' nothing; a missing key throws into the Catch.
                             ObjSubKey.DeleteValue("29", False)
+                            ObjSubKey.Close()
                         Catch
                         End Try
                     End If
@@ -427,6 +445,8 @@ Namespace Windows_7_Manager
                         Return True
                     Catch
                         Return False
+                    Finally
+                        If ObjRK IsNot Nothing Then ObjRK.Close()
                     End Try
                 End Get
                 Set(ByVal value As Boolean)
@@ -444,6 +464,7 @@ Namespace Windows_7_Manager
                             Dim newValue As Byte() = New Byte() {30, 0, 0, 0}
                             ObjRK.SetValue("link", newValue)
                         End If
+                        ObjRK.Close()
                     Catch
                     End Try
                 End Set
