@@ -70,7 +70,11 @@ Partial Module MyCls
                             ' When no class name is found, the default value of the class's
                             ' NameSpace subkey is used. A subkey without a default value gives an
                             ' empty name.
-                            If ListViewItem(0) = "" Then ListViewItem(0) = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Desktop\NameSpace\" & DesktopIconClassID).GetValue("", "")
+                            If ListViewItem(0) = "" Then
+                                Using NameKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Desktop\NameSpace\" & DesktopIconClassID)
+                                    ListViewItem(0) = NameKey.GetValue("", "")
+                                End Using
+                            End If
                             ListViewItem(1) = DesktopIconClassID
                             ListViewItem(2) = "Yes"
                             WorksListViewItem = New ListViewItem(ListViewItem)
@@ -86,7 +90,11 @@ Partial Module MyCls
                         Else '第三方圖標
                             If Win7DesktopSystemiconsList.Contains(DesktopIconClassID.ToLower) = False Then
                                 ListViewItem(0) = W7MPCL.GetClassInfoFromClassID.GetClassName(DesktopIconClassID)
-                                If ListViewItem(0) = "" Then ListViewItem(0) = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Desktop\NameSpace\" & DesktopIconClassID).GetValue("", "")
+                                If ListViewItem(0) = "" Then
+                                    Using NameKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Desktop\NameSpace\" & DesktopIconClassID)
+                                        ListViewItem(0) = NameKey.GetValue("", "")
+                                    End Using
+                                End If
                                 ListViewItem(1) = DesktopIconClassID
                                 ListViewItem(2) = "No"
                                 WorksListViewItem = New ListViewItem(ListViewItem)
@@ -104,6 +112,7 @@ Partial Module MyCls
 
                     End Try
                 Next
+                exRK.Close()
             Catch ex As Exception
 
             End Try
@@ -120,15 +129,17 @@ Partial Module MyCls
                     Dim DesktopIconValue As Integer
                     ' Without the NewStartPanel key, only the
                     ' {645FF040-5081-101B-9F08-00AA002F954E} class ID reports shown.
-                    If Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\NewStartPanel") IsNot Nothing Then
-                        DesktopIconValue = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\NewStartPanel").GetValue(ClassID, -1)
-                    Else
-                        If ClassID.ToLower = "{645FF040-5081-101B-9F08-00AA002F954E}".ToLower Then
-                            Return True
+                    Using HideIconsKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\NewStartPanel")
+                        If HideIconsKey IsNot Nothing Then
+                            DesktopIconValue = HideIconsKey.GetValue(ClassID, -1)
                         Else
-                            Return False
+                            If ClassID.ToLower = "{645FF040-5081-101B-9F08-00AA002F954E}".ToLower Then
+                                Return True
+                            Else
+                                Return False
+                            End If
                         End If
-                    End If
+                    End Using
                     If ClassID.ToLower = "{645FF040-5081-101B-9F08-00AA002F954E}".ToLower Then
                         ' A value of 0, or a missing value (read as -1), means shown for every
                         ' class ID. Any other number means hidden.
@@ -179,9 +190,10 @@ Partial Module MyCls
                     Registry.LocalMachine.DeleteSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Desktop\NameSpace\" & ClassID, False)
                 End If
                 ' The per-user hide value is removed whether or not the HKLM subkey was deleted.
-                ' If the NewStartPanel key is missing, OpenSubKey returns Nothing and this line
-                ' throws, yielding False even after the HKLM deletion.
-                Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\NewStartPanel", True).DeleteValue(ClassID, False)
+                ' If the NewStartPanel key is missing, there is no hide value to remove.
+                Using HideIconsKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\NewStartPanel", True)
+                    If HideIconsKey IsNot Nothing Then HideIconsKey.DeleteValue(ClassID, False)
+                End Using
                 ' True means nothing threw, not that the HKLM subkey was removed.
                 Return True
             Catch ex As Exception
@@ -295,6 +307,8 @@ Partial Module MyCls
                         End If
                     Next
                 Catch ex As Exception
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
                 Return False
             End Get
@@ -310,6 +324,8 @@ Partial Module MyCls
                         ObjRK.DeleteValue(System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles).ToString & "\Windows Live\Messenger\msnmsgr.exe", False)
                     End If
                 Catch ex As Exception
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Set
         End Property
@@ -361,6 +377,8 @@ Partial Module MyCls
                     ThumbnailSize = Math.Max(MaxThumbSizePx, MinThumbSizePx)
                     If ThumbnailSize <> 0 Then Return ThumbnailSize
                 Catch ex As Exception
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
                 ' 200 is also returned when the Taskband key is missing or a read throws.
                 Return 200
@@ -379,6 +397,8 @@ Partial Module MyCls
                         ObjRK.SetValue("MaxThumbSizePx", value)
                     End If
                 Catch ex As Exception
+                Finally
+                    If ObjRK IsNot Nothing Then ObjRK.Close()
                 End Try
             End Set
         End Property
