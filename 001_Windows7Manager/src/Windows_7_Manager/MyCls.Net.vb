@@ -123,6 +123,7 @@ Partial Module MyCls
                     Else
                         ObjRK.SetValue("Tcp1323Opts", 0)
                     End If
+                    ObjRK.Close()
                 Catch
                 End Try
             End Set
@@ -163,9 +164,10 @@ Partial Module MyCls
                             End If
                         End If
                     End While
-                    streamrd.Close()
-                    pro.Close()
                 Catch ex As Exception
+                Finally
+                    If streamrd IsNot Nothing Then streamrd.Close()
+                    pro.Close()
                 End Try
             End Get
             Set(ByVal value As Boolean)
@@ -443,6 +445,7 @@ Partial Module MyCls
                 Try
                     ObjRK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
                     If value = True Then
+                        If ObjRK Is Nothing Then ObjRK = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
                         ObjRK.SetValue("NoRecentDocsNetHood", 1)
                     Else
                         ' Turning off removes the value; False keeps DeleteValue quiet when it is
