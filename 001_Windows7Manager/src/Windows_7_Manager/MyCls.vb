@@ -66,6 +66,7 @@ Partial Module MyCls
                                     ' already absent.
                                     ObjRK.DeleteValue("CacheIsPowerProtected", False)
                                 End If
+                                ObjRK.Close()
                             Next
                         End If
                     Next
@@ -79,10 +80,10 @@ Partial Module MyCls
 #Region "附件"
         Public Property AutoRestartShell() As Boolean
             Get
-                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows NT\CurrentVersion\Winlogon", "AutoRestartShell")
+                Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "Software\Microsoft\Windows NT\CurrentVersion\Winlogon", "AutoRestartShell")
             End Get
             Set(ByVal value As Boolean)
-                MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows NT\CurrentVersion\Winlogon", "AutoRestartShell", value)
+                MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "Software\Microsoft\Windows NT\CurrentVersion\Winlogon", "AutoRestartShell", value)
             End Set
         End Property
 #End Region
@@ -201,44 +202,44 @@ Partial Module MyCls
                         ' This rebuilds the ZIP folder registration under the CompressedFolder
                         ' ProgID. The same values are written to the Wow6432Node copy below, so
                         ' change both blocks together.
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}").SetValue("", "CompressedFolder")
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
                         ' ExpandString keeps %SystemRoot% unexpanded in the registry, so it is
                         ' expanded when the value is read.
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon").SetValue("", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32").SetValue("", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32").SetValue("ThreadingModel", "Apartment")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID").SetValue("", "CompressedFolder")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder").SetValue("Attributes", 536871328, RegistryValueKind.DWord)
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder").SetValue("UseDropHandler", "")
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                        Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
 
                         ' Mirror for the 32-bit registry view on 64-bit systems; it must match the
                         ' block above.
                         If Detect_x86orx64.Detect_x86x64 = "x64" Then
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}").SetValue("", "CompressedFolder")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon").SetValue("", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32").SetValue("", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32").SetValue("ThreadingModel", "Apartment")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID").SetValue("", "CompressedFolder")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder").SetValue("Attributes", 536871328, RegistryValueKind.DWord)
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder").SetValue("UseDropHandler", "")
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
                         End If
 
                         ' Same rebuild for the CAB folder, registered as "Cabinet Shell Folder".
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}").SetValue("", "Cabinet Shell Folder")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32").SetValue("", "%SystemRoot%\system32\cabview.dll")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32").SetValue("ThreadingModel", "Apartment")
-                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder").SetValue("Attributes", 1744830880, RegistryValueKind.DWord)
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
+                        Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
+                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
 
                         ' 32-bit view copy of the CAB registration; it must match the block above.
                         If Detect_x86orx64.Detect_x86x64 = "x64" Then
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}").SetValue("", "Cabinet Shell Folder")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32").SetValue("", "%SystemRoot%\system32\cabview.dll")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32").SetValue("ThreadingModel", "Apartment")
-                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder").SetValue("Attributes", 1744830880, RegistryValueKind.DWord)
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
+                            Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
+                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
                         End If
                     End If
                 Catch ex As Exception
@@ -246,6 +247,12 @@ Partial Module MyCls
                 End Try
             End Set
         End Property
+
+        Private Shared Sub SetKeyValue(ByVal root As RegistryKey, ByVal subKey As String, ByVal name As String, ByVal value As Object, Optional ByVal kind As RegistryValueKind = RegistryValueKind.Unknown)
+            Using key As RegistryKey = root.CreateSubKey(subKey)
+                key.SetValue(name, value, kind)
+            End Using
+        End Sub
 
         Public Property DisablePCA As Boolean
             Get
@@ -298,7 +305,7 @@ Partial Module MyCls
             End Get
             Set(ByVal value As UInteger)
                 ObjRK = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", True)
-                ObjRK.SetValue("IoPageLockLimit", value)
+                ObjRK.SetValue("IoPageLockLimit", BitConverter.ToInt32(BitConverter.GetBytes(value), 0), RegistryValueKind.DWord)
             End Set
         End Property
 
