@@ -63,6 +63,7 @@ Public Class frmBCDAdd
 
 
     Private Sub cboPartition_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPartition.SelectedIndexChanged
+        lblVolumeLabel.Text = ""
         Try
             Dim VolumeLabel As String = BCD.objBoot.GetVolumeLabel(cboPartition.Text)
             If VolumeLabel <> "" Then
