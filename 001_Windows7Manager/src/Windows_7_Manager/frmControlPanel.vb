@@ -9,6 +9,7 @@ Public Class frmControlPanel
             btnHide.Enabled = False
             btnDelete.Enabled = False
             btnRefresh.Enabled = False
+            btnAddItem.Enabled = False
         End If
         btnRefresh_Click(Nothing, Nothing)
     End Sub
