@@ -34,10 +34,10 @@ Public Class frmExplorerTarget
             Else
                 radExplorerTargetCustom.Checked = True
                 ' Reads back the form written in btnOK_Click: "/n /e, C:\Work" gives "C:\Work".
-                txtCustomFolder.Text = objShortcut.Arguments.Split(","c)(1).Trim
+                txtCustomFolder.Text = objShortcut.Arguments.Split(New Char() {","c}, 2)(1).Trim
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Try
             Dim lst5 As New ArrayList
