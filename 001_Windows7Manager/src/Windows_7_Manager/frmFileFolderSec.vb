@@ -71,10 +71,11 @@ Public Class frmFileFolderSec
         Try
 
             ' SubItems(1) is the Current Path column. With no selection SelectedItems(0) throws;
-            ' the empty Catch then opens nothing and the cursor is still reset.
+            ' the Catch then opens nothing and the cursor is still reset.
             Process.Start(LivKnownFolder.SelectedItems(0).SubItems(1).Text)
 
-        Catch
+        Catch ex As Exception
+            If LivKnownFolder.SelectedItems.Count > 0 Then MessageBox.Show(ex.Message)
         End Try
         Me.Cursor = Cursors.Default
     End Sub
