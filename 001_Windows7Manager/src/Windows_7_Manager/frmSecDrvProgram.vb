@@ -23,6 +23,7 @@ Public Class frmSecDrvProgram
     End Enum
 
     Private ObjMyClsSysSecurity As New MyCls.MyClsSysSecurity
+    Private PermissionSaveFailed As Boolean
     Private CurrentActionType As ActionType
 
     Public Sub New()
@@ -306,6 +307,7 @@ Public Class frmSecDrvProgram
     End Sub
 
     Private Sub btnSaveRemovableStorage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveRemovableStorage.Click
+        PermissionSaveFailed = False
         For Each ControlItem As Control In grpRestrictAccessRemovable.Controls
             ' Only enabled combos are saved. A combo is enabled only while its device checkbox is
             ' ticked, so classes left unticked keep whatever is already in the registry.
@@ -321,6 +323,10 @@ Public Class frmSecDrvProgram
         Next
         ObjMyClsSysSecurity.DisableUSBSTOR = chkDisableUSBSTOR.Checked
         ObjMyClsSysSecurity.IdleEnable = chkIdleEnable.Checked
+        If PermissionSaveFailed Then
+            MessageBox.Show("Some device settings could not be saved. Run as administrator and try again.", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Settings completed, restart for changes to take effect!", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
@@ -347,11 +353,11 @@ Public Class frmSecDrvProgram
 
                     End If
                 Catch ex As Exception
-
+                    PermissionSaveFailed = True
                 End Try
             Next
         Catch ex As Exception
-
+            PermissionSaveFailed = True
         End Try
     End Sub
 
@@ -544,10 +550,12 @@ Public Class frmSecDrvProgram
     Private Sub GetImageFiles(ByVal ListViewName As ListView)
         Dim ArrItemData(2) As String
         Dim ItemObjName As ListViewItem
-        Dim ImageObjName As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Image File Execution Options")
+        Using ImageObjName As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Image File Execution Options")
         Dim ImageDebugger As String
         For Each ImageDirName As String In ImageObjName.GetSubKeyNames()
-            ImageDebugger = CType(ImageObjName.OpenSubKey(ImageDirName).GetValue("Debugger", ""), String)
+            Using ImageSubKey As RegistryKey = ImageObjName.OpenSubKey(ImageDirName)
+                ImageDebugger = CType(ImageSubKey.GetValue("Debugger", ""), String)
+            End Using
             ' Entries whose Debugger value is empty or "ntsd -d" (any case) are not listed. A
             ' missing Debugger value reads as "" through the GetValue default.
             If ImageDebugger.ToLower <> "ntsd -d" AndAlso ImageDebugger <> "" Then
@@ -561,24 +569,32 @@ Public Class frmSecDrvProgram
                 ListViewName.Items.Add(ItemObjName)
             End If
         Next
+        End Using
     End Sub
 
     Private Sub DeleteImageFiles(ByVal ListViewName As ListView)
         For Each Item As ListViewItem In ListViewName.CheckedItems
+            Dim Deleted As Boolean = False
             Try
                 ' The tree delete and the plain delete each have their own Try, so a failure in
                 ' one still lets the other run.
                 Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Image File Execution Options\" & Item.Text)
+                Deleted = True
             Catch ex As Exception
 
             End Try
             Try
                 Registry.LocalMachine.DeleteSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Image File Execution Options\" & Item.Text)
+                Deleted = True
             Catch ex As Exception
 
             End Try
-            ' The row is removed from the list whether or not either registry delete succeeded.
-            Item.Remove()
+            ' The row is removed from the list only when one of the registry deletes succeeded.
+            If Deleted Then
+                Item.Remove()
+            Else
+                MessageBox.Show("Unable to delete the image hijack entry " & Item.Text & ".", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         Next
     End Sub
 
