@@ -444,15 +444,15 @@ Partial Public Class frmSysSecurity
                 .WinlogonLegalNoticeCaption = ""
                 .WinlogonLegalNoticeText = ""
             End If
-            ' This is written before the password check below. An empty password still stores this
-            ' flag, and only the credentials and the later settings are skipped.
+            ' This is written after the password check. An empty password stores neither this
+            ' flag nor the credentials and the later settings.
+            If chkAutoAdminLogon.Checked AndAlso txtDefaultPassword.Text = "" Then
+                MessageBox.Show("The password must set for auto loging on!", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             .AutoAdminLogon = chkAutoAdminLogon.Checked
 
             If chkAutoAdminLogon.Checked Then
-                If txtDefaultPassword.Text = "" Then
-                    MessageBox.Show("The password must set for auto loging on!", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Exit Sub
-                End If
                 .DefaultDomainName = txtDefaultDomainName.Text
                 .AutoLogonDefaultUserName = txtDefaultUserName.Text
                 .AutoLogonDefaultPassword = txtDefaultPassword.Text
@@ -486,7 +486,7 @@ Partial Public Class frmSysSecurity
                 .EnableAdministrator = CBool(cboAdministrator.SelectedValue)
             End If
             '' account lockout 
-            If chkAccountLockoutThreshold.Enabled Then
+            If chkAccountLockoutThreshold.Checked Then
                 .AccountLockoutThreshold = nudAccountLockoutThreshold.Value
             End If
             '' disable User display name and ID
@@ -512,7 +512,7 @@ Partial Public Class frmSysSecurity
         chkAccountLockoutThreshold.Checked = True
         nudAccountLockoutThreshold.Value = 0
         chkDontDisplayLockedUserId.Checked = True
-        cboDontDisplayLockedUserId.SelectedValue = 1
+        cboDontDisplayLockedUserId.SelectedValue = "1"
         ' This writes the unticked hidden-user list at once. The save that follows writes it a
         ' second time through SaveLogon.
         ResotreHideUser()
