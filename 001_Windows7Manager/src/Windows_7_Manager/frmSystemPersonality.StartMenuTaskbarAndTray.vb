@@ -55,7 +55,7 @@ Partial Public Class frmSystemPersonality
             ' drives Enabled. Otherwise the stored value is left as it was.
             If nudStart_MinMFU.Enabled Then .Start_MinMFU = nudStart_MinMFU.Value
             If CBStart_PowerButtonAction.Enabled Then .Start_PowerButtonAction = CBStart_PowerButtonAction.SelectedValue
-            If chkSearchExtensions.Enabled Then
+            If CBSearchExtensions.Enabled Then
                 ' Element 0 is the first field of the selected item and element 1 is its value.
                 Dim Extensions(1) As String
                 Extensions(0) = CBSearchExtensions.SelectedItem(0)
@@ -320,6 +320,7 @@ Partial Public Class frmSystemPersonality
     Private Sub llExplorerTarget_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llExplorerTarget.LinkClicked
         Dim NewForm As New frmExplorerTarget
         NewForm.ShowDialog()
+        NewForm.Dispose()
     End Sub
 
     Private Sub chkForegroundFlashCount_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkForegroundFlashCount.CheckedChanged
