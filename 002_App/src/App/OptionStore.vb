@@ -18,8 +18,8 @@ Module OptionStore
     Public IntervalSeconds As Int16 = 30
     Private registryPath As String = ResourceStrings.GetString(2810) + ApplicationInfo.Info.CompanyName + ResourceStrings.GetString(2829)
     Public Sub LoadSettings()
+        Dim RegFM As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim RegFM As Microsoft.Win32.RegistryKey
             ' OpenSubKey returns Nothing when the key is missing; the first GetValue then throws
             ' and every option keeps its default.
             RegFM = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registryPath)
@@ -31,12 +31,14 @@ Module OptionStore
             AutoClean = CType(RegFM.GetValue(ResourceStrings.GetString(2375), 1), Boolean)
             IntervalSeconds = CType(RegFM.GetValue(ResourceStrings.GetString(2394), 30), Int16)
         Catch ex As Exception
+        Finally
+            If RegFM IsNot Nothing Then RegFM.Close()
         End Try
     End Sub
 
     Public Sub SaveSettings()
+        Dim RegFM As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim RegFM As Microsoft.Win32.RegistryKey
             RegFM = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(registryPath)
             ' Booleans are written as DWord 1 or 0; LoadSettings reads any nonzero value back as
             ' True.
@@ -46,6 +48,8 @@ Module OptionStore
             RegFM.SetValue(ResourceStrings.GetString(2375), AutoClean, Microsoft.Win32.RegistryValueKind.DWord)
             RegFM.SetValue(ResourceStrings.GetString(2394), IntervalSeconds, Microsoft.Win32.RegistryValueKind.DWord)
         Catch ex As Exception
+        Finally
+            If RegFM IsNot Nothing Then RegFM.Close()
         End Try
     End Sub
 
@@ -65,9 +69,13 @@ Module OptionStore
                     ' Matches any task by executable path, ignoring case and task name; an
                     ' exception on any task ends the scan with False.
                     If t.ApplicationName.ToLower = Application.ExecutablePath.ToLower Then
+                        t.Close()
+                        ts.Dispose()
                         Return True
                     End If
+                    t.Close()
                 Next
+                ts.Dispose()
             Catch ex As Exception
 
             End Try
@@ -84,8 +92,11 @@ Module OptionStore
                     For Each st In ts.GetTaskNames
                         t = ts.OpenTask(st)
                         If t.ApplicationName.ToLower = Application.ExecutablePath.ToLower Then 'Если создана задача автозапуска
+                            t.Close()
+                            ts.Dispose()
                             Exit Property
                         End If
+                        t.Close()
                     Next
                     ' Reached only when no task runs this executable, so enabling again creates no
                     ' duplicate.
@@ -104,6 +115,7 @@ Module OptionStore
                     ts.Dispose()
                 Else
                     ts.DeleteTask(_taskName)
+                    ts.Dispose()
                     Application.DoEvents()
                 End If
             Catch ex As Exception
@@ -131,6 +143,9 @@ Module OptionStore
                 Else
                     g.DrawLine(offPen, startPoint, endPoint)
                 End If
+                g.Dispose()
+                onPen.Dispose()
+                offPen.Dispose()
                 i += 1
                 If i > 10 Then Exit Do
             Loop
