@@ -75,7 +75,8 @@ Friend Class frmMain
         If Me.WindowState = FormWindowState.Minimized Then btnNotify_Click(Nothing, Nothing)
     End Sub
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Closing only hides to the tray; the program exits only through btnCanel or TSMIExit.
+        ' A user close only hides to the tray; the user exits only through btnCanel or TSMIExit.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         btnNotify_Click(Nothing, Nothing)
     End Sub
@@ -98,12 +99,14 @@ Friend Class frmMain
                 ' only argument.
                 objProcess.StartInfo.Arguments = objProcess0.Id
                 objProcess.Start()
+                objProcess0.Dispose()
             Next
             ' Only the helper started last is waited on, because each Start rebinds objProcess;
             ' earlier helpers may still be running when the loop ends.
             Do While Not objProcess.HasExited
                 Application.DoEvents()
             Loop
+            objProcess.Dispose()
         Next
         btnNotify.Enabled = True
         btnOptions.Enabled = True
@@ -124,6 +127,7 @@ Friend Class frmMain
         TimerAuto.Enabled = False
         Dim frmOption = New FreeMemory.frmOption
         frmOption.ShowDialog()
+        frmOption.Dispose()
         TimerAuto.Enabled = True
     End Sub
     Private Sub timerGetData_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerGetData.Tick
