@@ -5,6 +5,7 @@ Imports PrivacyProtector
 Namespace CacheCleanup
 Module CacheListPopulator
     Declare Function DeleteUrlCacheEntryA Lib "wininet" (ByVal lpszUrlName As String) As Long
+    Private Declare Function FindCloseUrlCache Lib "wininet" (ByVal hEnumHandle As IntPtr) As Boolean
 
 
     ''' <summary>
@@ -152,6 +153,7 @@ Module CacheListPopulator
                 End If
             Loop
             Marshal.FreeHGlobal(cachefileinfo)
+            If Not hFile.Equals(IntPtr.Zero) Then FindCloseUrlCache(hFile)
         Catch ex As Exception
         End Try
 
@@ -214,9 +216,9 @@ Module CacheListPopulator
             ' 2 hours and -1800 s, and both added still make 5400 s.
             dblLow = dblLow - (dblHours * 3600)
 
-            dtTemp = DateAdd("h", (dblHours - 4), "1/1/1601")
+            dtTemp = DateAdd("h", dblHours, "1/1/1601")
             dtTemp = DateAdd("s", dblLow, dtTemp)
-            Return dtTemp
+            Return DateTime.SpecifyKind(dtTemp, DateTimeKind.Utc).ToLocalTime()
         Catch ex As Exception
         End Try
         Return Nothing
