@@ -61,7 +61,7 @@ Module RegistryToggles
             ' Any exception, including a missing key, makes the getter return False instead of
             ' throwing.
             Try
-                Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(StringTable.ReadString(28176))
+                Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(StringTable.ReadString(28176))
                 If (key.GetValue(StringTable.ReadString(28261), 0) = 1) Then
                     If (key.GetValue(StringTable.ReadString(28292), 0) = 1) Then
                         If (key.GetValue(StringTable.ReadString(28329), 0) = 1) Then
@@ -72,6 +72,7 @@ Module RegistryToggles
                     End If
 
                 End If
+                End Using
             Catch ex As Exception
             End Try
             Return False
@@ -100,6 +101,8 @@ Module RegistryToggles
 
                 End If
             Catch ex As Exception
+            Finally
+                If key IsNot Nothing Then key.Close()
             End Try
         End Set
     End Property
