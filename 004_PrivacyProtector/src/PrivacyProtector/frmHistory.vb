@@ -132,7 +132,7 @@ Public Class frmHistory
                             If (HistoryList.SelectedItems(0).Text.ToLower.StartsWith("http")) Then
                                 Dim objProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(HistoryList.SelectedItems(0).Text)
                             ElseIf (HistoryList.SelectedItems(0).Text.ToLower.StartsWith("www")) Then
-                                Dim objProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(HistoryList.SelectedItems(0).Text.Remove(0, 8))
+                                Dim objProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://" & HistoryList.SelectedItems(0).Text)
                             End If
                     End Select
                 Case "CookieTab"
@@ -300,7 +300,9 @@ Public Class frmHistory
                 SelectAllCheckBox.Checked = False
             ElseIf checked > 0 AndAlso checked < count Then
                 DeleteCheckedButton.Enabled = True
+                RemoveHandler SelectAllCheckBox.CheckedChanged, AddressOf SelectAllCheckBox_CheckedChanged
                 SelectAllCheckBox.Checked = False
+                AddHandler SelectAllCheckBox.CheckedChanged, AddressOf SelectAllCheckBox_CheckedChanged
             ElseIf checked = count Then
                 DeleteCheckedButton.Enabled = True
                 SelectAllCheckBox.Checked = True
