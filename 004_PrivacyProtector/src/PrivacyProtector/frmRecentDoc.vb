@@ -87,7 +87,7 @@ Public Class frmRecentDoc
 
     Private Sub btnGoToFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoToFolderButton.Click
         Try
-            Process.Start("\IconGrabber.exe", "/file:" & RecentDocList.SelectedItems(0).SubItems(1).Text)
+            Process.Start("explorer.exe", "/select,""" & RecentDocList.SelectedItems(0).SubItems(1).Text & """")
         Catch ex As Exception
 
         End Try
@@ -98,7 +98,8 @@ Public Class frmRecentDoc
         Try
             Process.Start(RecentDocList.SelectedItems(0).SubItems(1).Text)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, CacheCleanup.AppInfo.AppInfo.Info.Title, _
+                            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -170,7 +171,11 @@ Public Class frmRecentDoc
                     Continue For
                 End If
             End If
-            liCF.ForeColor = SystemColors.ControlText
+            If liCF.SubItems(3).Text = "False" Then
+                liCF.ForeColor = Color.Red
+            Else
+                liCF.ForeColor = SystemColors.ControlText
+            End If
             liCF.BackColor = SystemColors.Window
         Next
         RecentDocList.EndUpdate()
@@ -210,6 +215,8 @@ Public Class frmRecentDoc
             End If
             SelectAllCheck.Enabled = True
 
+            ExecuteButton.Enabled = False
+            GoToFolderButton.Enabled = False
             If RecentDocList.SelectedItems.Count > 0 Then
                 If RecentDocList.SelectedItems(0).SubItems(1).Text <> "" Then
                     ' Open and Go to Folder are enabled only for a selected entry with a non-empty
