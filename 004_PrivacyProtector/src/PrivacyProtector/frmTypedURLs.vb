@@ -28,6 +28,8 @@ Public Class frmTypedURLs
                 End Try
             Next
         Catch
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
         ' Runs even when loading failed, so an empty list leaves Delete and Select All disabled.
         Me.EnableDisableDeleteButtonSelectAll(UrlListView.Items.Count, UrlListView.CheckedItems.Count)
@@ -73,6 +75,8 @@ Public Class frmTypedURLs
             regKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs", True)
             regKey.DeleteValue(name)
         Catch
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
     End Sub
 
