@@ -370,14 +370,14 @@ Public Class frmNetWork
         Dim class1 As New ManagementClass("Win32_Share")
         Dim itm As ManagementBaseObject
         Dim strRetuenValeu As String
-        ' With no row selected, SelectedItems(0) throws. The catch then ends the click with no
-        ' message.
+        ' With no row selected, SelectedItems(0) throws, and the catch shows the message.
         Try
+            Dim selectedPath As String = livShareList.SelectedItems(0).SubItems(2).Text.ToUpper
             For Each mo In class1.GetInstances()
                 ' Shares are matched by path, case-insensitively, not by name. Every share on the
                 ' same folder as the selected row is deleted, and the loop continues after a
                 ' match.
-                If mo("Path").ToString.ToUpper = livShareList.SelectedItems(0).SubItems(2).Text.ToUpper Then
+                If mo("Path").ToString.ToUpper = selectedPath Then
                     itm = mo.InvokeMethod("Delete", Nothing, Nothing)
                     ' The ReturnValue from the WMI Delete method is turned into text here. Only
                     ' "Success" removes the row from the list.
@@ -391,7 +391,7 @@ Public Class frmNetWork
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
