@@ -108,8 +108,9 @@ Partial Class MainForm
     End Sub
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Every close is cancelled and the form goes to the tray instead, so only the Exit button
-        ' and Exit menu item end the program, through End.
+        ' A user's close is cancelled and the form goes to the tray instead, so only the Exit
+        ' button and Exit menu item end the program, through End. Logoff and shutdown close it.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         NotifyButton_Click(Nothing, Nothing)
     End Sub
@@ -139,11 +140,13 @@ Partial Class MainForm
             For Each runningProcess In Process.GetProcesses
                 launcher.StartInfo.Arguments = CStr(runningProcess.Id)
                 launcher.Start()
+                runningProcess.Dispose()
             Next
             ' Only the process last started through launcher is awaited.
             While (Not launcher.HasExited)
                 Application.DoEvents()
             End While
+            launcher.Dispose()
         Next
 
         Me.NotifyButton.Enabled = True
@@ -167,7 +170,7 @@ Partial Class MainForm
 
     Private Sub OptionsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsButton.Click
         Me.AutoTimer.Enabled = False
-        With New FreeMemory.frmOption : .ShowDialog() : End With
+        With New FreeMemory.frmOption : .ShowDialog() : .Dispose() : End With
         Me.AutoTimer.Enabled = True
     End Sub
 
