@@ -20,7 +20,9 @@ Public Class frmAbout
             lblRegister.Text = "Not Registered!"
             lblRegister.ForeColor = Color.Red
         End If
+    End Sub
 
+    Private Sub frmAbout_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Dim opa As Single = 0
         Do
             Opacity = opa
