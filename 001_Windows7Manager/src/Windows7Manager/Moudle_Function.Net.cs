@@ -662,11 +662,12 @@ namespace Windows7Manager
                 {
                     try
                     {
-                        // If the Policies\Explorer key does not exist, OpenSubKey returns null.
-                        // The following call then throws, and nothing is written.
+                        // If the Policies\Explorer key does not exist, it is created only when the
+                        // setting is turned on.
                         ObjRK = Registry.CurrentUser.OpenSubKey(@"Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", true);
                         if (value == true)
                         {
+                            if (ObjRK == null) ObjRK = Registry.CurrentUser.CreateSubKey(@"Software\Microsoft\Windows\CurrentVersion\Policies\Explorer");
                             ObjRK.SetValue("NoRecentDocsNetHood", 1);
                         }
                         else

@@ -584,9 +584,9 @@ namespace Windows7Manager
             if (CBStart_PowerButtonAction.Enabled)
                 ObjMyClsPersonalSet.Start_PowerButtonAction = Conversions.ToInteger(CBStart_PowerButtonAction.SelectedValue);
 
-            // The search provider is saved only while chkSearchExtensions is enabled, whether or
-            // not it is checked.
-            if (chkSearchExtensions.Enabled)
+            // The search provider is saved only while chkSearchExtensions is checked, which
+            // enables CBSearchExtensions.
+            if (CBSearchExtensions.Enabled)
             {
                 string[] array = new string[2];
                 // Element 0 is the display text, taken by late-bound index 0 on the selected item,
