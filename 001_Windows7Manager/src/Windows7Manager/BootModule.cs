@@ -127,13 +127,14 @@ namespace Windows7Manager
                                 ooo.Tag = "OthertBoot";
                             }
                             // Resets the per-block state so the next block's first line is treated
-                            // as a header again. devicepath is not reset, so an entry without a
-                            // path line shows the previous entry's path.
+                            // as a header again, and an entry without a path line shows only its
+                            // device.
                             tt = 0;
                             ListViewItemInput[0] = "";
                             ListViewItemInput[1] = "";
                             ListViewItemInput[2] = "";
                             ListViewItemInput[3] = "";
+                            devicepath = "";
                         }
                     }
                     // The reader is closed only after the output has been read to the end, so
