@@ -99,6 +99,7 @@ Module BCD
                             bootInfo(1) = ""
                             bootInfo(2) = ""
                             bootInfo(3) = ""
+                            deviceStr = ""
                         End If
                     End If
                 End While
