@@ -93,9 +93,13 @@ Public Class SecurityTests
         main.MainTabControl.SelectedTab = main.FirstTabItem
         Assert.Single(Answering(Sub() main.btnXDrivesAndPrograms.PerformClick(), Sub(f) f.Close()))
 
+        ' A drive the machine denies is shown for a user with no Explorer policies of his own.
+        Registry.CurrentUser.DeleteSubKeyTree(ExplorerPolicies, False)
+        Registry.LocalMachine.CreateSubKey(ExplorerPolicies).SetValue("NoViewOnDrive", 4, RegistryValueKind.DWord)
         Dim screen As New frmSecDrvProgram
         screen.Show()
         Dim driveC As ListViewItem = screen.livNoDrivesOrNoViewOnDrive.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "C:\")
+        Assert.Equal("Yes", driveC.SubItems(5).Text)
         driveC.Selected = True
         CallPrivate(screen, "btnHide_MouseClick", screen.btnHide, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         screen.TSMICurrentUser.PerformClick()
