@@ -52,7 +52,12 @@ Public Class SpeedAndBootTests
         screen.chkDisableAutoReboot.Checked = True
         screen.tbHungAppTime.Value = 4
         screen.chkEnablePrefetcher.Checked = True
+        screen.chkAutoRestartShell.Checked = True
+        screen.rad512Up1G.Checked = True
         Assert.Single(Answering(Sub() screen.BtnSaveSysSpeed.PerformClick(), Press("OK")))
+        ' Windows reads both from the machine's keys, the lock limit only as a DWORD.
+        Assert.Equal(1, Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows NT\CurrentVersion\Winlogon").GetValue("AutoRestartShell"))
+        Assert.Equal(RegistryValueKind.DWord, Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management").GetValueKind("IoPageLockLimit"))
         Dim speed As New MyCls.MyClsSysSpeed
         Assert.True(speed.DisableAutoReboot)
         Assert.Equal("2000", speed.HungAppTimeout)
