@@ -116,8 +116,12 @@ Public Class SystemToolsTests
         Assert.True(network.nudNetworkThrottlingIndex.Enabled)
         network.chkMaxIdleTime.Checked = True
         network.CBMaxIdleTime.SelectedIndex = network.CBMaxIdleTime.FindStringExact("2 hours")
+        ' A user without Explorer policies gets the key with the first one he turns on.
+        Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", False)
+        network.chkNoRecentDocsNetHood.Checked = True
 
         Answering(Sub() CallPrivate(network, "btnSaveNetwork_Click", Nothing, EventArgs.Empty), PressAny("No"))
+        Assert.Equal(1, Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer").GetValue("NoRecentDocsNetHood"))
         Assert.Equal(64, Registry.LocalMachine.OpenSubKey(TcpipParameters).GetValue("DefaultTTL"))
         Assert.Equal(576, Registry.LocalMachine.OpenSubKey(TcpipParameters & "\Interfaces").GetValue("MTU"))
         Assert.Equal(7200000, Registry.LocalMachine.OpenSubKey("SOFTWARE\Policies\Microsoft\Windows NT\Terminal Services").GetValue("MaxIdleTime"))
