@@ -202,6 +202,11 @@ Public Class PrivacyProtectorTests
         Assert.Equal(SystemColors.Window, history.HistoryList.Items(0).BackColor)
         history.SelectAllCheckBox.Checked = True
         Assert.Equal(2, history.HistoryList.CheckedItems.Count)
+        ' Unticking one entry clears Select All and keeps the other entry ticked.
+        history.HistoryList.Items(0).Checked = False
+        history.HistoryList.Items(1).Selected = True
+        Assert.False(history.SelectAllCheckBox.Checked)
+        Assert.Equal(1, history.HistoryList.CheckedItems.Count)
         CallPrivate(history, "ColumnClick", history.HistoryList, New ColumnClickEventArgs(2))
         Assert.Equal({"3", "12"}, history.HistoryList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
         CallPrivate(history, "ColumnClick", history.HistoryList, New ColumnClickEventArgs(1))
