@@ -175,6 +175,10 @@ Public Class FreeMemoryTests
         Assert.False(form.IsDisposed)
         Assert.False(form.Visible)
         Assert.True(form.TrayIcon.Visible)
+        ' Logoff and shutdown are not held up.
+        Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        CallPrivate(form, "MainForm_FormClosing", form, shutdown)
+        Assert.False(shutdown.Cancel)
     End Sub
 
     <Fact>
