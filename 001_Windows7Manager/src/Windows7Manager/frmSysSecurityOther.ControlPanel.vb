@@ -114,14 +114,10 @@ Partial Public Class frmSysSecurityOther
             Return 1
         End Get
         Set(ByVal value As Int32)
-            Try
-                ' The day count is stored multiplied by &H15180 (86400): 3 is written as 259200. A
-                ' count above 24855 overflows Int32, the exception is passed to the caller and the
-                ' registry keeps its old value.
-                Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore").SetValue("SystemRestorePointCreationFrequency", value * &H15180)
-            Catch ex As Exception
-                Throw
-            End Try
+            ' The day count is stored multiplied by &H15180 (86400): 3 is written as 259200. A
+            ' count above 24855 overflows Int32, the exception is passed to the caller and the
+            ' registry keeps its old value.
+            Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore").SetValue("SystemRestorePointCreationFrequency", value * &H15180)
         End Set
     End Property
 
