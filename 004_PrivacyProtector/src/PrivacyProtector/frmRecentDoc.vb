@@ -226,9 +226,6 @@ Public Class frmRecentDoc
                         GoToFolderButton.Enabled = True
                     End If
                 End If
-            Else
-                ExecuteButton.Enabled = False
-                GoToFolderButton.Enabled = False
             End If
         Else
             DeleteButton.Enabled = False
