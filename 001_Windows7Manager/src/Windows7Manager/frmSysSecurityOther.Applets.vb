@@ -5,28 +5,28 @@ Namespace Windows7Manager
 Partial Public Class frmSysSecurityOther
     Inherits System.Windows.Forms.Form
 
-    Private c5c517d201a8b7d2d8ee5f41132bc8fcf As ControlPanelManager
+    Private appletsManager As ControlPanelManager
 
-    Private Sub AddApplet1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c53f893fcda65636b9f657daed68598c9.Click
+    Private Sub AddApplet1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddApplet1.Click
         ' Passing "-1" as the category skips writing the category value, while the other buttons
         ' pass a category that does get written.
-        c5c517d201a8b7d2d8ee5f41132bc8fcf.AddCPApplets("", "", "", "", "", "-1")
-        cc71aa9c74a833df584d76d489f5d226e(Nothing, Nothing)
+        CPM.AddCPApplets("", "", "", "", "", "-1")
+        btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub AddApplet2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cbfba77e86d1a9d6308ccc9dd715a5732.Click
-        c5c517d201a8b7d2d8ee5f41132bc8fcf.AddCPApplets("", "", "", "", "", "")
-        cc71aa9c74a833df584d76d489f5d226e(Nothing, Nothing)
+    Private Sub AddApplet2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddApplet2.Click
+        CPM.AddCPApplets("", "", "", "", "", "")
+        btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub AddApplet3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c04ebf91950da227c5307a67a66a9b75f.Click
-        c5c517d201a8b7d2d8ee5f41132bc8fcf.AddCPApplets("", "", "", "", "", "")
-        cc71aa9c74a833df584d76d489f5d226e(Nothing, Nothing)
+    Private Sub AddApplet3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddApplet3.Click
+        CPM.AddCPApplets("", "", "", "", "", "")
+        btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub AddApplet4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c49a4d12d8385adc7c580f4125a132f4d.Click
-        c5c517d201a8b7d2d8ee5f41132bc8fcf.AddCPApplets("", "", "", "", "", "")
-        cc71aa9c74a833df584d76d489f5d226e(Nothing, Nothing)
+    Private Sub AddApplet4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddApplet4.Click
+        CPM.AddCPApplets("", "", "", "", "", "")
+        btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
     Public Class ControlPanelManager

@@ -223,10 +223,10 @@ Partial Public Class frmSysSecurityOther
 
 
     Private Sub CheckListSysCPLoadingSt()
-        ' Setting Checked raises ckhNoCPanl_CheckedChanged, which writes back to cpManager and
+        ' Setting Checked raises ckhNoCPanl_CheckedChanged, which writes back to CPM and
         ' shows its message only while isFormLoaded is True, so reading the stored state here does
         ' not save it again.
-        chkNoCPanl.Checked = cpManager.NoControlPanel
+        chkNoCPanl.Checked = CPM.NoControlPanel
 
         If chkNoCPanl.Checked Then
             listSysCP.Enabled = False
@@ -257,13 +257,13 @@ Partial Public Class frmSysSecurityOther
             listSysCP_SelectedIndexChanged(Nothing, Nothing)
         End If
         If isFormLoaded Then
-            cpManager.NoControlPanel = chkNoCPanl.Checked
+            CPM.NoControlPanel = chkNoCPanl.Checked
             MessageBox.Show("设置成功！桌面环境重启后起作用！" & vbCrLf & " Desktop environment after rebooting after play!", gw7m.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
     Private Sub btnCPRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCPRefresh.Click
         listSysCP.Items.Clear()
-        cpManager.GetAllItems(listSysCP, ilAppSmaIcon)
+        CPM.GetAllItems(listSysCP, ilAppSmaIcon)
         btnCPCheckApp.Enabled = False
         btnCPDisable.Enabled = False
         btnCPDelApp.Enabled = False
@@ -275,7 +275,7 @@ Partial Public Class frmSysSecurityOther
             ' A red row is passed to RunCPItem as is32 = True; the same colour makes the toggle
             ' button read "Enable".
             If listSysCP.SelectedItems(0).BackColor = Color.Red Then is32 = True
-            cpManager.RunCPItem(listSysCP.SelectedItems(0).SubItems(4).Text, listSysCP.SelectedItems(0).SubItems(8).Text, is32)
+            CPM.RunCPItem(listSysCP.SelectedItems(0).SubItems(4).Text, listSysCP.SelectedItems(0).SubItems(8).Text, is32)
         End If
 
     End Sub
@@ -283,9 +283,9 @@ Partial Public Class frmSysSecurityOther
         ' Tag is set in listSysCP_SelectedIndexChanged: "Disable" writes True through the indexer,
         ' anything else writes False.
         If btnCPDisable.Tag = "Disable" Then
-            cpManager(listSysCP.SelectedItems(0).SubItems(4).Text) = True
+            CPM(listSysCP.SelectedItems(0).SubItems(4).Text) = True
         Else
-            cpManager(listSysCP.SelectedItems(0).SubItems(4).Text) = False
+            CPM(listSysCP.SelectedItems(0).SubItems(4).Text) = False
         End If
         ' The refresh clears the list and turns the per-item buttons off, so the user has to
         ' select again.
@@ -325,7 +325,7 @@ Partial Public Class frmSysSecurityOther
                            gw7m.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
             ' Deletion is keyed by sub-item 1, not by sub-item 4 as the other actions are.
-            If cpManager.DeleteItem(listSysCP.SelectedItems(0).SubItems(1).Text) Then
+            If CPM.DeleteItem(listSysCP.SelectedItems(0).SubItems(1).Text) Then
                 btnCPRefresh_Click(Nothing, Nothing)
             Else
                 MessageBox.Show("无法删除，你可以参钟我的博客文章（http://blog.example/archive/2010/03/25/5403799.aspx）手动操作", gw7m.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -342,12 +342,12 @@ Partial Public Class frmSysSecurityOther
     End Sub
 
     Private Sub btnCPAdd32App_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCPAdd32App.Click
-        cpManager.AddCPApplets("我爱写程序（C#，VB.NET）", "Sample Author", "http://photos.example/album", "http://blog.example/category/646328.aspx", "Applications_Win32", "pmicon")
+        CPM.AddCPApplets("我爱写程序（C#，VB.NET）", "Sample Author", "http://photos.example/album", "http://blog.example/category/646328.aspx", "Applications_Win32", "pmicon")
         btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
     Private Sub btnCPAdd64App_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCPAdd64App.Click
-        cpManager.AddCPApplets("Sample CP", "Sample Author", "No WebSite", "", "Applications_Win64", "Folder_32_gui")
+        CPM.AddCPApplets("Sample CP", "Sample Author", "No WebSite", "", "Applications_Win64", "Folder_32_gui")
         btnCPRefresh_Click(Nothing, Nothing)
     End Sub
 
