@@ -24,9 +24,9 @@ Partial Public Class frmSysSecurity
     Friend WithEvents c7ba5964b6ee965cbeb0734dc63309410 As System.Windows.Forms.CheckBox
     Friend WithEvents cc36fd5951d60d9329585511615368a75 As System.Windows.Forms.CheckBox
     Friend WithEvents c15078f918b6d66e4dcaa8d14326f95fc As System.Windows.Forms.CheckBox
-    Friend WithEvents cca18d7b0ae40d1d323b5e41496cadea8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableCount As System.Windows.Forms.CheckBox
     Friend WithEvents c43f4901b413735831cfe2c9b1e7abff8 As System.Windows.Forms.CheckBox
-    Friend WithEvents c68a87bcaac6fbc97f4b7bb1bddab5db5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDisableCount As System.Windows.Forms.NumericUpDown
     Friend WithEvents cd973eca912c7268b18bafb39d1ae6eea As System.Windows.Forms.CheckBox
     Friend WithEvents cbd07c96a3158c803895b1f0da292d22c As System.Windows.Forms.CheckBox
     ''' <summary>
@@ -260,7 +260,7 @@ Partial Public Class frmSysSecurity
             Try
                 ' NumericUpDown.Value throws if the stored number is outside Minimum..Maximum. The
                 ' empty Catch then leaves the control at its previous value.
-                c68a87bcaac6fbc97f4b7bb1bddab5db5.Value = .c4a55a47a0860150a87b2a4729b39dc58
+                nudDisableCount.Value = .c4a55a47a0860150a87b2a4729b39dc58
             Catch
 
             End Try
@@ -285,7 +285,7 @@ Partial Public Class frmSysSecurity
             .ccd076e7966d526946f04f71350808bae = c43f4901b413735831cfe2c9b1e7abff8.Checked
             ' The count is stored only while this box is checked. When it is unchecked, the
             ' earlier stored count is kept.
-            If cca18d7b0ae40d1d323b5e41496cadea8.Checked = True Then .c4a55a47a0860150a87b2a4729b39dc58 = Convert.ToInt32(c68a87bcaac6fbc97f4b7bb1bddab5db5.Value)
+            If chkDisableCount.Checked = True Then .c4a55a47a0860150a87b2a4729b39dc58 = Convert.ToInt32(nudDisableCount.Value)
             .c1bdb9fdd98c7c43cbdf2483152141ed2 = c15078f918b6d66e4dcaa8d14326f95fc.Checked
             .c2c98bda58253efe83120b1c54e378bbb = c1921e2325c47d14a78a3c353a76a356a.Checked
             .c88078c8a380f398343bcc88e6f2119b0 = cc36fd5951d60d9329585511615368a75.Checked
@@ -303,19 +303,19 @@ Partial Public Class frmSysSecurity
         W7MPCL.SetCheckbox.UncheckAllCheckbox(c45dcee02ca185ba0f81e85ca1f979988, False)
         ' Re-checking after the clear enables the count control through
         ' chkDisableCount_CheckedChanged.
-        cca18d7b0ae40d1d323b5e41496cadea8.Checked = True
+        chkDisableCount.Checked = True
         ' 10 must lie within the control's Minimum..Maximum, or the setter throws.
-        c68a87bcaac6fbc97f4b7bb1bddab5db5.Value = 10
+        nudDisableCount.Value = 10
     End Sub
 
 
 #End Region
 
-    Private Sub chkDisableCount_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cca18d7b0ae40d1d323b5e41496cadea8.CheckedChanged
-        c68a87bcaac6fbc97f4b7bb1bddab5db5.Enabled = cca18d7b0ae40d1d323b5e41496cadea8.Checked
+    Private Sub chkDisableCount_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDisableCount.CheckedChanged
+        nudDisableCount.Enabled = chkDisableCount.Checked
     End Sub
 
-    Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c10c7125545314889c63b0499356850fb.Click
+    Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnApply.Click
         Me.Cursor = Cursors.WaitCursor
         ' These three calls run before the two Get methods on every apply.
         cb21d64febb4f398a4ca01ce96121b5ba()
@@ -333,7 +333,7 @@ Partial Public Class frmSysSecurity
         A.c84d4ba2517fbf223f4cf2479c54b9a1c.c5901cb7497e627ce22e66b833c077e24()
     End Sub
 
-    Private Sub btnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c5c17d1c7c3cd683f802c4c8f7e01e06a.Click
+    Private Sub btnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReset.Click
         Dim drq As DialogResult = MessageBox.Show(A.ceab23ec593cfbcd51d1577cac10a3de0.c164fd8b98ea15459384e3e57e16a41af(46303), My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         ' With YesNo buttons the result is Yes or No, so any answer other than No continues.
         If drq = Windows.Forms.DialogResult.No Then Return
