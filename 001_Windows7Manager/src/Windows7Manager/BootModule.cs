@@ -152,7 +152,7 @@ namespace Windows7Manager
                 return (value ?? "").Replace("\"", "");
             }
             //    Description saqlash
-            public void SetDescription(string string_0, string Description)
+            public void SetDescription(string ID, string Description)
             {
                 try
                 {
@@ -163,7 +163,7 @@ namespace Windows7Manager
                     // Quotes are removed so that a caption cannot close the quoted argument early
                     // and add extra bcdedit switches. The other identifier and partition arguments
                     // are passed unquoted as given.
-                    oComp.StartInfo.Arguments = "/set " + string_0 + " description \"" + StripQuotes(Description) + "\"";
+                    oComp.StartInfo.Arguments = "/set " + ID + " description \"" + StripQuotes(Description) + "\"";
                     oComp.Start();
                     oComp.WaitForExit(ProcessWaitMS);
                 }
@@ -172,7 +172,7 @@ namespace Windows7Manager
                 }
             }
             //    Default bootni saqlash
-            public void SetDefault(string string_0)
+            public void SetDefault(string ID)
             {
                 try
                 {
@@ -180,7 +180,7 @@ namespace Windows7Manager
                     oComp.StartInfo.UseShellExecute = false;
                     oComp.StartInfo.CreateNoWindow = true;
                     oComp.StartInfo.FileName = BcdeditFile;
-                    oComp.StartInfo.Arguments = "/default " + string_0;
+                    oComp.StartInfo.Arguments = "/default " + ID;
                     oComp.Start();
                     oComp.WaitForExit(ProcessWaitMS);
                 }
@@ -206,7 +206,7 @@ namespace Windows7Manager
                 }
             }
             //      boot entry ochirish
-            public void Delete(string string_0)
+            public void Delete(string ID)
             {
                 try
                 {
@@ -214,7 +214,7 @@ namespace Windows7Manager
                     oComp.StartInfo.UseShellExecute = false;
                     oComp.StartInfo.CreateNoWindow = true;
                     oComp.StartInfo.FileName = BcdeditFile;
-                    oComp.StartInfo.Arguments = "/delete " + string_0;
+                    oComp.StartInfo.Arguments = "/delete " + ID;
                     oComp.Start();
                     oComp.WaitForExit(ProcessWaitMS);
                 }
@@ -242,7 +242,7 @@ namespace Windows7Manager
                 }
             }
             //      Oc ning joylashuvini o'rnatish
-            public void SetPartition(string string_0, string Partition)
+            public void SetPartition(string ID, string Partition)
             {
                 try
                 {
@@ -250,7 +250,7 @@ namespace Windows7Manager
                     oComp.StartInfo.UseShellExecute = false;
                     oComp.StartInfo.CreateNoWindow = true;
                     oComp.StartInfo.FileName = BcdeditFile;
-                    oComp.StartInfo.Arguments = "/set " + string_0 + " device partition=" + Partition;
+                    oComp.StartInfo.Arguments = "/set " + ID + " device partition=" + Partition;
                     oComp.Start();
                     oComp.WaitForExit(ProcessWaitMS);
                 }
