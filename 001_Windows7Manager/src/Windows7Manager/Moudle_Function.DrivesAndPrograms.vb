@@ -210,30 +210,22 @@ Partial Module Moudle_Function
                             UnHideOrNoViewDrives(True, False)
                         Else
                             ' The highest bit, for Z, is 2^25, so the sum fits a DWORD.
-                            Using PolicyKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                                PolicyKey.SetValue("NoDrives", CUHideValue, RegistryValueKind.DWord)
-                            End Using
+                            Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", CUHideValue, RegistryValueKind.DWord)
                         End If
                         If CUNoviewValue = 0 Then
                             UnHideOrNoViewDrives(False, False)
                         Else
-                            Using PolicyKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                                PolicyKey.SetValue("NoViewOnDrive", CUNoviewValue, RegistryValueKind.DWord)
-                            End Using
+                            Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive", CUNoviewValue, RegistryValueKind.DWord)
                         End If
                         If LMHideValue = 0 Then
                             UnHideOrNoViewDrives(True, True)
                         Else
-                            Using PolicyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                                PolicyKey.SetValue("NoDrives", LMHideValue, RegistryValueKind.DWord)
-                            End Using
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", LMHideValue, RegistryValueKind.DWord)
                         End If
                         If LMNoviewValue = 0 Then
                             UnHideOrNoViewDrives(False, True)
                         Else
-                            Using PolicyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-                                PolicyKey.SetValue("NoViewOnDrive", LMNoviewValue, RegistryValueKind.DWord)
-                            End Using
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive", LMNoviewValue, RegistryValueKind.DWord)
                         End If
                     Catch ex As Exception
 

@@ -596,13 +596,9 @@ Partial Module MyCls
                     If value Then
                         ' CreateSubKey creates the Sizer key if it is absent, so the setter works
                         ' on a profile that has never stored this value.
-                        Using SizerKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer")
-                            SizerKey.SetValue("PageSpaceControlSizer", (New Byte() {&HC8, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &HD7, &H3, &H0, &H0}), RegistryValueKind.Binary)
-                        End Using
+                        Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer", "PageSpaceControlSizer", (New Byte() {&HC8, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &HD7, &H3, &H0, &H0}), RegistryValueKind.Binary)
                     Else
-                        Using SizerKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer")
-                            SizerKey.SetValue("PageSpaceControlSizer", (New Byte() {&H48, &H1, &H0, &H0, &H1, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H5, &H0, &H0}), RegistryValueKind.Binary)
-                        End Using
+                        Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Modules\GlobalSettings\Sizer", "PageSpaceControlSizer", (New Byte() {&H48, &H1, &H0, &H0, &H1, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H5, &H0, &H0}), RegistryValueKind.Binary)
                     End If
                 Catch ex As Exception
                 End Try

@@ -202,44 +202,44 @@ Partial Module MyCls
                         ' This rebuilds the ZIP folder registration under the CompressedFolder
                         ' ProgID. The same values are written to the Wow6432Node copy below, so
                         ' change both blocks together.
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
                         ' ExpandString keeps %SystemRoot% unexpanded in the registry, so it is
                         ' expanded when the value is read.
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
                         Registry.ClassesRoot.CreateSubKey("CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
 
                         ' Mirror for the 32-bit registry view on 64-bit systems; it must match the
                         ' block above.
                         If Detect_x86orx64.Detect_x86x64 = "x64" Then
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}", "", "CompressedFolder")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\DefaultIcon", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
                             Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "", "%SystemRoot%\system32\zipfldr.dll", RegistryValueKind.ExpandString)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\InProcServer32", "ThreadingModel", "Apartment")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ProgID", "", "CompressedFolder")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "Attributes", 536871328, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{E88DCCE0-B7B3-11d1-A9F0-00AA0060FA31}\ShellFolder", "UseDropHandler", "")
                         End If
 
                         ' Same rebuild for the CAB folder, registered as "Cabinet Shell Folder".
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
                         Registry.ClassesRoot.CreateSubKey("CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
-                        SetKeyValue(Registry.ClassesRoot, "CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
+                        Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
 
                         ' 32-bit view copy of the CAB registration; it must match the block above.
                         If Detect_x86orx64.Detect_x86x64 = "x64" Then
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}", "", "Cabinet Shell Folder")
                             Registry.LocalMachine.CreateSubKey("SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\Implemented Categories\{00021490-0000-0000-C000-000000000046}").Close()
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
-                            SetKeyValue(Registry.LocalMachine, "SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "", "%SystemRoot%\system32\cabview.dll", RegistryValueKind.ExpandString)
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\InProcServer32", "ThreadingModel", "Apartment")
+                            Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Classes\CLSID\{0CD7A5C0-9F37-11CE-AE65-08002B2E1262}\ShellFolder", "Attributes", 1744830880, RegistryValueKind.DWord)
                         End If
                     End If
                 Catch ex As Exception
@@ -247,12 +247,6 @@ Partial Module MyCls
                 End Try
             End Set
         End Property
-
-        Private Shared Sub SetKeyValue(ByVal root As RegistryKey, ByVal subKey As String, ByVal name As String, ByVal value As Object, Optional ByVal kind As RegistryValueKind = RegistryValueKind.Unknown)
-            Using key As RegistryKey = root.CreateSubKey(subKey)
-                key.SetValue(name, value, kind)
-            End Using
-        End Sub
 
         Public Property DisablePCA As Boolean
             Get
