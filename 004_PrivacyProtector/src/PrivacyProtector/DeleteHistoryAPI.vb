@@ -54,13 +54,8 @@ Public Class DeleteHistoryAPI
 
     <DllImport("wininet.dll", EntryPoint:="DeleteUrlCacheEntryA", CharSet:=CharSet.Auto, SetLastError:=True, _
         CallingConvention:=CallingConvention.StdCall)> _
-    Private Shared Function DeleteUrlCacheEntryNative(ByVal lpszUrlName As _
-        IntPtr) As Int32
-    End Function
-
     Public Shared Function DeleteUrlCacheEntry(ByVal lpszUrlName As _
-        IntPtr) As Int64
-        Return DeleteUrlCacheEntryNative(lpszUrlName)
+        IntPtr) As Int32
     End Function
 
     ''' <summary>
