@@ -55,7 +55,12 @@ Public Class FreeMemoryTests
         Assert.True(form.GetDataTimer.Enabled)
         Assert.Equal(1000, form.GetDataTimer.Interval)
         SetField(form, "totalMemory", 8192)
+        ' The CPU meter reads the processors' load, so a busy half second shows above 0%.
+        Dim busyUntil As Date = Now.AddMilliseconds(500)
+        Do While Now < busyUntil
+        Loop
         CallPrivate(form, "GetDataTimer_Tick", Nothing, EventArgs.Empty)
+        Assert.True(form.CpuTracker.Value > 0)
         ' The WMI stand-in has no memory figures, so the free memory is 0 of the 8 MB set above.
         Assert.Equal("0%", form.MemoryUsageLabel.Text)
         Assert.Equal("Total: 8 MB", form.PhysicalTotalLabel.Text)

@@ -28,9 +28,9 @@ Partial Class MainForm
         ' then sets opacity back to 1.
         If EntryModule.StartMinimized Then Me.Opacity = 0
 
-        memoryCounter.CategoryName = "Memory" 'loại thông số
-        memoryCounter.CounterName = "Available Mbytes"
-        memoryCounter.InstanceName = "Performance Counter" 'Instance = Process, vd: Performance Counter của Task Manager
+        memoryCounter.CategoryName = "Processor" 'loại thông số
+        memoryCounter.CounterName = "% Processor Time"
+        memoryCounter.InstanceName = "_Total"
         totalMemory = OptionStore.GetTotalMemory
         OptionStore.LoadSettings()
 
