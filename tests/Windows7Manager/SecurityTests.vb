@@ -43,6 +43,7 @@ Public Class SecurityTests
         Assert.True(security.chkDisableMSI.Checked)
         security.chkDisableMSI.Checked = False
         security.chkNoWinKeys.Checked = True
+        security.chkDisableCMDAndBAT.Checked = True
         security.chkDisableSystemKeys.Checked = True
         security.cboDisableSystemKeys.SelectedValue = "caps"
         security.chkAutoAdminLogon.Checked = True
@@ -53,6 +54,8 @@ Public Class SecurityTests
         ' Allowing Windows Installer again takes only its own value out of the policy key.
         Assert.Equal({"DisableRollback"}, Registry.LocalMachine.OpenSubKey(InstallerPolicies).GetValueNames())
         Assert.True(New MyCls.MyClsSysSecurity().NoWinKeys)
+        ' 1 stops batch files as well as the command prompt.
+        Assert.Equal(1, Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\System").GetValue("DisableCMD"))
         Assert.True(New Moudle_Function.MyClsSysSecurity().IgnoreShiftOveride)
         Assert.Equal("caps", New MyCls.MyClsSysSecurity().DisableSysKeys)
         Assert.Equal("1", Registry.LocalMachine.OpenSubKey(Winlogon).GetValue("AutoAdminLogon"))

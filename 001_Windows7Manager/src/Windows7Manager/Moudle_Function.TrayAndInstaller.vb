@@ -426,12 +426,12 @@ Partial Module Moudle_Function
         Public Property DisableCMDAndBAT() As Boolean
             Get
                 Try
-                    ObjRK = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Command Processor")
+                    ObjRK = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\System")
 
                     ' GetValue returns Nothing when the value is absent. ToString then throws and
-                    ' the Catch reports False, so absent and any value other than 2 both read as
+                    ' the Catch reports False, so absent and any value other than 1 both read as
                     ' False.
-                    If (ObjRK.GetValue("DisableUNCCheck").ToString = "2") Then
+                    If (ObjRK.GetValue("DisableCMD").ToString = "1") Then
 
                         Return True
 
@@ -449,15 +449,15 @@ Partial Module Moudle_Function
             End Get
             Set(ByVal value As Boolean)
                 Try
-                    ObjRK = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Command Processor")
+                    ObjRK = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Policies\Microsoft\Windows\System")
 
                     If value Then
                         ' CreateSubKey opens or creates the key, so this works even if it does not
                         ' exist yet. The False branch deletes the value without error when it is
                         ' already absent.
-                        ObjRK.SetValue("DisableUNCCheck", &H2)
+                        ObjRK.SetValue("DisableCMD", &H1)
                     Else
-                        ObjRK.DeleteValue("DisableUNCCheck", False)
+                        ObjRK.DeleteValue("DisableCMD", False)
                     End If
                 Catch ex As Exception
 

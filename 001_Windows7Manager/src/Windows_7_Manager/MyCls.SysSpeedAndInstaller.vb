@@ -567,9 +567,9 @@ Partial Module MyCls
             Get
                 Try
                     ObjRK = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\System")
-                    ' Only 2 reads as True, and a value of 1 reads False. A missing key throws and
+                    ' Only 1, which also stops batch files, reads as True. A missing key throws and
                     ' reads False.
-                    If ObjRK.GetValue("DisableCMD") = 2 Then
+                    If ObjRK.GetValue("DisableCMD") = 1 Then
                         Return True
                     Else
                         Return False
@@ -582,9 +582,10 @@ Partial Module MyCls
                 Try
                     ObjRK = Registry.CurrentUser.CreateSubKey("Software\Policies\Microsoft\Windows\System")
                     If value = True Then
-                        ' Written as REG_DWORD 2. Clearing deletes just this value and tolerates
-                        ' its absence.
-                        ObjRK.SetValue("DisableCMD", 2)
+                        ' Written as REG_DWORD 1, which stops the command prompt and batch files;
+                        ' 2 would stop only the prompt. Clearing deletes just this value and
+                        ' tolerates its absence.
+                        ObjRK.SetValue("DisableCMD", 1)
                     Else
                         ObjRK.DeleteValue("DisableCMD", False)
                     End If
