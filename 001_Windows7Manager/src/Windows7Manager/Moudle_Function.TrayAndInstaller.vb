@@ -377,10 +377,9 @@ Partial Module Moudle_Function
                 Try
                     ObjRK = My.Computer.Registry.ClassesRoot.OpenSubKey("regfile\Shell\Open\command")
 
-                    ' The match is exact and case-sensitive, including the two spaces. Any other
-                    ' command, such as one edited elsewhere, reads as True. A missing key or an
-                    ' empty default value throws and reads as False.
-                    If ObjRK.GetValue("").ToString = """C:\WINDOWS\regedit.exe""  ""%1""" Then
+                    ' Only the command the setter writes to disable import reads as True. A missing
+                    ' key or an empty default value throws and reads as False.
+                    If ObjRK.GetValue("").ToString <> """C:\WINDOWS\Mt.exe""" Then
 
                         Return False
 
@@ -408,8 +407,6 @@ Partial Module Moudle_Function
 
                     Else
 
-                        ' This writes the very string the getter compares against, so a set to
-                        ' False reads back as False.
                         ObjRK.SetValue("", """C:\WINDOWS\regedit.exe""  ""%1""")
 
                     End If
