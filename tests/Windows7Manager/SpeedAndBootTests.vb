@@ -151,6 +151,10 @@ Public Class SpeedAndBootTests
         Assert.False(BCD.objBoot.RestoreBoot(backup), "an empty file is no backup")
         IO.File.WriteAllText(backup, "store")
         Assert.True(BCD.objBoot.RestoreBoot(backup))
+        ' A bcdedit that cannot be started is shown, and the save is not said to be done.
+        SetField(BCD.objBoot, "BcdeditFile", bcdedit.Program & ".missing")
+        asked = Answering(Sub() boot.SaveButton.PerformClick(), Sub(f) Press(If(AllControls(f).Any(Function(c) c.Text = "No"), "No", "OK"))(f))
+        Assert.DoesNotContain(asked, Function(a) a.Contains("设置已完成"))
     End Sub
 
     Private Shared Function Texts(ByVal list As ListView) As IEnumerable(Of String)

@@ -1,7 +1,7 @@
 Namespace Windows7Manager
 ''' <summary>
-''' Boot wraps bcdedit.exe. Every member starts a new bcdedit process and swallows any exception, so
-''' callers get no error on failure.
+''' Boot wraps bcdedit.exe. Every member starts a new bcdedit process. The setters pass a failure to
+''' start it on to the caller, and the entry creators show it.
 ''' </summary>
 Module BCD
     Public objBoot As New Boot
@@ -127,7 +127,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -142,7 +142,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -162,7 +162,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -176,7 +176,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -196,7 +196,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -216,7 +216,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -250,7 +250,7 @@ Module BCD
                 p.Start()
                 p.WaitForExit(ProcessWaitMS)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
@@ -311,7 +311,7 @@ Module BCD
                     p.WaitForExit(ProcessWaitMS)
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 

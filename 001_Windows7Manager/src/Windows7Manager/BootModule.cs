@@ -169,6 +169,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             //    Default bootni saqlash
@@ -186,6 +187,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             //    Boot tizilma tartibini saqlash
@@ -203,6 +205,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             //      boot entry ochirish
@@ -220,6 +223,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             //      Boot menyu vaqti
@@ -239,6 +243,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             //      Oc ning joylashuvini o'rnatish
@@ -256,6 +261,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
             }
             // Windows xp uchun entry qo'shish
@@ -288,6 +294,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    MessageBox.Show(ex.Message);
                 }
             }
             // Vista paytidan entry qo'shish
@@ -353,6 +360,7 @@ namespace Windows7Manager
                 }
                 catch (Exception ex)
                 {
+                    MessageBox.Show(ex.Message);
                 }
             }
             //	diskni VolumeLabelini olish

@@ -132,7 +132,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
         Public Sub SetDefault(ByVal ID As String)
@@ -146,7 +146,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -164,7 +164,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
         Public Sub Delete(ByVal ID As String)
@@ -178,7 +178,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -196,7 +196,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
         Public Sub SetPartition(ByVal ID As String, ByVal Partition As String)
@@ -210,7 +210,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
@@ -238,7 +238,7 @@ Module BCD
                 Output.WaitForExit(ProcessWaitMS)
                 End Using
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
         ''' <summary>
@@ -290,7 +290,7 @@ Module BCD
                 End If
                 End Using
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Sub
 
