@@ -117,6 +117,12 @@ Public Class CustomizationTests
         row.Selected = True
         CallPrivate(screen, "livDesktopSystemIcon_SelectedIndexChanged", Nothing, EventArgs.Empty)
         Assert.True(screen.btnDeletUserDesktopIcon.Enabled)
+        ' An emptied selection turns the button off again.
+        screen.livDesktopSystemIcon.SelectedItems.Clear()
+        CallPrivate(screen, "livDesktopSystemIcon_SelectedIndexChanged", Nothing, EventArgs.Empty)
+        Assert.False(screen.btnDeletUserDesktopIcon.Enabled)
+        row.Selected = True
+        CallPrivate(screen, "livDesktopSystemIcon_SelectedIndexChanged", Nothing, EventArgs.Empty)
         Answering(Sub() CallPrivate(screen, "btnDeletUserDesktopIcon_Click", Nothing, EventArgs.Empty), Press("Yes"))
         Assert.Null(Registry.LocalMachine.OpenSubKey(NameSpaceKey & UserIcon))
         Assert.DoesNotContain(row, screen.livDesktopSystemIcon.Items.Cast(Of ListViewItem)())

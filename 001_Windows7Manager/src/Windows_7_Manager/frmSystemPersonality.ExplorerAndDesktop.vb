@@ -332,13 +332,15 @@ Partial Public Class frmSystemPersonality
     End Sub
 
     Private Sub livDesktopSystemIcon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles livDesktopSystemIcon.SelectedIndexChanged
-        ' An empty selection leaves the button in whatever state it had.
+        ' An empty selection disables the button.
         If livDesktopSystemIcon.SelectedItems.Count > 0 Then
             If livDesktopSystemIcon.SelectedItems(0).SubItems(2).Text = "No" Then
                 btnDeletUserDesktopIcon.Enabled = True
             Else
                 btnDeletUserDesktopIcon.Enabled = False
             End If
+        Else
+            btnDeletUserDesktopIcon.Enabled = False
         End If
     End Sub
 
