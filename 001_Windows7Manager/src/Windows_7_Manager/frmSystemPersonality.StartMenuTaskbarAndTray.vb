@@ -366,8 +366,8 @@ Partial Public Class frmSystemPersonality
             txtDateFormat.Text = .sShortDate
 
             chkDisablePreviewDesktop.Checked = .DisablePreviewDesktop
-            ' This assignment has no Try, unlike the ones above. An out-of-range stored value
-            ' throws out of InitNotify, and TaskbarNoNotification is then never loaded.
+            ' This assignment needs no Try, unlike the ones above: the getter keeps the stored
+            ' value within the box's range of 0 to 3000.
             nudDesktopLivePreviewHoverTime.Value = .DesktopLivePreviewHoverTime
             chkTaskbarNoNotification.Checked = .TaskbarNoNotification
 
