@@ -3,7 +3,7 @@ Namespace App
 Partial Class MainForm
     Inherits Form
 
-    Dim memoryCounter As New PerformanceCounter
+    Dim cpuCounter As New PerformanceCounter
     Dim counterValue As Byte
     Dim freePercent As Byte
     Dim busyLimit As Byte = 80
@@ -28,9 +28,9 @@ Partial Class MainForm
         ' then sets opacity back to 1.
         If EntryModule.StartMinimized Then Me.Opacity = 0
 
-        memoryCounter.CategoryName = "Processor" 'loại thông số
-        memoryCounter.CounterName = "% Processor Time"
-        memoryCounter.InstanceName = "_Total"
+        cpuCounter.CategoryName = "Processor" 'loại thông số
+        cpuCounter.CounterName = "% Processor Time"
+        cpuCounter.InstanceName = "_Total"
         totalMemory = OptionStore.GetTotalMemory
         OptionStore.LoadSettings()
 
@@ -85,7 +85,7 @@ Partial Class MainForm
 
         ' This is a separate Try, so a counter failure does not block the memory display above.
         Try
-            counterValue = memoryCounter.NextValue
+            counterValue = cpuCounter.NextValue
 
             OptionStore.DrawMeter(CInt(counterValue), Me.CpuPicture)
             Me.CpuUsageLabel.ForeColor = ColorTranslator.FromOle(CInt(&HC000))
